@@ -1,0 +1,104 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmAddressTypeEdit
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
+        Me.txtAddressType = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.btnExit = New Infragistics.Win.Misc.UltraButton
+        Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
+        Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
+        CType(Me.txtAddressType, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraGroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'UltraLabel1
+        '
+        Me.UltraLabel1.Location = New System.Drawing.Point(21, 29)
+        Me.UltraLabel1.Name = "UltraLabel1"
+        Me.UltraLabel1.Size = New System.Drawing.Size(100, 23)
+        Me.UltraLabel1.TabIndex = 0
+        Me.UltraLabel1.Text = "Address Type :"
+        '
+        'txtAddressType
+        '
+        Me.txtAddressType.Location = New System.Drawing.Point(127, 25)
+        Me.txtAddressType.Name = "txtAddressType"
+        Me.txtAddressType.Size = New System.Drawing.Size(282, 21)
+        Me.txtAddressType.TabIndex = 0
+        '
+        'btnExit
+        '
+        Me.btnExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnExit.Location = New System.Drawing.Point(334, 57)
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.Size = New System.Drawing.Size(75, 40)
+        Me.btnExit.TabIndex = 2
+        Me.btnExit.Text = "Exit"
+        '
+        'btnSaveExit
+        '
+        Me.btnSaveExit.Location = New System.Drawing.Point(253, 57)
+        Me.btnSaveExit.Name = "btnSaveExit"
+        Me.btnSaveExit.Size = New System.Drawing.Size(75, 40)
+        Me.btnSaveExit.TabIndex = 1
+        Me.btnSaveExit.Text = "Save/Exit"
+        '
+        'UltraGroupBox1
+        '
+        Me.UltraGroupBox1.Controls.Add(Me.btnExit)
+        Me.UltraGroupBox1.Controls.Add(Me.btnSaveExit)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel1)
+        Me.UltraGroupBox1.Controls.Add(Me.txtAddressType)
+        Me.UltraGroupBox1.Location = New System.Drawing.Point(12, 12)
+        Me.UltraGroupBox1.Name = "UltraGroupBox1"
+        Me.UltraGroupBox1.Size = New System.Drawing.Size(435, 119)
+        Me.UltraGroupBox1.TabIndex = 0
+        Me.UltraGroupBox1.Text = "Address Type"
+        '
+        'frmAddressTypeEdit
+        '
+        Me.AcceptButton = Me.btnSaveExit
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.btnExit
+        Me.ClientSize = New System.Drawing.Size(461, 145)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.UltraGroupBox1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "frmAddressTypeEdit"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Address Type"
+        CType(Me.txtAddressType, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraGroupBox1.ResumeLayout(False)
+        Me.UltraGroupBox1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtAddressType As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+End Class

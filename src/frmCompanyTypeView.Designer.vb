@@ -1,0 +1,247 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCompanyTypeView
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance7 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance8 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance9 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance13 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance10 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance16 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance17 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance14 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance18 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Appearance19 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraExplorerBarGroup1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
+        Dim UltraExplorerBarItem1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        Dim Appearance12 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraExplorerBarItem2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        Dim Appearance11 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim UltraExplorerBarItem3 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        Dim Appearance15 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCompanyTypeView))
+        Me.dg = New Infragistics.Win.UltraWinGrid.UltraGrid
+        Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
+        Me.txtType = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.btnSearch = New Infragistics.Win.Misc.UltraButton
+        Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
+        Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
+        Me.UltraExplorerBar1 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+        CType(Me.dg, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtType, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SplitContainer1.Panel1.SuspendLayout()
+        Me.SplitContainer1.Panel2.SuspendLayout()
+        Me.SplitContainer1.SuspendLayout()
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UltraGroupBox1.SuspendLayout()
+        CType(Me.UltraExplorerBar1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'dg
+        '
+        Me.dg.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Appearance1.BackColor = System.Drawing.SystemColors.Window
+        Appearance1.BorderColor = System.Drawing.SystemColors.InactiveCaption
+        Me.dg.DisplayLayout.Appearance = Appearance1
+        Me.dg.DisplayLayout.AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
+        Me.dg.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.dg.DisplayLayout.CaptionVisible = Infragistics.Win.DefaultableBoolean.[False]
+        Appearance6.BackColor = System.Drawing.SystemColors.ActiveBorder
+        Appearance6.BackColor2 = System.Drawing.SystemColors.ControlDark
+        Appearance6.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
+        Appearance6.BorderColor = System.Drawing.SystemColors.Window
+        Me.dg.DisplayLayout.GroupByBox.Appearance = Appearance6
+        Appearance7.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.dg.DisplayLayout.GroupByBox.BandLabelAppearance = Appearance7
+        Me.dg.DisplayLayout.GroupByBox.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Appearance8.BackColor = System.Drawing.SystemColors.ControlLightLight
+        Appearance8.BackColor2 = System.Drawing.SystemColors.Control
+        Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
+        Appearance8.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.dg.DisplayLayout.GroupByBox.PromptAppearance = Appearance8
+        Me.dg.DisplayLayout.MaxColScrollRegions = 1
+        Me.dg.DisplayLayout.MaxRowScrollRegions = 1
+        Appearance9.BackColor = System.Drawing.SystemColors.Window
+        Appearance9.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.dg.DisplayLayout.Override.ActiveCellAppearance = Appearance9
+        Appearance13.BackColor = System.Drawing.SystemColors.Highlight
+        Appearance13.ForeColor = System.Drawing.SystemColors.HighlightText
+        Me.dg.DisplayLayout.Override.ActiveRowAppearance = Appearance13
+        Me.dg.DisplayLayout.Override.AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.No
+        Me.dg.DisplayLayout.Override.AllowDelete = Infragistics.Win.DefaultableBoolean.[False]
+        Me.dg.DisplayLayout.Override.AllowUpdate = Infragistics.Win.DefaultableBoolean.[False]
+        Me.dg.DisplayLayout.Override.BorderStyleCell = Infragistics.Win.UIElementBorderStyle.Dotted
+        Me.dg.DisplayLayout.Override.BorderStyleRow = Infragistics.Win.UIElementBorderStyle.Dotted
+        Appearance10.BackColor = System.Drawing.SystemColors.Window
+        Me.dg.DisplayLayout.Override.CardAreaAppearance = Appearance10
+        Appearance16.BorderColor = System.Drawing.Color.Silver
+        Appearance16.TextTrimming = Infragistics.Win.TextTrimming.EllipsisCharacter
+        Me.dg.DisplayLayout.Override.CellAppearance = Appearance16
+        Me.dg.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+        Me.dg.DisplayLayout.Override.CellPadding = 0
+        Appearance17.BackColor = System.Drawing.SystemColors.Control
+        Appearance17.BackColor2 = System.Drawing.SystemColors.ControlDark
+        Appearance17.BackGradientAlignment = Infragistics.Win.GradientAlignment.Element
+        Appearance17.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
+        Appearance17.BorderColor = System.Drawing.SystemColors.Window
+        Me.dg.DisplayLayout.Override.GroupByRowAppearance = Appearance17
+        Appearance14.ForeColor = System.Drawing.Color.Red
+        Appearance14.TextHAlignAsString = "Left"
+        Me.dg.DisplayLayout.Override.HeaderAppearance = Appearance14
+        Me.dg.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortMulti
+        Me.dg.DisplayLayout.Override.HeaderStyle = Infragistics.Win.HeaderStyle.WindowsXPCommand
+        Appearance18.BackColor = System.Drawing.SystemColors.Window
+        Appearance18.BorderColor = System.Drawing.Color.Silver
+        Me.dg.DisplayLayout.Override.RowAppearance = Appearance18
+        Me.dg.DisplayLayout.Override.RowSelectorHeaderStyle = Infragistics.Win.UltraWinGrid.RowSelectorHeaderStyle.SeparateElement
+        Me.dg.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[True]
+        Appearance19.BackColor = System.Drawing.SystemColors.ControlLight
+        Me.dg.DisplayLayout.Override.TemplateAddRowAppearance = Appearance19
+        Me.dg.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.dg.DisplayLayout.ScrollStyle = Infragistics.Win.UltraWinGrid.ScrollStyle.Immediate
+        Me.dg.Location = New System.Drawing.Point(3, 97)
+        Me.dg.Name = "dg"
+        Me.dg.Size = New System.Drawing.Size(840, 489)
+        Me.dg.TabIndex = 1
+        Me.dg.Text = "UltraGrid1"
+        '
+        'UltraLabel1
+        '
+        Me.UltraLabel1.Location = New System.Drawing.Point(21, 36)
+        Me.UltraLabel1.Name = "UltraLabel1"
+        Me.UltraLabel1.Size = New System.Drawing.Size(97, 23)
+        Me.UltraLabel1.TabIndex = 3
+        Me.UltraLabel1.Text = "Company Type :"
+        '
+        'txtType
+        '
+        Me.txtType.Location = New System.Drawing.Point(124, 36)
+        Me.txtType.Name = "txtType"
+        Me.txtType.Size = New System.Drawing.Size(307, 21)
+        Me.txtType.TabIndex = 0
+        '
+        'btnSearch
+        '
+        Me.btnSearch.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnSearch.Location = New System.Drawing.Point(759, 25)
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(75, 36)
+        Me.btnSearch.TabIndex = 1
+        Me.btnSearch.Text = "Search"
+        '
+        'SplitContainer1
+        '
+        Me.SplitContainer1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.SplitContainer1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.SplitContainer1.Name = "SplitContainer1"
+        '
+        'SplitContainer1.Panel1
+        '
+        Me.SplitContainer1.Panel1.Controls.Add(Me.UltraGroupBox1)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.dg)
+        '
+        'SplitContainer1.Panel2
+        '
+        Me.SplitContainer1.Panel2.Controls.Add(Me.UltraExplorerBar1)
+        Me.SplitContainer1.Size = New System.Drawing.Size(1000, 600)
+        Me.SplitContainer1.SplitterDistance = 850
+        Me.SplitContainer1.TabIndex = 2
+        '
+        'UltraGroupBox1
+        '
+        Me.UltraGroupBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.UltraGroupBox1.Controls.Add(Me.UltraLabel1)
+        Me.UltraGroupBox1.Controls.Add(Me.txtType)
+        Me.UltraGroupBox1.Controls.Add(Me.btnSearch)
+        Me.UltraGroupBox1.Location = New System.Drawing.Point(3, 10)
+        Me.UltraGroupBox1.Name = "UltraGroupBox1"
+        Me.UltraGroupBox1.Size = New System.Drawing.Size(840, 81)
+        Me.UltraGroupBox1.TabIndex = 0
+        Me.UltraGroupBox1.Text = "Search"
+        '
+        'UltraExplorerBar1
+        '
+        Me.UltraExplorerBar1.Dock = System.Windows.Forms.DockStyle.Fill
+        UltraExplorerBarItem1.Key = "Insert"
+        Appearance12.Image = My.Resources.Resources.SelectAdd
+        UltraExplorerBarItem1.Settings.AppearancesLarge.Appearance = Appearance12
+        UltraExplorerBarItem1.Text = "Insert"
+        UltraExplorerBarItem2.Key = "Update"
+        Appearance11.Image = My.Resources.Resources.SelectEdit
+        UltraExplorerBarItem2.Settings.AppearancesLarge.Appearance = Appearance11
+        UltraExplorerBarItem2.Text = "Update"
+        UltraExplorerBarItem3.Key = "Delete"
+        Appearance15.Image = resources.GetObject("Appearance15.Image")
+        UltraExplorerBarItem3.Settings.AppearancesLarge.Appearance = Appearance15
+        UltraExplorerBarItem3.Text = "Delete"
+        UltraExplorerBarItem3.Visible = False
+        UltraExplorerBarGroup1.Items.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem() {UltraExplorerBarItem1, UltraExplorerBarItem2, UltraExplorerBarItem3})
+        UltraExplorerBarGroup1.Key = "Company Type"
+        UltraExplorerBarGroup1.Text = "Company Type"
+        Me.UltraExplorerBar1.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {UltraExplorerBarGroup1})
+        Me.UltraExplorerBar1.GroupSettings.Style = Infragistics.Win.UltraWinExplorerBar.GroupStyle.ListView
+        Me.UltraExplorerBar1.ImageSizeLarge = New System.Drawing.Size(50, 50)
+        Me.UltraExplorerBar1.Location = New System.Drawing.Point(0, 0)
+        Me.UltraExplorerBar1.Name = "UltraExplorerBar1"
+        Me.UltraExplorerBar1.Size = New System.Drawing.Size(142, 596)
+        Me.UltraExplorerBar1.Style = Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarStyle.ExplorerBar
+        Me.UltraExplorerBar1.TabIndex = 1
+        '
+        'frmCompanyTypeView
+        '
+        Me.AcceptButton = Me.btnSearch
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 600)
+        Me.Controls.Add(Me.SplitContainer1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "frmCompanyTypeView"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "frmUsersView"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.dg, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtType, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SplitContainer1.Panel1.ResumeLayout(False)
+        Me.SplitContainer1.Panel2.ResumeLayout(False)
+        Me.SplitContainer1.ResumeLayout(False)
+        CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UltraGroupBox1.ResumeLayout(False)
+        Me.UltraGroupBox1.PerformLayout()
+        CType(Me.UltraExplorerBar1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents btnSearch As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents dg As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtType As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+End Class

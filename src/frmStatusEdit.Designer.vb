@@ -1,0 +1,90 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmStatusEdit
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmStatusEdit))
+        Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
+        Me.txtStatus = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.btnExit = New Infragistics.Win.Misc.UltraButton
+        Me.btnSaveExit = New Infragistics.Win.Misc.UltraButton
+        CType(Me.txtStatus, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'UltraLabel1
+        '
+        Me.UltraLabel1.Location = New System.Drawing.Point(39, 23)
+        Me.UltraLabel1.Name = "UltraLabel1"
+        Me.UltraLabel1.Size = New System.Drawing.Size(52, 23)
+        Me.UltraLabel1.TabIndex = 0
+        Me.UltraLabel1.Text = "Status :"
+        '
+        'txtStatus
+        '
+        Me.txtStatus.Location = New System.Drawing.Point(97, 19)
+        Me.txtStatus.Name = "txtStatus"
+        Me.txtStatus.Size = New System.Drawing.Size(330, 21)
+        Me.txtStatus.TabIndex = 0
+        '
+        'btnExit
+        '
+        Me.btnExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnExit.Location = New System.Drawing.Point(352, 46)
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.Size = New System.Drawing.Size(75, 40)
+        Me.btnExit.TabIndex = 2
+        Me.btnExit.Text = "Exit"
+        '
+        'btnSaveExit
+        '
+        Me.btnSaveExit.Location = New System.Drawing.Point(271, 46)
+        Me.btnSaveExit.Name = "btnSaveExit"
+        Me.btnSaveExit.Size = New System.Drawing.Size(75, 40)
+        Me.btnSaveExit.TabIndex = 1
+        Me.btnSaveExit.Text = "Save/Exit"
+        '
+        'frmStatusEdit
+        '
+        Me.AcceptButton = Me.btnSaveExit
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.btnExit
+        Me.ClientSize = New System.Drawing.Size(453, 104)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.btnSaveExit)
+        Me.Controls.Add(Me.btnExit)
+        Me.Controls.Add(Me.txtStatus)
+        Me.Controls.Add(Me.UltraLabel1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmStatusEdit"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "User Edit"
+        CType(Me.txtStatus, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtStatus As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents btnSaveExit As Infragistics.Win.Misc.UltraButton
+End Class
