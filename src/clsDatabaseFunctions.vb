@@ -4,6 +4,13 @@ Imports SteelManufacturingSystemBusinessFramework
 
 Partial Public Class clsDatabaseFunctions
 
+    Public Enum InstallationTypes
+        SQLServer
+    End Enum
+
+    ' The program runs on SQL Server.
+    Public Shared InstallationType As InstallationTypes = InstallationTypes.SQLServer
+
 #Region "All-purpose Calls"
 
     Public Shared Function SQLExecuteNonQuery(ByVal strqry As String) As DataSet

@@ -14,6 +14,7 @@ Public Class clsLicensing
         Requested
         ExceedLimit
         Modified
+        IncorrectKey
     End Enum
 
     Public Enum Method

@@ -1,0 +1,76 @@
+Imports Infragistics.Win.UltraWinExplorerBar
+
+''' <summary>
+''' The main window: each item opens the form whose name it shows.
+''' </summary>
+Public Class frmMain
+
+    Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
+        Dim frm As Form
+        Select Case e.Item.Text
+            Case "Jobs"
+                frm = New frmJobView
+            Case "Orders"
+                frm = New frmOrdersView
+            Case "Customers"
+                gCompanyType = "Customers"
+                frm = New frmCompanyView
+            Case "Suppliers"
+                gCompanyType = "Suppliers"
+                frm = New frmCompanyView
+            Case "Employees"
+                gCompanyType = "Employees"
+                frm = New frmCompanyView
+            Case "Company Info"
+                frm = New frmCompanyInfoView
+            Case "Salutations"
+                frm = New frmSalutationView
+            Case "Departments"
+                frm = New frmDepartmentView
+            Case "Company Types"
+                frm = New frmCompanyTypeView
+            Case "Address Types"
+                frm = New frmAddressTypeView
+            Case "Attachment Types"
+                frm = New frmAttachmentTypeView
+            Case "Attachments"
+                frm = New frmAttachmentView
+            Case "Charge Types"
+                frm = New frmChargeTypeView
+            Case "Status"
+                frm = New frmStatusEdit
+            Case "Locations"
+                frm = New frmLocationEdit
+            Case "Tests"
+                frm = New frmTestsView
+            Case "Equipment"
+                frm = New frmEquipmentView
+            Case "Procedures"
+                frm = New frmProceduresView
+            Case "Processes"
+                frm = New frmProcessesView
+            Case "Users"
+                frm = New frmUsersView
+            Case "Privileges"
+                frm = New frmPrivilegeEdit
+            Case "Configuration"
+                frm = New frmConfigurationView
+            Case "Defaults"
+                frm = New frmDefaultEdit
+            Case "Import CSV"
+                frm = New frmImportCSV
+            Case "MYOB Test"
+                frm = New FRMMYOBTEST
+            Case "Licensing"
+                frm = New frmLicensing
+            Case "Active Code Creator"
+                frm = New frmActiveCodeCreator
+            Case "About"
+                frm = New frmAboutBox
+            Case Else
+                Exit Sub
+        End Select
+        frm.ShowDialog()
+    End Sub
+
+End Class
