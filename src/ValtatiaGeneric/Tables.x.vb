@@ -1,4 +1,6 @@
-' Typed DataSets and DataAdapters over the system tables (x*) (column lists: ../../../shared/notes/data-layer.md).
+' Typed DataSets and DataAdapters over the system tables (x*).
+' Column 0 is the key; AddXxxRow takes every column after an identity key, in order (aQuotes: not QuoteTotal).
+' Update INSERTs Added rows, UPDATEs Modified rows by key, DELETEs Deleted rows.
 
 Namespace ValtatiaGeneric
 

@@ -1,4 +1,6 @@
-' Typed DataSets and DataAdapters over the views (read-only: Fill only) (column lists: ../../../shared/notes/data-layer.md).
+' Typed DataSets and DataAdapters over the views (read-only).
+' Fill selects the listed columns in this order ("*": all) and filters on the listed columns,
+' which the view must expose even where it does not select them.
 
 Namespace ValtatiaGeneric
 

@@ -56,7 +56,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     Public Class UltraExplorerBarItem
         Private mText As String = ""
         Private mVisible As Boolean = True
-        Friend Group As UltraExplorerBarGroup
+        Private mGroup As UltraExplorerBarGroup
         Public Property Key As String
         Public ReadOnly Property Settings As New ItemSettings
         Public Sub New()
@@ -78,6 +78,14 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Get
             Set(value As Boolean)
                 mVisible = value : Changed()
+            End Set
+        End Property
+        Public Property Group As UltraExplorerBarGroup
+            Get
+                Return mGroup
+            End Get
+            Friend Set(value As UltraExplorerBarGroup)
+                mGroup = value
             End Set
         End Property
         Public ReadOnly Property Index As Integer

@@ -325,16 +325,29 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Header As ColumnHeader
         ''' <summary>True when the column shows a field of the data source.</summary>
         Public ReadOnly Property IsBound As Boolean
-        Public Property DataType As Type = GetType(String)
+        Private mDataType As Type = GetType(String)
         Public Property DefaultCellValue As Object
+        Public Property MergedCellStyle As MergedCellStyle
+        Public Property MergedCellEvaluationType As MergedCellEvaluationType
         Friend GridColumn As DataGridViewColumn
+
+        Public Property DataType As Type
+            Get
+                Return mDataType
+            End Get
+            Set(value As Type)
+                mDataType = value
+                If GridColumn IsNot Nothing AndAlso Not IsBound Then GridColumn.ValueType = value
+            End Set
+        End Property
 
         Friend Sub New(band As UltraGridBand, key As String, index As Integer, gridColumn As DataGridViewColumn, bound As Boolean)
             Me.Band = band : Me.Key = key : Me.Index = index : Me.GridColumn = gridColumn : IsBound = bound
             Header = New ColumnHeader(Me)
             If gridColumn IsNot Nothing Then
+                gridColumn.Tag = Me
                 mWidth = gridColumn.Width
-                If gridColumn.ValueType IsNot Nothing Then DataType = gridColumn.ValueType
+                If gridColumn.ValueType IsNot Nothing Then mDataType = gridColumn.ValueType
             End If
         End Sub
 
@@ -440,6 +453,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend ReadOnly Grid As UltraGrid
         Friend ReadOnly Unbound As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         Friend GridRow As DataGridViewRow
+        ''' <summary>Identity of the row across re-sorting: its DataRow (or list item).</summary>
+        Friend Key As Object
         Private mCells As CellsCollection
         Public ReadOnly Property Band As UltraGridBand
         ''' <summary>The data source item (a DataRowView for DataTable sources).</summary>
@@ -508,6 +523,9 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly mCells As New Dictionary(Of UltraGridColumn, UltraGridCell)
         Friend Sub New(row As UltraGridRow)
             mRow = row
+        End Sub
+        Friend Sub ReapplyAll()
+            For Each c In mCells.Values : c.Reapply() : Next
         End Sub
         Default Public ReadOnly Property Item(index As Integer) As UltraGridCell
             Get

@@ -25,8 +25,10 @@ Friend Class SqlTranslator
     ' Column names declared with a text type somewhere (and never with another type): operands of string +.
     Public Shared TextColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     Private Shared ReadOnly StartWords As New HashSet(Of String)({"SELECT", "INSERT", "UPDATE", "DELETE", "SET", "CREATE", "DROP", "ALTER"})
-    Private Const SqlNow = "(strftime('%Y-%m-%d %H:%M:%f','now','localtime'))"
-    Private _o As List(Of Tok), _s As List(Of Integer), ReadOnly _strParams As ICollection(Of String)
+    ' Whole seconds: DATETIME's 1/300 s ticks carry them back unchanged (SqlCommandBuilder compares them).
+    Private Const SqlNow = "(strftime('%Y-%m-%d %H:%M:%S.000','now','localtime'))"
+    Private _o As List(Of Tok), _s As List(Of Integer)
+    Private ReadOnly _strParams As ICollection(Of String)
 
     Private Sub New(strParams As ICollection(Of String))
         _strParams = strParams
@@ -113,10 +115,8 @@ Friend Class SqlTranslator
 
     Private Function Run(t As List(Of Tok)) As SqlStatement
         _o = Rewrite(t)
-        _s = New List(Of Integer)
-        For i = 0 To _o.Count - 1
-            If _o(i).Kind <> "w"c Then _s.Add(i)
-        Next
+        Index()
+        NestedJoins()
         Concat()
         Dim st As New SqlStatement With {.Verb = Sig(0).Up}
         If st.Verb = "WITH" Then st.Verb = "SELECT"
@@ -126,6 +126,39 @@ Friend Class SqlTranslator
         Next
         Return st
     End Function
+
+    Private Sub Index()
+        _s = New List(Of Integer)
+        For i = 0 To _o.Count - 1
+            If _o(i).Kind <> "w"c Then _s.Add(i)
+        Next
+    End Sub
+
+    ' T-SQL's nested joins "A JOIN B JOIN C ON c1 ON c2" become "A JOIN (B JOIN C ON c1) ON c2" for SQLite:
+    ' each ON closes the latest open JOIN; a JOIN whose operand held closed joins gets parentheses.
+    Private Sub NestedJoins()
+        Dim open As New Dictionary(Of Integer, List(Of Integer())), depth = 0, ins As New List(Of Tuple(Of Integer, String))
+        For k = 0 To _s.Count - 1
+            Dim u = Sig(k).Up
+            If u = "(" Then depth += 1
+            If u = ")" Then open.Remove(depth) : depth -= 1
+            If Not open.ContainsKey(depth) Then open(depth) = New List(Of Integer())
+            Dim st = open(depth)
+            If u = "JOIN" AndAlso Sig(k - 1) IsNot Nothing AndAlso Sig(k - 1).Up <> "CROSS" Then
+                st.Add({k + 1, 0})
+            ElseIf u = "ON" AndAlso st.Count > 0 Then
+                Dim j = st(st.Count - 1)
+                st.RemoveAt(st.Count - 1)
+                If j(1) = 1 Then ins.Add(Tuple.Create(_s(j(0)), "(")) : ins.Add(Tuple.Create(_s(k), ")"))
+                If st.Count > 0 Then st(st.Count - 1)(1) = 1
+            End If
+        Next
+        If ins.Count = 0 Then Return
+        For Each x In ins.OrderByDescending(Function(y) y.Item1)
+            _o.Insert(x.Item1, New Tok("o"c, x.Item2))
+        Next
+        Index()
+    End Sub
 
     Private Shared Function NextSig(t As List(Of Tok), i As Integer) As Integer
         While i < t.Count AndAlso t(i).Kind = "w"c : i += 1 : End While

@@ -1,0 +1,53 @@
+Imports System.Collections.Generic
+Imports System.Reflection
+
+''' <summary>
+''' Drives forms from a test: a modal dialog or message box that an action opens is handed to a callback
+''' and then closed, so the action returns.
+''' </summary>
+Public Module Ui
+
+    ''' <summary>Runs action; each form it opens is passed to onOpen (which may close it) and then closed.</summary>
+    Public Sub Answer(ByVal action As Action, ByVal onOpen As Action(Of Form))
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If Not before.Contains(frm) AndAlso frm.Visible Then
+                        before.Add(frm)
+                        onOpen(frm)
+                        If Not frm.IsDisposed Then frm.Close()
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>The text of a message box form (Mono keeps it in a private field).</summary>
+    Public Function MessageText(ByVal frm As Form) As String
+        Dim field As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If field Is Nothing Then Return frm.Text
+        Return CStr(field.GetValue(frm))
+    End Function
+
+    ''' <summary>Shows a form modeless and lets its Load run.</summary>
+    Public Function Open(Of T As {Form, New})() As T
+        Dim frm As New T
+        frm.Show()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ''' <summary>Calls a private event handler or method of a form, as the control's event would.</summary>
+    Public Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+End Module
