@@ -156,7 +156,7 @@ Public Class clsLicensing
     End Function
 
     Public Sub WriteToConfig(ByVal key As String, ByVal value As String, ByVal IsUpdate As Boolean)
-        Dim config As Configuration = _
+        Dim config As System.Configuration.Configuration = _
             ConfigurationManager.OpenExeConfiguration _
             (ConfigurationUserLevel.None)
 

@@ -10,8 +10,6 @@ Public Class frmMain
         Select Case e.Item.Text
             Case "Jobs"
                 frm = New frmJobView
-            Case "Orders"
-                frm = New frmOrdersView
             Case "Customers"
                 gCompanyType = "Customers"
                 frm = New frmCompanyView
@@ -33,8 +31,6 @@ Public Class frmMain
                 frm = New frmAddressTypeView
             Case "Attachment Types"
                 frm = New frmAttachmentTypeView
-            Case "Attachments"
-                frm = New frmAttachmentView
             Case "Charge Types"
                 frm = New frmChargeTypeView
             Case "Status"
@@ -45,10 +41,6 @@ Public Class frmMain
                 frm = New frmTestsView
             Case "Equipment"
                 frm = New frmEquipmentView
-            Case "Procedures"
-                frm = New frmProceduresView
-            Case "Processes"
-                frm = New frmProcessesView
             Case "Users"
                 frm = New frmUsersView
             Case "Privileges"

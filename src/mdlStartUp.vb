@@ -18,10 +18,8 @@ Module mdlStartUp
 
         Dim objLicensing As New clsLicensing
         Dim intDays As Integer
-        gRegister = objLicensing.IsRegistered(intDays)
-        If gRegister <> clsLicensing.Register.Registered And gRegister <> clsLicensing.Register.Trial Then
-            gRegister = objLicensing.CheckIfRegistered(intDays)
-        End If
+        ' The licence rows in the database decide; IsRegistered reads the Debug setting, which stays unset.
+        gRegister = objLicensing.CheckIfRegistered(intDays)
 
         If gRegister <> clsLicensing.Register.Registered And gRegister <> clsLicensing.Register.Trial Then
             ' A request already stored shows its company details instead of the trial button.

@@ -351,6 +351,17 @@ Namespace Infragistics.Win.UltraWinGrid
             End If
         End Sub
 
+        ''' <summary>Takes over a new DataGridView column and applies this column's settings to it.</summary>
+        Friend Sub Attach(dc As DataGridViewColumn)
+            GridColumn = dc
+            dc.Tag = Me
+            If Not IsBound Then dc.ValueType = mDataType
+            Header.Caption = Header.Caption
+            Hidden = mHidden : Width = mWidth : Format = mFormat : CellActivation = mActivation
+            If mCellAppearance IsNot Nothing Then ApplyAppearance()
+            If mStyle <> ColumnStyle.Default Then Style = mStyle
+        End Sub
+
         Public Property Hidden As Boolean
             Get
                 Return mHidden

@@ -17,11 +17,10 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly mAddRows(1) As UltraGridRow
         Private ReadOnly mSplitter As New Splitter With {.Dock = DockStyle.Bottom, .Visible = False}
         Private ReadOnly mDirty As New HashSet(Of UltraGridRow)
-        ''' <summary>The add-row: a one-row grid under band 0; the first value typed there becomes a new data row.</summary>
-        Private ReadOnly mTemplate As New DataGridView With {.Dock = DockStyle.Bottom, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
-            .ColumnHeadersVisible = False, .ScrollBars = ScrollBars.None, .RowHeadersWidth = 24, .Visible = False, .Height = 26,
-            .BackgroundColor = SystemColors.ControlLight, .EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2}
-        Private mTemplateActive As Boolean
+        ''' <summary>The add-row: clicking it adds a data row (defaults from DefaultCellValue) and puts it in edit.</summary>
+        Private ReadOnly mAddStrip As New Label With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False, .Text = "Click here to add a new row",
+            .BackColor = SystemColors.ControlLight, .ForeColor = SystemColors.GrayText, .TextAlign = ContentAlignment.MiddleLeft, .BorderStyle = BorderStyle.FixedSingle}
+        Private ReadOnly mNewRows As New HashSet(Of UltraGridRow)
         Private ReadOnly mCurrentRows(1) As UltraGridRow
         Private ReadOnly mEditors As New HashSet(Of Control)
         Private mLayout As UltraGridLayout
@@ -69,6 +68,9 @@ Namespace Infragistics.Win.UltraWinGrid
                 AddHandler v.Leave, AddressOf View_Leave
                 AddHandler v.DataError, AddressOf View_DataError
                 AddHandler v.DataBindingComplete, AddressOf View_DataBindingComplete
+                AddHandler v.Sorted, Sub(s, e) RestoreRows(BandOf(s))
+                AddHandler v.ColumnAdded, Sub(s, e) QueueReattach(BandOf(s))
+                AddHandler v.HandleCreated, Sub(s, e) QueueReattach(BandOf(s))
                 AddHandler v.DefaultValuesNeeded, AddressOf View_DefaultValuesNeeded
                 AddHandler v.Scroll, Sub() HideOverlay()
                 AddHandler v.Click, Sub(s, e) OnClick(e)
@@ -77,22 +79,10 @@ Namespace Infragistics.Win.UltraWinGrid
                 AddHandler v.MouseLeave, Sub(s, e) OnMouseLeave(e)
             Next
             Controls.Add(mViews(0))
-            Controls.Add(mTemplate)
+            Controls.Add(mAddStrip)
             Controls.Add(mSplitter)
             Controls.Add(mViews(1))
-            mTemplate.DefaultCellStyle.BackColor = SystemColors.ControlLight
-            AddHandler mTemplate.CellValueChanged, AddressOf Template_CellValueChanged
-            AddHandler mTemplate.CellClick, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf mTemplate.CurrentCell Is DataGridViewTextBoxCell Then mTemplate.BeginEdit(True)
-            AddHandler mTemplate.CellContentClick, Sub(s, e) If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf mTemplate.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then mTemplate.EndEdit()
-            AddHandler mTemplate.DataError, AddressOf View_DataError
-            AddHandler mTemplate.Enter, Sub()
-                                            mTemplateActive = True
-                                            mActiveBand = 0
-                                        End Sub
-            AddHandler mTemplate.Leave, Sub() mTemplateActive = False
-            AddHandler mViews(0).Scroll, Sub() If mTemplate.Visible Then mTemplate.HorizontalScrollingOffset = mViews(0).HorizontalScrollingOffset
-            AddHandler mViews(0).ColumnWidthChanged, Sub() SyncTemplate()
-            AddHandler mViews(0).ColumnStateChanged, Sub() SyncTemplate()
+            AddHandler mAddStrip.Click, Sub() AddNewRow()
         End Sub
 
 #Region "Binding"
@@ -137,6 +127,7 @@ Namespace Infragistics.Win.UltraWinGrid
             HideOverlay()
             mDirty.Clear()
             mCurrentRows(0) = Nothing : mCurrentRows(1) = Nothing
+            mNewRows.Clear()
             For i = 1 To 0 Step -1
                 Dim v = mViews(i)
                 If v.IsCurrentCellInEditMode Then v.CancelEdit()
@@ -217,9 +208,9 @@ Namespace Infragistics.Win.UltraWinGrid
             For i = 0 To mLayout.Bands.Count - 1
                 Dim v = mViews(i)
                 If i = 0 Then
-                    mTemplate.Visible = o.AllowAddNew <> AllowAddNew.Default AndAlso o.AllowAddNew <> AllowAddNew.No AndAlso
+                    mAddStrip.Visible = o.AllowAddNew <> AllowAddNew.Default AndAlso o.AllowAddNew <> AllowAddNew.No AndAlso
                         o.AllowUpdate <> DefaultableBoolean.False AndAlso mSources(0) IsNot Nothing AndAlso mSources(0).AllowNew
-                    mTemplate.Dock = If(o.AllowAddNew = AllowAddNew.FixedAddRowOnTop OrElse o.AllowAddNew = AllowAddNew.TemplateOnTop, DockStyle.Top, DockStyle.Bottom)
+                    mAddStrip.Dock = If(o.AllowAddNew = AllowAddNew.FixedAddRowOnTop OrElse o.AllowAddNew = AllowAddNew.TemplateOnTop, DockStyle.Top, DockStyle.Bottom)
                 End If
                 v.ReadOnly = (o.AllowUpdate = DefaultableBoolean.False)
                 v.RowHeadersVisible = (o.RowSelectors <> DefaultableBoolean.False)
@@ -238,86 +229,39 @@ Namespace Infragistics.Win.UltraWinGrid
                     c.SortMode = If(sortable AndAlso Not TypeOf c Is DataGridViewButtonColumn, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
                 Next
             Next
-            SyncTemplate()
         End Sub
 
-        ''' <summary>Gives the add-row the columns of band 0 (same cell types, widths and visibility) and one empty row.</summary>
-        Private Sub SyncTemplate()
-            If Not mTemplate.Visible Then Return
+        ''' <summary>Adds a data row as the user's new row and starts editing its first editable visible cell;
+        ''' leaving it untouched removes it again.</summary>
+        Public Sub AddNewRow()
+            If mSources(0) Is Nothing OrElse Not mSources(0).AllowNew Then Return
             Dim v = mViews(0)
-            mSuppress += 1
-            Try
-                If mTemplate.Columns.Count <> v.Columns.Count OrElse Enumerable.Range(0, v.Columns.Count).Any(Function(i) mTemplate.Columns(i).GetType() IsNot v.Columns(i).GetType()) Then
-                    mTemplate.Rows.Clear()
-                    mTemplate.Columns.Clear()
-                    For Each c As DataGridViewColumn In v.Columns
-                        Dim tc = CType(Activator.CreateInstance(c.GetType()), DataGridViewColumn)
-                        tc.Name = c.Name
-                        tc.ValueType = If(c.ValueType, GetType(String))
-                        mTemplate.Columns.Add(tc)
-                    Next
-                End If
-                For i = 0 To v.Columns.Count - 1
-                    Dim c = v.Columns(i), tc = mTemplate.Columns(i)
-                    tc.Visible = c.Visible : tc.Width = c.Width : tc.DisplayIndex = c.DisplayIndex
-                    tc.ReadOnly = c.ReadOnly : tc.DefaultCellStyle = c.DefaultCellStyle.Clone()
-                    tc.Tag = c.Tag
-                Next
-                If mTemplate.Rows.Count = 0 AndAlso mTemplate.Columns.Count > 0 Then mTemplate.Rows.Add()
-                mTemplate.RowHeadersVisible = v.RowHeadersVisible
-                mTemplate.RowHeadersWidth = v.RowHeadersWidth
-                mTemplate.ReadOnly = v.ReadOnly
-                If mTemplate.Rows.Count > 0 Then mTemplate.Height = mTemplate.Rows(0).Height + 4
-            Finally
-                mSuppress -= 1
-            End Try
-        End Sub
-
-        ''' <summary>A value committed in the add-row creates the data row (defaults from DefaultCellValue), which then
-        ''' becomes the active row; the value counts as a user edit of that row.</summary>
-        Private Sub Template_CellValueChanged(sender As Object, e As DataGridViewCellEventArgs)
-            If mSuppress > 0 OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse mSources(0) Is Nothing Then Return
-            Dim value = mTemplate.Rows(0).Cells(e.ColumnIndex).Value
-            Dim col = TryCast(mTemplate.Columns(e.ColumnIndex).Tag, UltraGridColumn)
-            If col Is Nothing OrElse value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "") Then Return
-            Defer(Sub() AddFromTemplate(col, value))
-        End Sub
-
-        Private Sub AddFromTemplate(col As UltraGridColumn, value As Object)
-            Dim v = mViews(0)
+            If v.IsCurrentCellInEditMode Then v.EndEdit()
             Dim item = mSources(0).AddNew()
             Dim drv = TryCast(item, DataRowView)
             For Each c In mLayout.Bands(0).Columns
                 If c.IsBound AndAlso c.DefaultCellValue IsNot Nothing AndAlso drv IsNot Nothing Then drv(c.GridColumn.DataPropertyName) = c.DefaultCellValue
             Next
-            If col.IsBound AndAlso drv IsNot Nothing Then drv(col.GridColumn.DataPropertyName) = value
             Try
                 If drv IsNot Nothing Then drv.EndEdit() Else mSources(0).EndEdit()
             Catch ex As Exception
-                ' a required field is still empty: the row stays pending until the user leaves it
+                ' a required field is empty: the row stays pending until the user fills it and leaves it
             End Try
-            mSuppress += 1
-            Try
-                mTemplate.Rows.Clear()
-                mTemplate.Rows.Add()
-            Finally
-                mSuppress -= 1
-            End Try
+            mSources(0).ResetBindings(False)
             Dim r As UltraGridRow = Nothing
             For i = 0 To v.Rows.Count - 1
                 If Object.Equals(KeyOf(v.Rows(i).DataBoundItem), KeyOf(item)) Then r = RowFor(0, v.Rows(i)) : Exit For
             Next
             If r Is Nothing Then Return
-            If Not col.IsBound Then SetCellValue(r.Cells(col), value)
+            mNewRows.Add(r)
             RaiseEvent InitializeRow(Me, New InitializeRowEventArgs(r, False))
-            mDirty.Add(r)
             Dim gr = LocateRow(r)
-            If gr IsNot Nothing AndAlso col.GridColumn IsNot Nothing AndAlso col.GridColumn.Visible Then
-                v.CurrentCell = gr.Cells(col.GridColumn.Index)
-                mCurrentRows(0) = r
-                v.Focus()
-            End If
-            RaiseCellUpdated(r.Cells(col))
+            Dim first = v.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso Not c.ReadOnly).OrderBy(Function(c) c.DisplayIndex).FirstOrDefault()
+            If gr Is Nothing OrElse first Is Nothing Then Return
+            v.Focus()
+            v.CurrentCell = gr.Cells(first.Index)
+            mCurrentRows(0) = r
+            If TypeOf v.CurrentCell Is DataGridViewTextBoxCell Then v.BeginEdit(True)
         End Sub
 
         ''' <summary>Gives a column the cell type its Style asks for (check box or button).</summary>
@@ -374,6 +318,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Function RowFor(band As Integer, gr As DataGridViewRow) As UltraGridRow
             If gr Is Nothing Then Return Nothing
             If gr.IsNewRow Then Return AddRow(band)
+
             Dim item = gr.DataBoundItem
             Dim key = If(KeyOf(item), CObj(gr))
             Dim r As UltraGridRow = Nothing
@@ -477,7 +422,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property ActiveRow As UltraGridRow
             Get
                 If mLayout.Bands.Count <= mActiveBand Then Return Nothing
-                If mTemplateActive AndAlso mActiveBand = 0 Then Return AddRow(0)
                 Dim v = mViews(mActiveBand)
                 If v.CurrentRow Is Nothing Then Return Nothing
                 Return RowFor(mActiveBand, v.CurrentRow)
@@ -491,7 +435,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim gr = LocateRow(value)
                 If gr Is Nothing Then Return
                 Dim v = mViews(value.Band.Index)
-                Dim first = v.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+                Dim first = EdgeColumn(v, False)
                 If first Is Nothing Then Return
                 v.CurrentCell = gr.Cells(first.Index)
                 mActiveBand = value.Band.Index
@@ -507,6 +451,13 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return If(col Is Nothing, Nothing, r.Cells(col))
             End Get
         End Property
+
+        ''' <summary>The first (or last) visible column in display order.</summary>
+        Private Shared Function EdgeColumn(v As DataGridView, last As Boolean) As DataGridViewColumn
+            Dim cols = v.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
+            If cols.Count = 0 Then Return Nothing
+            Return If(last, cols(cols.Count - 1), cols(0))
+        End Function
 
         Friend Function SelectedRowList() As SelectedRowsCollection
             Dim l As New SelectedRowsCollection
@@ -530,8 +481,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Case Else : target = cur + 1
             End Select
             If target < 0 OrElse target >= n OrElse (target = cur AndAlso (action = UltraGridAction.PrevRow OrElse action = UltraGridAction.NextRow)) Then Return False
-            Dim col = If(action = UltraGridAction.LastCellInGrid, v.Columns.GetLastColumn(DataGridViewElementStates.Visible, DataGridViewElementStates.None),
-                         v.Columns.GetFirstColumn(DataGridViewElementStates.Visible))
+            Dim col = EdgeColumn(v, action = UltraGridAction.LastCellInGrid)
             If col Is Nothing Then Return False
             Try
                 v.CurrentCell = v.Rows(target).Cells(col.Index)
@@ -625,6 +575,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub FinishRow(r As UltraGridRow)
             Dim drv = TryCast(r.ListObject, DataRowView)
+            Dim isNew = mNewRows.Remove(r)
             If mDirty.Remove(r) Then
                 Try
                     If drv IsNot Nothing AndAlso (drv.IsNew OrElse drv.IsEdit) Then drv.EndEdit()
@@ -632,6 +583,13 @@ Namespace Infragistics.Win.UltraWinGrid
                     Return
                 End Try
                 RaiseEvent AfterRowUpdate(Me, New RowEventArgs(r))
+            ElseIf isNew AndAlso drv IsNot Nothing AndAlso r IsNot mCurrentRows(r.Band.Index) Then
+                mMaps(r.Band.Index).Remove(r.Key)
+                If drv.IsNew Then
+                    drv.CancelEdit()
+                ElseIf drv.Row.RowState = DataRowState.Added Then
+                    drv.Row.Delete()
+                End If
             End If
         End Sub
 
@@ -751,8 +709,45 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub View_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs)
+            Reattach(BandOf(sender))
             If e.ListChangedType = System.ComponentModel.ListChangedType.Reset Then RestoreRows(BandOf(sender))
         End Sub
+
+        ''' <summary>When the view re-generated its columns (a reset of a child list does that), the band's columns take
+        ''' the new ones over and apply their settings again; unbound columns are added back.</summary>
+        Private ReadOnly mReattachQueued(1) As Boolean
+
+        ''' <summary>The view may re-generate its columns when it gets its window (a page shown later): checks once it has.</summary>
+        Private Sub QueueReattach(band As Integer)
+            If mReattachQueued(band) OrElse Not IsHandleCreated Then Return
+            mReattachQueued(band) = True
+            BeginInvoke(Sub()
+                            mReattachQueued(band) = False
+                            If Reattach(band) Then RestoreRows(band)
+                        End Sub)
+        End Sub
+
+        Private Function Reattach(band As Integer) As Boolean
+            If mLayout.Bands.Count <= band Then Return False
+            Dim v = mViews(band)
+            Dim changed = False
+            For Each col In mLayout.Bands(band).Columns
+                Dim gc = col.GridColumn
+                If gc IsNot Nothing AndAlso gc.Index >= 0 AndAlso gc.Index < v.Columns.Count AndAlso v.Columns(gc.Index) Is gc Then Continue For
+                Dim dc As DataGridViewColumn = Nothing
+                If col.IsBound Then
+                    dc = v.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) Not TypeOf c.Tag Is UltraGridColumn AndAlso String.Equals(c.DataPropertyName, col.Key, StringComparison.OrdinalIgnoreCase))
+                Else
+                    dc = New DataGridViewTextBoxColumn With {.Name = col.Key}
+                    v.Columns.Add(dc)
+                End If
+                If dc Is Nothing Then Continue For
+                col.Attach(dc)
+                changed = True
+            Next
+            If changed Then ApplyOverride()
+            Return changed
+        End Function
 
         ''' <summary>After the view re-created its rows (sorting, resets): puts back unbound values and cell looks.</summary>
         Private Sub RestoreRows(band As Integer)

@@ -3,7 +3,7 @@ Imports System.Diagnostics
 Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Xml
+Imports System.Reflection
 
 ''' <summary>
 ''' Starts the SQL Server stand-in on a free port with a fresh database built from database/schema.sql,
@@ -48,22 +48,13 @@ Public Class DatabaseFixture
         mdlStartUp.gConnectionString = connection
     End Sub
 
-    ''' <summary>Writes an appSettings value into this process's configuration file and reloads it.</summary>
+    ''' <summary>Sets an appSettings value for this process: Mono rebuilds AppSettings from its loaded configuration.</summary>
     Public Shared Sub SetAppSetting(ByVal key As String, ByVal value As String)
-        Dim file As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
-        Dim doc As New XmlDocument
-        If IO.File.Exists(file) Then doc.Load(file) Else doc.LoadXml("<configuration/>")
-        Dim settings As XmlNode = doc.SelectSingleNode("/configuration/appSettings")
-        If settings Is Nothing Then settings = doc.DocumentElement.AppendChild(doc.CreateElement("appSettings"))
-        Dim node As XmlElement = CType(settings.SelectSingleNode("add[@key='" & key & "']"), XmlElement)
-        If node Is Nothing Then
-            node = doc.CreateElement("add")
-            node.SetAttribute("key", key)
-            settings.AppendChild(node)
-        End If
-        node.SetAttribute("value", value)
-        doc.Save(file)
-        ConfigurationManager.RefreshSection("appSettings")
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Static Or BindingFlags.Instance
+        Dim system As Object = GetType(ConfigurationManager).GetField("configSystem", flags).GetValue(Nothing)
+        Dim loaded As Configuration = CType(system.GetType().GetProperty("Configuration", flags).GetValue(system, Nothing), Configuration)
+        loaded.AppSettings.Settings.Remove(key)
+        loaded.AppSettings.Settings.Add(key, value)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
