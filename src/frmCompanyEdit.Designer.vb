@@ -78,6 +78,7 @@ Partial Class frmCompanyEdit
         Dim UltraExplorerBarItem7 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem()
         Dim Appearance45 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Dim UltraExplorerBarItem8 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem()
+        Dim UltraExplorerBarItem9 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem()
         Dim Appearance46 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance()
         Me.dgAddresses = New Infragistics.Win.UltraWinGrid.UltraGrid()
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel()
@@ -554,7 +555,10 @@ Partial Class frmCompanyEdit
         Appearance46.Image = Global.My.Resources.Resources.SelectDelete
         UltraExplorerBarItem8.Settings.AppearancesLarge.Appearance = Appearance46
         UltraExplorerBarItem8.Text = "Delete"
-        UltraExplorerBarGroup3.Items.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem() {UltraExplorerBarItem6, UltraExplorerBarItem7, UltraExplorerBarItem8})
+        ' The fourth contacts item, which frmCompanyEdit_Load shows for employees only.
+        UltraExplorerBarItem9.Key = "Procedures"
+        UltraExplorerBarItem9.Text = "Procedures"
+        UltraExplorerBarGroup3.Items.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem() {UltraExplorerBarItem6, UltraExplorerBarItem7, UltraExplorerBarItem8, UltraExplorerBarItem9})
         UltraExplorerBarGroup3.Key = "Contacts"
         UltraExplorerBarGroup3.Text = "Contacts"
         Me.UltraExplorerBar1.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {UltraExplorerBarGroup1, UltraExplorerBarGroup2, UltraExplorerBarGroup3})

@@ -45,6 +45,11 @@ Public Module Ui
         Return frm
     End Function
 
+    ''' <summary>Clicks the explorer bar item showing text, as a user does.</summary>
+    Public Sub ClickItem(ByVal bar As Control, ByVal text As String)
+        bar.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
     ''' <summary>Calls a private event handler or method of a form, as the control's event would.</summary>
     Public Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
         Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)

@@ -1,0 +1,28 @@
+''' <summary>
+''' The main window behind the licence check: each explorer bar item opens its form.
+''' </summary>
+<Collection("app")>
+Public Class MainWindowTests
+
+    <Fact>
+    Public Sub EachItemOpensItsForm()
+        Dim expected As New Dictionary(Of String, String) From {
+            {"Jobs", "frmJobView"}, {"Customers", "frmCompanyView"}, {"Suppliers", "frmCompanyView"},
+            {"Employees", "frmCompanyView"}, {"Company Info", "frmCompanyInfoView"}, {"Salutations", "frmSalutationView"},
+            {"Departments", "frmDepartmentView"}, {"Company Types", "frmCompanyTypeView"}, {"Address Types", "frmAddressTypeView"},
+            {"Attachment Types", "frmAttachmentTypeView"}, {"Charge Types", "frmChargeTypeView"}, {"Status", "frmStatusEdit"},
+            {"Locations", "frmLocationEdit"}, {"Tests", "frmTestsView"}, {"Equipment", "frmEquipmentView"},
+            {"Users", "frmUsersView"}, {"Privileges", "frmPrivilegeEdit"}, {"Configuration", "frmConfigurationView"},
+            {"Defaults", "frmDefaultEdit"}, {"Import CSV", "frmImportCSV"}, {"MYOB Test", "frmMYOBTest"},
+            {"Licensing", "frmLicensing"}, {"Active Code Creator", "frmActiveCodeCreator"}, {"About", "frmAboutBox"}}
+        Dim main As frmMain = Ui.Open(Of frmMain)()
+        For Each item In expected
+            Dim opened As New List(Of String)
+            Ui.Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, item.Key), Sub(frm) opened.Add(frm.GetType().Name))
+            Assert.Equal(item.Value, opened.FirstOrDefault())
+            If item.Value = "frmCompanyView" Then Assert.Equal(item.Key, gCompanyType)
+        Next
+        main.Close()
+    End Sub
+
+End Class
