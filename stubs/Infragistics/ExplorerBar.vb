@@ -107,34 +107,18 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Class UltraExplorerBarItemsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of UltraExplorerBarItem)
+        Inherits KeyedItemsCollection(Of UltraExplorerBarItem)
         Private ReadOnly mGroup As UltraExplorerBarGroup
-        Friend Sub New(group As UltraExplorerBarGroup)
-            mGroup = group
+        Friend Sub New(owner As UltraExplorerBarGroup)
+            mGroup = owner
         End Sub
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraExplorerBarItem
-            Get
-                For Each it In Me
-                    If String.Equals(it.Key, key, StringComparison.OrdinalIgnoreCase) Then Return it
-                Next
-                Throw New ArgumentException("Key not found: " & key)
-            End Get
-        End Property
-        Public Overloads Function Add(key As String, text As String) As UltraExplorerBarItem
-            Dim it As New UltraExplorerBarItem(key) With {.Text = text}
-            Add(it)
-            Return it
+        Protected Overrides Function KeyOf(item As UltraExplorerBarItem) As String
+            Return item.Key
         End Function
-        Public Sub AddRange(items As UltraExplorerBarItem())
-            For Each it In items : Add(it) : Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As UltraExplorerBarItem)
+        Protected Overrides Sub Attach(item As UltraExplorerBarItem)
             item.Group = mGroup
-            MyBase.InsertItem(index, item)
-            If mGroup.Bar IsNot Nothing Then mGroup.Bar.Rebuild()
         End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
+        Protected Overrides Sub Changed()
             If mGroup.Bar IsNot Nothing Then mGroup.Bar.Rebuild()
         End Sub
     End Class
@@ -178,34 +162,18 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     End Class
 
     Public Class UltraExplorerBarGroupsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of UltraExplorerBarGroup)
+        Inherits KeyedItemsCollection(Of UltraExplorerBarGroup)
         Private ReadOnly mBar As UltraExplorerBar
-        Friend Sub New(bar As UltraExplorerBar)
-            mBar = bar
+        Friend Sub New(owner As UltraExplorerBar)
+            mBar = owner
         End Sub
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraExplorerBarGroup
-            Get
-                For Each g In Me
-                    If String.Equals(g.Key, key, StringComparison.OrdinalIgnoreCase) Then Return g
-                Next
-                Throw New ArgumentException("Key not found: " & key)
-            End Get
-        End Property
-        Public Overloads Function Add(key As String, text As String) As UltraExplorerBarGroup
-            Dim g As New UltraExplorerBarGroup(key) With {.Text = text}
-            Add(g)
-            Return g
+        Protected Overrides Function KeyOf(item As UltraExplorerBarGroup) As String
+            Return item.Key
         End Function
-        Public Sub AddRange(groups As UltraExplorerBarGroup())
-            For Each g In groups : Add(g) : Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As UltraExplorerBarGroup)
+        Protected Overrides Sub Attach(item As UltraExplorerBarGroup)
             item.Bar = mBar
-            MyBase.InsertItem(index, item)
-            mBar.Rebuild()
         End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
+        Protected Overrides Sub Changed()
             mBar.Rebuild()
         End Sub
     End Class

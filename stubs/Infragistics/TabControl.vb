@@ -83,34 +83,18 @@ Namespace Infragistics.Win.UltraWinTabControl
     End Class
 
     Public Class UltraTabsCollection
-        Inherits System.Collections.ObjectModel.Collection(Of UltraTab)
+        Inherits KeyedItemsCollection(Of UltraTab)
         Private ReadOnly mOwner As UltraTabControl
         Friend Sub New(owner As UltraTabControl)
             mOwner = owner
         End Sub
-        Default Public Overloads ReadOnly Property Item(key As String) As UltraTab
-            Get
-                For Each t In Me
-                    If String.Equals(t.Key, key, StringComparison.OrdinalIgnoreCase) Then Return t
-                Next
-                Throw New ArgumentException("Key not found: " & key)
-            End Get
-        End Property
-        Public Overloads Function Add(key As String, text As String) As UltraTab
-            Dim t As New UltraTab(key) With {.Text = text}
-            Add(t)
-            Return t
+        Protected Overrides Function KeyOf(item As UltraTab) As String
+            Return item.Key
         End Function
-        Public Sub AddRange(tabs As UltraTab())
-            For Each t In tabs : Add(t) : Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As UltraTab)
+        Protected Overrides Sub Attach(item As UltraTab)
             item.Owner = mOwner
-            MyBase.InsertItem(index, item)
-            mOwner.Rebuild()
         End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
+        Protected Overrides Sub Changed()
             mOwner.Rebuild()
         End Sub
     End Class

@@ -280,4 +280,32 @@ Namespace Infragistics.Win
         End Function
     End Class
 
+    ''' <summary>Items found by index or by key (case-insensitive); adding or removing one tells the owner.</summary>
+    Public MustInherit Class KeyedItemsCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+        Protected MustOverride Function KeyOf(item As T) As String
+        Protected MustOverride Sub Attach(item As T)
+        Protected MustOverride Sub Changed()
+        Default Public Overloads ReadOnly Property Item(key As String) As T
+            Get
+                For Each it In Me
+                    If String.Equals(KeyOf(it), key, StringComparison.OrdinalIgnoreCase) Then Return it
+                Next
+                Throw New ArgumentException("Key not found: " & key)
+            End Get
+        End Property
+        Public Sub AddRange(items As T())
+            For Each it In items : Add(it) : Next
+        End Sub
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
+            Attach(item)
+            MyBase.InsertItem(index, item)
+            Changed()
+        End Sub
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            Changed()
+        End Sub
+    End Class
+
 End Namespace
