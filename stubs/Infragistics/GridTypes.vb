@@ -741,10 +741,9 @@ Namespace Infragistics.Win.UltraWinGrid
     End Class
 
     Public Class DoubleClickRowEventArgs
-        Inherits EventArgs
-        Public ReadOnly Property Row As UltraGridRow
+        Inherits RowEventArgs
         Public Sub New(row As UltraGridRow)
-            Me.Row = row
+            MyBase.New(row)
         End Sub
     End Class
 
