@@ -50,6 +50,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public Overridable Sub ExportToDisk(ByVal formatType As ExportFormatType, ByVal fileName As String)
             If formatType <> ExportFormatType.PortableDocFormat Then Throw New NotSupportedException("Only PortableDocFormat export is available.")
             If String.IsNullOrEmpty(fileName) Then Throw New ArgumentNullException("fileName")
+            File.WriteAllBytes(fileName, PdfText(ReportLines(), PrintOptions.PaperOrientation = PaperOrientation.Landscape))
+        End Sub
+
+        ' The report as text lines: its name, the text objects, then each table's columns and rows.
+        Public Function ReportLines() As List(Of String)
             Dim lines As New List(Of String) From {ReportName, ""}
             For Each o As ReportObject In mDefinition.ReportObjects
                 If TypeOf o Is TextObject Then lines.Add(o.Name & ": " & CType(o, TextObject).Text)
@@ -61,8 +66,8 @@ Namespace CrystalDecisions.CrystalReports.Engine
                     lines.Add(String.Join(" | ", r.ItemArray.Select(Function(v) Convert.ToString(v))))
                 Next
             Next
-            File.WriteAllBytes(fileName, PdfText(lines, PrintOptions.PaperOrientation = PaperOrientation.Landscape))
-        End Sub
+            Return lines
+        End Function
 
         ' A PDF 1.4 file of Helvetica text lines, A4, wrapped to the page width and paginated.
         Private Shared Function PdfText(ByVal lines As List(Of String), ByVal landscape As Boolean) As Byte()
