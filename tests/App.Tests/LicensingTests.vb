@@ -57,6 +57,41 @@ Public Class LicensingTests
     End Sub
 
     <Fact>
+    Public Sub TrialRequestStoresTheCompanyAndTheNextStartShowsItLocked()
+        Dim seen As New List(Of String)
+        Try
+            Ui.Answer(Sub() mdlStartUp.Main(),
+                      Sub(frm)
+                          seen.Add(frm.GetType().Name & ":" & Ui.MessageText(frm))
+                          If TypeOf frm Is frmLicensing Then
+                              FillDetails(frm)
+                              Ui.Answer(Sub() CType(frm, frmLicensing).btn30Trial.PerformClick(), Sub(box) seen.Add(box.Text & ":" & Ui.MessageText(box)))
+                          End If
+                      End Sub)
+            Assert.Equal(clsLicensing.Register.Requested, gRegister)
+            Assert.Equal({"frmLicensing:Licensing", "Request 30 days Key:Internet", "frmRestartScreen:Restarting Program ..."}, seen)
+            Dim secure As New clsSecurity
+            Dim stored = clsDatabaseFunctions.LicenseGetDataset("", "").Tables(0).Rows.Cast(Of DataRow)().ToDictionary(
+                Function(r) secure.DESDecryptString(CStr(r(0))), Function(r) CStr(r(1)))
+            Assert.Equal("Acme Steel", secure.DESDecryptString(stored("Company")))
+            Assert.NotEqual("Acme Steel", stored("Company"))
+
+            Dim company As frmLicensing = Nothing
+            Ui.Answer(Sub() mdlStartUp.Main(),
+                      Sub(frm)
+                          If TypeOf frm Is frmLicensing Then
+                              company = frm
+                              Assert.Equal("ann@acme.example", company.txtEmail.Text)
+                              Assert.False(company.txtCompany.Enabled)
+                          End If
+                      End Sub)
+            Assert.NotNull(company)
+        Finally
+            clsDatabaseFunctions.SQLExecuteNonQuery("DELETE FROM xLicenses")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ActivationCodeThatDoesNotDecodeLeavesTheProgramUnlicensed()
         gLicRequested = False
         Dim frm As frmLicensing = Ui.Open(Of frmLicensing)()
