@@ -6,7 +6,9 @@ Public Class frmAttachmentView
     Private Sub PopulateDG(ByVal intID As Integer)
         Dim ds As DataSet
 
-        ds = clsDatabaseFunctions.AttachmentGetDataset(intID)
+        ' Lists the attachments owned by intID; column 0 is the attachment ID.
+        ds = New sAttachmentDataSet
+        Call New sAttachmentDataAdapter().Fill(ds, intID)
         dg.DataSource = ds
         dg.DataBind()
 
@@ -45,7 +47,7 @@ Public Class frmAttachmentView
 
             Case "Insert"
 
-                ApplicationVariables.gAttachmentTypeID = 0
+                ApplicationVariables.gAttachmentID = 0
                 frm = New frmAttachmentEdit
                 frm.ShowDialog()
 
@@ -57,9 +59,9 @@ Public Class frmAttachmentView
 
                 Try
                     ' An ID that cannot convert becomes 0, the same value Insert sets.
-                    ApplicationVariables.gAttachmentTypeID = CType(objID, Integer)
+                    ApplicationVariables.gAttachmentID = CType(objID, Integer)
                 Catch ex As Exception
-                    ApplicationVariables.gAttachmentTypeID = 0
+                    ApplicationVariables.gAttachmentID = 0
 
                 End Try
 

@@ -10,9 +10,9 @@ Public Class frmLocationEdit
         Dim dts As DataSet
         Dim rows As DataRowCollection
 
-        dts = clsDatabaseFunctions.PostcodeGetDataset(CStr(strData))
+        dts = clsDatabaseFunctions.LocationGetDataset(CStr(strData))
         rows = dts.Tables(0).Rows
-        ' True means the postcode is already stored, so no insert follows.
+        ' True means the location is already stored, so no insert follows.
         If rows.Count >= 1 Then
             Return True
         End If
@@ -21,20 +21,14 @@ Public Class frmLocationEdit
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
         'Select the correct save procedure
-        Dim dts As DataSet
         If String.IsNullOrEmpty(txtLocation.Text) Then
-            MsgBox("Postcode is empty.", MsgBoxStyle.OkOnly, "Data Error")
+            MsgBox("Location is empty.", MsgBoxStyle.OkOnly, "Data Error")
             Exit Sub
         End If
         Dim blnValidate As Boolean = ValidateData(txtLocation.Text)
         If Not blnValidate Then
-            clsDatabaseFunctions.PostcodeInsert(txtLocation.Text)
+            clsDatabaseFunctions.LocationInsert(txtLocation.Text)
         End If
-
-        dts = clsDatabaseFunctions.PostcodeGetDataset(txtLocation.Text)
-        ' Re-read after any insert so the id exists; column 0 is taken as the id, and Rows(0)
-        ' throws if the lookup still finds nothing.
-        ApplicationVariables.gPostcodeID = CInt(dts.Tables(0).Rows(0).Item(0))
         Me.Close() 'Close the form
 
     End Sub

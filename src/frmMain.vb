@@ -41,6 +41,12 @@ Public Class frmMain
                 frm = New frmTestsView
             Case "Equipment"
                 frm = New frmEquipmentView
+            Case "Attachments"
+                frm = New frmAttachmentView
+            Case "Procedures"
+                frm = New frmProceduresView
+            Case "Processes"
+                frm = New frmProcessesView
             Case "Users"
                 frm = New frmUsersView
             Case "Privileges"

@@ -12,6 +12,7 @@ Public Class MainWindowTests
             {"Departments", "frmDepartmentView"}, {"Company Types", "frmCompanyTypeView"}, {"Address Types", "frmAddressTypeView"},
             {"Attachment Types", "frmAttachmentTypeView"}, {"Charge Types", "frmChargeTypeView"}, {"Status", "frmStatusEdit"},
             {"Locations", "frmLocationEdit"}, {"Tests", "frmTestsView"}, {"Equipment", "frmEquipmentView"},
+            {"Attachments", "frmAttachmentView"}, {"Procedures", "frmProceduresView"}, {"Processes", "frmProcessesView"},
             {"Users", "frmUsersView"}, {"Privileges", "frmPrivilegeEdit"}, {"Configuration", "frmConfigurationView"},
             {"Defaults", "frmDefaultEdit"}, {"Import CSV", "frmImportCSV"}, {"MYOB Test", "frmMYOBTest"},
             {"Licensing", "frmLicensing"}, {"Active Code Creator", "frmActiveCodeCreator"}, {"About", "frmAboutBox"}}
