@@ -10,6 +10,8 @@ Public Class frmMain
         Select Case e.Item.Text
             Case "Jobs"
                 frm = New frmJobView
+            Case "Orders"
+                frm = New frmOrdersView
             Case "Customers"
                 gCompanyType = "Customers"
                 frm = New frmCompanyView

@@ -7,7 +7,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub EachItemOpensItsForm()
         Dim expected As New Dictionary(Of String, String) From {
-            {"Jobs", "frmJobView"}, {"Customers", "frmCompanyView"}, {"Suppliers", "frmCompanyView"},
+            {"Jobs", "frmJobView"}, {"Orders", "frmOrdersView"}, {"Customers", "frmCompanyView"}, {"Suppliers", "frmCompanyView"},
             {"Employees", "frmCompanyView"}, {"Company Info", "frmCompanyInfoView"}, {"Salutations", "frmSalutationView"},
             {"Departments", "frmDepartmentView"}, {"Company Types", "frmCompanyTypeView"}, {"Address Types", "frmAddressTypeView"},
             {"Attachment Types", "frmAttachmentTypeView"}, {"Charge Types", "frmChargeTypeView"}, {"Status", "frmStatusEdit"},
