@@ -231,7 +231,6 @@ Partial Class frmOrdersView
         UltraExplorerBarItem2.Text = "Edit Order"
         UltraExplorerBarItem3.Key = "Receive Order"
         UltraExplorerBarItem3.Text = "Receive Order"
-        UltraExplorerBarItem3.Visible = False
         UltraExplorerBarItem4.Key = "Print Order"
         Appearance39.Image = Global.My.Resources.Resources.SelectPrint
         UltraExplorerBarItem4.Settings.AppearancesLarge.Appearance = Appearance39
