@@ -383,7 +383,7 @@ Public Class clsMYOB
                 If dsEmployees.Tables(0).Rows(intLoop).Item("CardIdentification") Is DBNull.Value Then
                     strEmpCode = ""
                 Else
-                    If InStr(dsEmployees.Tables(0).Rows(intLoop).Item("CardIdentification"), "NONE") = 0 Then
+                    If InStr(dsEmployees.Tables(0).Rows(intLoop).Item("CardIdentification"), "NONE") <> 0 Then
                         strEmpCode = ""
                     Else
                         strEmpCode = dsEmployees.Tables(0).Rows(intLoop).Item("CardIdentification")
