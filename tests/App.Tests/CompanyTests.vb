@@ -128,4 +128,77 @@ Public Class CompanyTests
         job.Close()
     End Sub
 
+    ''' <summary>Opens a customer's frmCompanyEdit from the main window (a new one when code is Nothing).</summary>
+    Private Shared Sub EditCustomer(ByVal code As String, ByVal use As Action(Of frmCompanyEdit))
+        FromMain("Customers",
+            Sub(frm)
+                Dim view As frmCompanyView = CType(frm, frmCompanyView)
+                If code IsNot Nothing Then view.dg.ActiveRow = view.dg.Rows.First(Function(r) CStr(r.Cells("CompanyCode").Value) = code)
+                Click(view.UltraExplorerBar2, "Company", If(code Is Nothing, "Insert", "Update"), Sub(edit) use(CType(edit, frmCompanyEdit)))
+            End Sub)
+    End Sub
+
+    ''' <summary>Presses a "..." button and saves the small editor it opens with the named boxes filled.</summary>
+    Private Shared Sub QuickAdd(ByVal button As Button, ParamArray fields() As String)
+        Press(button,
+            Sub(frm)
+                For Each field In fields
+                    frm.Controls.Find(field.Split("="c)(0), True)(0).Text = field.Split("="c)(1)
+                Next
+                Press(CType(frm.Controls.Find("btnSaveExit", True)(0), Button))
+            End Sub)
+    End Sub
+
+    Private Shared Function Cells(ByVal row As Infragistics.Win.UltraWinGrid.UltraGridRow, ByVal count As Integer) As String()
+        Return Enumerable.Range(1, count).Select(Function(i) CStr(row.Cells(i).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub NewCompanyAddressWithQuickAddedSuburbPostcodeStateAndCountry()
+        clsDatabaseFunctions.AddressTypeInsert("Street", True)
+        EditCustomer(Nothing,
+            Sub(edit)
+                edit.txtCode.Text = "ADR"
+                edit.txtName.Text = "Address Holder"
+                Click(edit.UltraExplorerBar1, "Addresses", "Insert",
+                    Sub(frm)
+                        Dim adr As frmAddressEdit = CType(frm, frmAddressEdit)
+                        adr.cmbAddressTypes.Text = "Street"
+                        adr.txtLine1.Text = "1 Forge Road"
+                        QuickAdd(adr.btnSuburbs, "txtSuburb=Kwinana")
+                        QuickAdd(adr.btnPostcodes, "txtPostcode=6167")
+                        QuickAdd(adr.btnState, "txtState=WA")
+                        QuickAdd(adr.btnCountries, "txtCode=NZ", "txtCountry=New Zealand")
+                        Press(adr.btnSaveExit)
+                    End Sub)
+                Assert.Equal({"Street", "1 Forge Road", "", "Kwinana", "6167", "WA", "New Zealand"}, Cells(edit.dgAddresses.Rows.Single(), 7))
+            End Sub)
+        Assert.Equal(1, Rows("SELECT COUNT(*) FROM xCompanies WHERE CompanyCode = 'ADR'")(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub OneAddressPerTypeWithTypedSuburb()
+        clsDatabaseFunctions.CompanyInsert("ONE", "One Address Co", "", True, "", 2, "", "")
+        clsDatabaseFunctions.AddressTypeInsert("Postal", True)
+        clsDatabaseFunctions.AddressTypeInsert("Site", True)
+        EditCustomer("ONE",
+            Sub(edit)
+                For Each typeAndLine In {"Postal|PO Box 1", "Postal|PO Box 2", "Site|Lot 9"}
+                    Click(edit.UltraExplorerBar1, "Addresses", "Insert",
+                        Sub(frm)
+                            Dim adr As frmAddressEdit = CType(frm, frmAddressEdit)
+                            adr.cmbAddressTypes.Text = typeAndLine.Split("|"c)(0)
+                            adr.txtLine1.Text = typeAndLine.Split("|"c)(1)
+                            adr.cmbSuburbs.Text = "Rockingham"
+                            Ui.Invoke(adr, "cmbSuburbs_LostFocus", adr.cmbSuburbs, EventArgs.Empty)
+                            Press(adr.btnSaveExit)
+                        End Sub)
+                Next
+                Assert.Equal({"Postal|PO Box 2|Rockingham", "Site|Lot 9|Rockingham"},
+                             edit.dgAddresses.Rows.Select(Function(r) String.Join("|", Cells(r, 4).Where(Function(c, i) i <> 2))).ToArray())
+                edit.dgAddresses.ActiveRow = edit.dgAddresses.Rows(1)
+                Click(edit.UltraExplorerBar1, "Addresses", "Update", Sub(frm) Assert.Equal("Lot 9", CType(frm, frmAddressEdit).txtLine1.Text))
+            End Sub)
+    End Sub
+
 End Class
