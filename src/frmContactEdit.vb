@@ -258,7 +258,7 @@ Public Class frmContactEdit
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        gAttachmentForiegnID = 0
+        gAttachmentID = 0
         Dim objforum As New frmAttachmentEdit
         objforum.ShowDialog()
         PopulateDataGrid(gContactID)

@@ -11,22 +11,36 @@ Public Class CompanyTests
         DatabaseFixture.SetAppSetting("DefaultPicturePath", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cross.jpg"))
     End Sub
 
+    ''' <summary>Ui.Answer; a failure in use is raised after the action, also where the program's own Try would swallow it.</summary>
+    Private Shared Sub Answer(ByVal action As Action, ByVal use As Action(Of Form))
+        Dim failure As Exception = Nothing
+        Ui.Answer(action,
+            Sub(frm)
+                Try
+                    use(frm)
+                Catch ex As Exception
+                    If failure Is Nothing Then failure = ex
+                End Try
+            End Sub)
+        If failure IsNot Nothing Then Throw failure
+    End Sub
+
     ''' <summary>Clicks the main window's item and hands the form it opens to use.</summary>
     Private Shared Sub FromMain(ByVal item As String, ByVal use As Action(Of Form))
         Dim main As frmMain = Ui.Open(Of frmMain)()
-        Ui.Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, item), use)
+        Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, item), use)
         main.Close()
     End Sub
 
     ''' <summary>Clicks an explorer bar item of a group; the form it opens is handed to use.</summary>
     Private Shared Sub Click(ByVal bar As UltraExplorerBar, ByVal group As String, ByVal item As String, Optional ByVal use As Action(Of Form) = Nothing)
         Dim button As Button = bar.Controls.OfType(Of Button)().First(Function(b) b.Text = item AndAlso CType(b.Tag, UltraExplorerBarItem).Group.Text = group)
-        Ui.Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
+        Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
     End Sub
 
     ''' <summary>Clicks a button; the form it opens (a message box too) is handed to use.</summary>
     Private Shared Sub Press(ByVal button As Button, Optional ByVal use As Action(Of Form) = Nothing)
-        Ui.Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
+        Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
     End Sub
 
     ''' <summary>Answers a message box with the button showing text.</summary>
@@ -91,9 +105,7 @@ Public Class CompanyTests
 
     <Fact>
     Public Sub CompanyRowListsItsStaffAndOpensTheContact()
-        clsDatabaseFunctions.CompanyInsert("STF", "Staff Supplier", "", True, "", 4, "", "")
-        Dim id As Integer = CInt(Rows("SELECT CompanyID FROM xCompanies WHERE CompanyCode = 'STF'")(0)(0))
-        clsDatabaseFunctions.ContactInsert("SC1", "", "Sam", "Seller", "", "", "", "", "", "", "", True, 1, id, 0, Nothing)
+        AddContact("STF", 4)
         Dim opened As String = Nothing
         FromMain("Suppliers",
             Sub(frm)
@@ -101,10 +113,10 @@ Public Class CompanyTests
                 view.dg.ActiveRow = view.dg.Rows.First(Function(r) CStr(r.Cells("CompanyCode").Value) = "STF")
                 Ui.Invoke(view, "dg_Click", view.dg, EventArgs.Empty)
                 view.dgEmployee.ActiveRow = view.dgEmployee.Rows.Single()
-                Ui.Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty),
-                          Sub(edit) opened = CType(edit, frmContactEdit).txtFirstName.Text)
+                Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty),
+                       Sub(edit) opened = CType(edit, frmContactEdit).txtCode.Text)
             End Sub)
-        Assert.Equal("Sam", opened)
+        Assert.Equal("STF", opened)
     End Sub
 
     <Fact>
@@ -199,6 +211,79 @@ Public Class CompanyTests
                 edit.dgAddresses.ActiveRow = edit.dgAddresses.Rows(1)
                 Click(edit.UltraExplorerBar1, "Addresses", "Update", Sub(frm) Assert.Equal("Lot 9", CType(frm, frmAddressEdit).txtLine1.Text))
             End Sub)
+    End Sub
+
+    ''' <summary>Opens a contact of a company from the main window's company list (double-click on the staff grid).</summary>
+    Private Shared Sub EditContact(ByVal item As String, ByVal code As String, ByVal use As Action(Of frmContactEdit))
+        FromMain(item,
+            Sub(frm)
+                Dim view As frmCompanyView = CType(frm, frmCompanyView)
+                view.dg.ActiveRow = view.dg.Rows.First(Function(r) CStr(r.Cells("CompanyCode").Value) = code)
+                Ui.Invoke(view, "dg_Click", view.dg, EventArgs.Empty)
+                view.dgEmployee.ActiveRow = view.dgEmployee.Rows(0)
+                Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty), Sub(edit) use(CType(edit, frmContactEdit)))
+            End Sub)
+    End Sub
+
+    ''' <summary>Adds a company of a type with one contact; returns the contact's id.</summary>
+    Private Shared Function AddContact(ByVal code As String, ByVal type As Integer) As Integer
+        clsDatabaseFunctions.CompanyInsert(code, code & " Co", "", True, "", type, "", "")
+        Dim company As Integer = CInt(Rows("SELECT CompanyID FROM xCompanies WHERE CompanyCode = '" & code & "'")(0)(0))
+        clsDatabaseFunctions.ContactInsert(code, "", "Pat", code, "", "", "", "", "", "", "", True, 1, company, 0, File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cross.jpg")))
+        Return CInt(Rows("SELECT ContactID FROM xContacts WHERE ContactCode = '" & code & "'")(0)(0))
+    End Function
+
+    Private Shared Function Picture(ByVal id As Integer) As Byte()
+        Return CType(Rows("SELECT ContactPicture FROM xContacts WHERE ContactID = " & id)(0)(0), Byte())
+    End Function
+
+    <Fact>
+    Public Sub ContactPictureSetAndCleared()
+        Dim id As Integer = AddContact("PIC", 2)
+        Dim file As String = Path.Combine(Path.GetTempPath(), "picture-" & id & ".png")
+        Call New Drawing.Bitmap(4, 4).Save(file, Drawing.Imaging.ImageFormat.Png)
+        EditContact("Customers", "PIC",
+            Sub(contact)
+                contact.UltraTabControl1.Tabs(2).Selected = True
+                Press(contact.btnAddPicture,
+                    Sub(dialog)
+                        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = file
+                        Reply(dialog, "Open")
+                    End Sub)
+                Assert.Equal(IO.File.ReadAllBytes(file), Picture(id))
+                Press(contact.btnClearPicture)
+            End Sub)
+        Assert.Equal(IO.File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cross.jpg")), Picture(id))
+    End Sub
+
+    <Fact>
+    Public Sub ContactAttachmentAddedCopiedToTheDefaultFolderAndDeleted()
+        Dim id As Integer = AddContact("ATT", 4)
+        clsDatabaseFunctions.AttachmentTypeInsert("Drawing")
+        Dim folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "saved-" & id)).FullName
+        clsDatabaseFunctions.DefaultUpdate(1, "Save Path", folder)
+        Dim file As String = Path.GetTempFileName()
+        Dim copy As String = folder & "\" & Path.GetFileName(file)
+        EditContact("Suppliers", "ATT",
+            Sub(contact)
+                contact.UltraTabControl1.Tabs(1).Selected = True
+                Press(contact.btnAdd,
+                    Sub(frm)
+                        CType(frm, frmAttachmentEdit).txtFileName.Text = file
+                        CType(frm, frmAttachmentEdit).cmbType.Text = "Drawing"
+                        Press(CType(frm, frmAttachmentEdit).btnSaveExit)
+                    End Sub)
+                Assert.Equal({file, "Drawing"}, Cells(contact.dgAttachments.Rows.Single(), 2))
+                contact.dgAttachments.ActiveRow = contact.dgAttachments.Rows(0)
+                Ui.Invoke(contact, "btnToFile_Click", contact.btnToFile, EventArgs.Empty) ' the designer keeps "Save to File" hidden
+                Assert.Equal(copy, contact.dgAttachments.Rows.Single().Cells(1).Value)
+                Assert.True(IO.File.Exists(copy))
+                contact.dgAttachments.ActiveRow = contact.dgAttachments.Rows(0)
+                Press(contact.btnDelete, Sub(box) Reply(box, "Yes"))
+                Assert.Equal(0, contact.dgAttachments.Rows.Count)
+            End Sub)
+        Assert.False(IO.File.Exists(copy))
+        Assert.Equal(0, Rows("SELECT COUNT(*) FROM xAttachment WHERE ForeignID = " & id)(0)(0))
     End Sub
 
 End Class
