@@ -120,7 +120,7 @@ Public Class frmCompanyInfoView
                         If ds.Tables(0).Rows.Count = 1 Then
                             Dim iID As Object = ds.Tables(0).Rows(0).Item(0)
                             gCompanyID = iID
-                            If clsDatabaseFunctions.CompanyUpdate(gCompanyID, txtCode.Text, txtName.Text, txtABN.Text, True, txtNote.Text, CInt(iID), txtWebsite.Text, "") Then
+                            If clsDatabaseFunctions.CompanyUpdate(gCompanyID, txtCode.Text, txtName.Text, txtABN.Text, True, txtNote.Text, CInt(clsDatabaseFunctions.CompanyTypeGetDataset("Default", False).Tables(0).Rows(0).Item(0)), txtWebsite.Text, "") Then
                                 MsgBox("Company Information Saved", MsgBoxStyle.OkOnly, "Saved Data")
                             Else
                                 MsgBox("Company Information did not save", MsgBoxStyle.OkOnly, "Error - Saving Data")

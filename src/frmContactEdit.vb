@@ -391,7 +391,7 @@ Public Class frmContactEdit
             If dstdepartment.Tables(0).Rows.Count > 0 Then
                 ' The department code is the first three characters of the typed name, for example
                 ' "Finance" gives "Fin" and "IT" stays "IT".
-                DepartmentUpdate(Mid(cmbDepartment.Text, 1, 3), cmbDepartment.Text, True)
+                DepartmentUpdate(dstdepartment.Tables(0).Rows(0).Item(0), Mid(cmbDepartment.Text, 1, 3), cmbDepartment.Text)
             Else
                 DepartmentInsert(Mid(cmbDepartment.Text, 1, 3), cmbDepartment.Text, True)
             End If

@@ -286,4 +286,127 @@ Public Class CompanyTests
         Assert.Equal(0, Rows("SELECT COUNT(*) FROM xAttachment WHERE ForeignID = " & id)(0)(0))
     End Sub
 
+    ''' <summary>Fills a contact and saves it; returns the message the save shows, if any.</summary>
+    Private Shared Function SaveContact(ByVal frm As Form, ByVal code As String, ByVal first As String) As String
+        Dim contact As frmContactEdit = CType(frm, frmContactEdit)
+        Dim message As String = Nothing
+        contact.cmbSalutation.Text = "Ms"
+        contact.txtCode.Text = code
+        contact.txtFirstName.Text = first
+        contact.txtLastName.Text = "Contact"
+        contact.cmbDepartment.Text = "Engineering"
+        Press(contact.btnSaveExit, Sub(box) message = Ui.MessageText(box))
+        Return message
+    End Function
+
+    <Fact>
+    Public Sub CompanyContactsAddEditAndDeactivate()
+        clsDatabaseFunctions.CompanyInsert("CON", "Contact Co", "", True, "", 2, "", "")
+        clsDatabaseFunctions.DepartmentInsert("ENG", "Engineering", True)
+        EditCustomer("CON",
+            Sub(edit)
+                Click(edit.UltraExplorerBar1, "Contacts", "Insert", Sub(frm) Assert.Null(SaveContact(frm, "CC1", "Cara")))
+                Click(edit.UltraExplorerBar1, "Contacts", "Insert", Sub(frm) Assert.Equal("Error contact code already exist.", SaveContact(frm, "CC1", "Dee")))
+                Assert.Equal({"CC1", "", "Ms", "Cara", "Contact"}, Cells(edit.dgContacts.Rows.Single(), 5))
+                edit.dgContacts.ActiveRow = edit.dgContacts.Rows(0)
+                Click(edit.UltraExplorerBar1, "Contacts", "Update",
+                    Sub(frm)
+                        Assert.Equal("Engineering", CType(frm, frmContactEdit).cmbDepartment.Text)
+                        SaveContact(frm, "CC1", "Carla")
+                    End Sub)
+                Assert.Equal("Carla", edit.dgContacts.Rows.Single().Cells(4).Value)
+                edit.dgContacts.ActiveRow = edit.dgContacts.Rows(0)
+                Click(edit.UltraExplorerBar1, "Contacts", "Delete", Sub(box) Reply(box, "Yes"))
+            End Sub)
+        Assert.False(CBool(Rows("SELECT ContactIsActive FROM xContacts WHERE ContactCode = 'CC1'")(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub DepartmentAddedFromTheContactByButtonOrByTyping()
+        AddContact("DEP", 2)
+        EditContact("Customers", "DEP",
+            Sub(contact)
+                QuickAdd(contact.btnDepartment, "txtDepartmentCode=QA", "txtDepartmentName=Quality")
+                Assert.Equal("Quality", contact.cmbDepartment.Text)
+                For Each typed In {"Welding", "Welding"}
+                    contact.cmbDepartment.Text = typed
+                    Ui.Invoke(contact, "cmbDepartment_LostFocus", contact.cmbDepartment, EventArgs.Empty)
+                    Assert.Equal("Wel", contact.cmbDepartment.SelectedRow.Cells(1).Value)
+                Next
+            End Sub)
+        Assert.Equal(1, Rows("SELECT COUNT(*) FROM xDepartment WHERE DepartmentName = 'Welding'")(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub WelderProceduresWithTheirExpiry()
+        Dim id As Integer = AddContact("WLD", 3)
+        Dim message As String = Nothing
+        EditContact("Employees", "WLD",
+            Sub(contact)
+                Assert.True(contact.UltraTabControl1.Tabs(3).Visible)
+                contact.UltraTabControl1.Tabs(3).Selected = True
+                Press(contact.btnAddProcedures,
+                    Sub(frm)
+                        Dim procedure As frmEmployeeProcedures = CType(frm, frmEmployeeProcedures)
+                        Assert.Equal("Pat, WLD", procedure.txtName.Text)
+                        procedure.cmbProcedures.Text = "Default"
+                        Answer(Sub() procedure.dtExpireDate.Value = Today.AddDays(-1), Sub(box) message = Ui.MessageText(box))
+                        Assert.Equal(Today, CDate(procedure.dtExpireDate.Value).Date)
+                        procedure.dtExpireDate.Value = Today.AddYears(1)
+                        Press(procedure.btnSaveExit)
+                    End Sub)
+                Assert.Equal("Default", contact.dgProcedures.Rows.Single().Cells("ProcedureDescription").Value)
+                Assert.Equal(Today.AddYears(1), CDate(contact.dgProcedures.Rows(0).Cells("EmployeeProcedureExpireDate").Value).Date)
+            End Sub)
+        Assert.Equal("Date seleted is invalid", message)
+    End Sub
+
+    <Fact>
+    Public Sub OwnCompanyInsertedWhenThereIsNoneThenSaved()
+        clsDatabaseFunctions.CompanyChangeStatus(1, False)
+        Try
+            For Each name In {"Our Fabrication", "Our Fabrication Pty"}
+                FromMain("Company Info",
+                    Sub(frm)
+                        Dim info As frmCompanyInfoView = CType(frm, frmCompanyInfoView)
+                        info.txtCode.Text = "OWN"
+                        info.txtName.Text = name
+                        Click(info.UltraExplorerBar1, "Company Information", "Save", Sub(box) Assert.Equal("Company Information Saved", Ui.MessageText(box)))
+                    End Sub)
+            Next
+            FromMain("Company Info", Sub(frm) Assert.Equal("Our Fabrication Pty", CType(frm, frmCompanyInfoView).txtName.Text))
+            Assert.Equal(1, CInt(CType(Assert.Single(Rows("SELECT CompanyTypeID FROM xCompanies WHERE CompanyCode = 'OWN'")), DataRow)(0)))
+        Finally
+            For Each row As DataRow In Rows("SELECT CompanyID FROM xCompanies WHERE CompanyCode = 'OWN'")
+                clsDatabaseFunctions.CompanyChangeStatus(CInt(row(0)), False)
+            Next
+            clsDatabaseFunctions.CompanyChangeStatus(1, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OwnCompanyAddressesAndContacts()
+        clsDatabaseFunctions.AddressTypeInsert("Office", True)
+        clsDatabaseFunctions.DepartmentInsert("ENG", "Engineering", True)
+        FromMain("Company Info",
+            Sub(frm)
+                Dim info As frmCompanyInfoView = CType(frm, frmCompanyInfoView)
+                Assert.Equal("My Company", info.txtName.Text)
+                Click(info.UltraExplorerBar1, "Addresses", "Insert",
+                    Sub(adr)
+                        CType(adr, frmAddressEdit).cmbAddressTypes.Text = "Office"
+                        CType(adr, frmAddressEdit).txtLine1.Text = "2 Quay Street"
+                        Press(CType(adr, frmAddressEdit).btnSaveExit)
+                    End Sub)
+                info.dgAddresses.ActiveRow = info.dgAddresses.Rows.Single()
+                Click(info.UltraExplorerBar1, "Addresses", "Update", Sub(adr) Assert.Equal("2 Quay Street", CType(adr, frmAddressEdit).txtLine1.Text))
+                Click(info.UltraExplorerBar1, "Contacts", "Insert", Sub(contact) SaveContact(contact, "OC1", "Olive"))
+                info.dgContacts.ActiveRow = info.dgContacts.Rows.Single()
+                Click(info.UltraExplorerBar1, "Contacts", "Update", Sub(contact) Assert.Equal("Olive", CType(contact, frmContactEdit).txtFirstName.Text))
+                info.dgContacts.ActiveRow = info.dgContacts.Rows.Single()
+                Click(info.UltraExplorerBar1, "Contacts", "Delete", Sub(box) Reply(box, "Yes"))
+                Assert.Equal(0, info.dgContacts.Rows.Count)
+            End Sub)
+    End Sub
+
 End Class
