@@ -339,7 +339,7 @@ Public Class CompanyTests
 
     <Fact>
     Public Sub WelderProceduresWithTheirExpiry()
-        Dim id As Integer = AddContact("WLD", 3)
+        AddContact("WLD", 3)
         Dim message As String = Nothing
         EditContact("Employees", "WLD",
             Sub(contact)
