@@ -15,6 +15,7 @@ Public Class DatabaseFixture
     Private ReadOnly server As Process
     Public ReadOnly Root As String
     Public ReadOnly WorkFolder As String
+    Public ReadOnly Connection As String
 
     Public Sub New()
         Root = AppDomain.CurrentDomain.BaseDirectory
@@ -43,9 +44,9 @@ Public Class DatabaseFixture
             If line.StartsWith("listening") Then Exit Do
         Loop
 
-        Dim connection As String = "Data Source=127.0.0.1," & port & ";Initial Catalog=SteelManufacturingSystem;User ID=sa;Password=stand-in"
-        SetAppSetting("ConnectionString", connection)
-        mdlStartUp.gConnectionString = connection
+        Connection = "Data Source=127.0.0.1," & port & ";Initial Catalog=SteelManufacturingSystem;User ID=sa;Password=stand-in"
+        SetAppSetting("ConnectionString", Connection)
+        mdlStartUp.gConnectionString = Connection
     End Sub
 
     ''' <summary>Sets an appSettings value for this process: Mono rebuilds AppSettings from its loaded configuration.</summary>

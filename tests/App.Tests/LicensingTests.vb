@@ -88,6 +88,8 @@ Public Class LicensingTests
             Assert.NotNull(company)
         Finally
             clsDatabaseFunctions.SQLExecuteNonQuery("DELETE FROM xLicenses")
+            ' The request rewrote the configuration file and reloaded its settings.
+            DatabaseFixture.SetAppSetting("ConnectionString", fixture.Connection)
         End Try
     End Sub
 
