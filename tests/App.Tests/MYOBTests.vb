@@ -48,6 +48,15 @@ Public Class MYOBFixture
         End Using
     End Sub
 
+    ''' <summary>Reads a MYOB table, as a user of MYOB looks at imported purchases.</summary>
+    Public Function Query(ByVal sql As String) As DataTable
+        Dim table As New DataTable
+        Using cn As New OdbcConnection(connection)
+            Call New OdbcDataAdapter(sql, cn).Fill(table)
+        End Using
+        Return table
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Run("stop")
         Directory.Delete(data, True)
@@ -119,6 +128,20 @@ Public Class MYOBTests
         Import("MYOB Test", "Import Employees")
         row = Assert.Single(clsDatabaseFunctions.SQLExecuteDataset(String.Format(sql, "Fitter")).Tables(0).Rows)
         Assert.Equal({"", "", "1", staff}, row.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub OrderIsSentToMYOBForTheTickedSupplier()
+        OrderTests.NewOrder("M-153S", "orders@m153.example")
+        Dim frm As frmOrderEdit = Ui.Open(Of frmOrderEdit)()
+        frm.dgSuppliers.Rows(0).Cells("CheckBoxColumn").Value = True
+        Ui.ClickItem(frm.UltraExplorerBar1, "Send To")
+        Assert.Equal("Sending to MYOB Complete...", frm.lblMsg.Text)
+        frm.Close()
+        Dim row As DataRow = Assert.Single(myob.Query("SELECT ItemNumber, Quantity, PurchaseStatus FROM Import_Item_Purchases WHERE CoLastName = 'M-153S Steel'").Rows)
+        Assert.Equal("Pipe M-153S", row(0))
+        Assert.Equal(5, CDbl(row(1)))
+        Assert.Equal("O", row(2))
     End Sub
 
 End Class

@@ -20,7 +20,7 @@ Public Class OrderTests
     End Function
 
     ' An order with one line of 5 of part n, and the supplier n linked to it; gOrderID is set to it.
-    Private Shared Sub NewOrder(ByVal n As String, Optional ByVal email As String = "")
+    Friend Shared Sub NewOrder(ByVal n As String, Optional ByVal email As String = "")
         Dim part As Long = NewPart(n, email)
         clsDatabaseFunctions.OrdersInsert("Order " & n, "PO-" & n, Now, 0, False)
         gOrderID = clsDatabaseFunctions.OrdersGetID("PO-" & n, "Order " & n)
