@@ -1,0 +1,169 @@
+Imports System.IO
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' Jobs, spools, welds, traceability and NDT requests (jobs 44, 87-129) from frmMain's "Jobs" item.
+''' </summary>
+<Collection("app")>
+Public Class JobTests
+
+    Private Shared Function Rows(ByVal sql As String) As DataRowCollection
+        Return clsDatabaseFunctions.SQLExecuteDataset(sql).Tables(0).Rows
+    End Function
+
+    ''' <summary>Clicks the button (or explorer item) of a form or control showing text, "&amp;" aside.</summary>
+    Private Shared Sub Press(ByVal parent As Control, ByVal text As String)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text AndAlso c.Visible Then CType(c, Button).PerformClick() : Return
+        Next
+        For Each c As Control In parent.Controls
+            If c.Controls.Count > 0 AndAlso Find(c, text) Then Press(c, text) : Return
+        Next
+        Throw New ArgumentException("no button " & text)
+    End Sub
+
+    Private Shared Function Find(ByVal parent As Control, ByVal text As String) As Boolean
+        For Each c As Control In parent.Controls
+            If (TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text AndAlso c.Visible) OrElse Find(c, text) Then Return True
+        Next
+        Return False
+    End Function
+
+    ''' <summary>Types a value into a grid cell as the user does; the grid raises its events.</summary>
+    Private Shared Sub Edit(ByVal grid As UltraGrid, ByVal row As Integer, ByVal key As String, ByVal value As Object)
+        Dim v As DataGridView = grid.Controls.OfType(Of DataGridView)().First()
+        Dim col As DataGridViewColumn = v.Columns.Cast(Of DataGridViewColumn)().First(Function(c) String.Equals(If(c.DataPropertyName = "", c.Name, c.DataPropertyName), key, StringComparison.OrdinalIgnoreCase))
+        v.CurrentCell = v.Rows(row).Cells(col.Index)
+        v.Rows(row).Cells(col.Index).Value = value
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>What to do with each form (by type name) that an action opens; handlers open further forms through Act.</summary>
+    Private Shared ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
+
+    ''' <summary>Runs action, handing every form it opens (modal or message box) to the handler of its type once
+    ''' its Load has run (a Load that pumps messages would otherwise hand it over half loaded), then closing it.</summary>
+    Private Shared Sub Act(ByVal action As Action)
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "OnLoad") Then Return
+                For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If frm.Visible AndAlso before.Add(frm) Then
+                        Dim h As Action(Of Form) = Nothing
+                        If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
+                        If Not frm.IsDisposed Then frm.Close()
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
+    Private Shared mReady As Boolean
+    Private Shared mCustomerID, mEmployeeCoID, mWelder1, mWelder2, mPartID, mHydroID, mSurfaceID As Integer
+
+    ''' <summary>Reference rows the jobs need that no form here adds: a customer with a contact, welders, a part, tests.</summary>
+    Private Shared Sub Setup()
+        If mReady Then Return
+        mReady = True
+        gScreenX = 1280 : gScreenY = 1024
+        Dim co As DataTable = clsDatabaseFunctions.CompanyGetDataset("", "", "Employee", True, True).Tables(0)
+        If co.Rows.Count = 0 Then clsDatabaseFunctions.CompanyInsert("EMP", "Our Welders", "", True, "", 3, "", "")
+        mEmployeeCoID = clsDatabaseFunctions.CompanyGetDataset("", "", "Employee", True, True).Tables(0).Rows(0)(0)
+        clsDatabaseFunctions.ContactInsert("WA", "Welder", "Ann", "Arc", "", "", "", "", "", "", "", True, 1, mEmployeeCoID, 0, Nothing)
+        clsDatabaseFunctions.ContactInsert("WB", "Supervisor", "Bob", "Bead", "", "", "", "", "", "", "", True, 1, mEmployeeCoID, 0, Nothing)
+        mWelder1 = Rows("SELECT ContactID FROM xContacts WHERE ContactCode = 'WA'")(0)(0)
+        mWelder2 = Rows("SELECT ContactID FROM xContacts WHERE ContactCode = 'WB'")(0)(0)
+        clsDatabaseFunctions.CompanyInsert("JOBCUST", "Pipeline Client", "", True, "", 2, "", "")
+        mCustomerID = Rows("SELECT CompanyID FROM xCompanies WHERE CompanyCode = 'JOBCUST'")(0)(0)
+        clsDatabaseFunctions.ContactInsert("", "Buyer", "Cara", "Client", "", "0299", "", "", "", "cara@client.example", "", True, 1, mCustomerID, 0, Nothing)
+        clsDatabaseFunctions.ProcessesInsert("GTAW")
+        clsDatabaseFunctions.PartCategoryInsert("Fittings")
+        clsDatabaseFunctions.PartsInsert("FLG-150", "Flange", "Flange 150NB", True, 10, Now, "", 0, "", "", "", "", "", "", False, False,
+            Rows("SELECT MAX(PartCategoryID) FROM aPartCategories")(0)(0), 1)
+        mPartID = Rows("SELECT PartID FROM aParts WHERE PartNumber = 'FLG-150'")(0)(0)
+        clsDatabaseFunctions.TestInsert("HT1", "", 2)
+        clsDatabaseFunctions.TestInsert("SB", "", 3)
+        mHydroID = Rows("SELECT TestID FROM aTests WHERE TestDescription = 'HT1'")(0)(0)
+        mSurfaceID = Rows("SELECT TestID FROM aTests WHERE TestDescription = 'SB'")(0)(0)
+    End Sub
+
+    Private Shared Function Seed() As Integer
+        Return CInt(Rows("SELECT DefaultValue FROM xDefaults WHERE DefaultKey = 'Seed Number'")(0)(0))
+    End Function
+
+    Private Shared Function RowOf(ByVal grid As UltraGrid, ByVal key As String, ByVal value As Object) As UltraGridRow
+        Return grid.Rows.First(Function(r) Object.Equals(CStr(r.Cells(key).Value), CStr(value)))
+    End Function
+
+    ''' <summary>Jobs 87-97 and 44: the job list and its filter, new R and G jobs numbered from the seed, a saved job with
+    ''' its customer, contact, construction code, NDT percentage, hydro test and section.</summary>
+    <Fact>
+    Public Sub NewJobsTakeTheSeedAndSave()
+        Setup()
+        AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("THREADEX " & e.Exception.ToString())
+        Dim n As Integer = Seed(), seen As New List(Of String), jobs As Integer = 0
+        Dim main As frmMain = Ui.Open(Of frmMain)()
+        Handlers.Clear()
+        Handlers("frmJobView") = Sub(f)
+                                     Dim v = CType(f, frmJobView)
+                                     Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "New R Job"))
+                                     Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "New G Job"))
+                                     seen.Add(String.Join(",", v.dg.Rows.Select(Function(r) CStr(r.Cells("JobNumber").Value))))
+                                     v.rdActiveG.Checked = True
+                                     Press(v, "Search")
+                                     seen.Add(String.Join(",", v.dg.Rows.Select(Function(r) CStr(r.Cells("JobNumber").Value))))
+                                 End Sub
+        Handlers("frmJobEdit") = Sub(f)
+                                     Dim j = CType(f, frmJobEdit)
+                                     seen.Add(j.txtNumber.Text)
+                                     jobs += 1
+                                     If jobs = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
+                                     j.txtDescription.Text = "Tank farm"
+                                     Act(Sub() j.btnCustomer.PerformClick())
+                                     j.cmbContact.Value = j.cmbContact.Rows(0).Cells("ContactID").Value
+                                     Act(Sub() j.btnConstructionCode.PerformClick())
+                                     j.cmbSupervisor.Value = mWelder2
+                                     Edit(j.dgNDT, 0, "WeldPercentage", "10")
+                                     Ui.ClickItem(j.UltraExplorerBar1, "Save")
+                                     seen.Add(j.lblMsg.Text)
+                                     Edit(j.dgHydro, RowOf(j.dgHydro, "TestID", mHydroID).Index, "CheckBoxColumn", True)
+                                     Edit(j.dgNDT, 0, "WeldPercentage", "25")
+                                     j.dgSections.AddNewRow()
+                                     Edit(j.dgSections, 0, "JobsectionDescription", "Shop fab")
+                                     j.cmbConstCode.Text = "B31.3"
+                                     Ui.Invoke(j, "cmbConstCode_LostFocus", j.cmbConstCode, EventArgs.Empty)
+                                     Ui.ClickItem(j.UltraExplorerBar1, "Save / Exit")
+                                 End Sub
+        Handlers("frmCompanySelect") = Sub(f)
+                                           Dim c = CType(f, frmCompanySelect)
+                                           c.dg.ActiveRow = RowOf(c.dg, "CompanyID", mCustomerID)
+                                           Ui.ClickItem(c.UltraExplorerBar1, "Select")
+                                       End Sub
+        Handlers("frmConstructionCodeEdit") = Sub(f)
+                                                  CType(f, frmConstructionCodeEdit).txtValue.Text = "AS4041"
+                                                  CType(f, frmConstructionCodeEdit).btnSaveExit.PerformClick()
+                                              End Sub
+        Act(Sub() Ui.ClickItem(main.UltraExplorerBar1, "Jobs"))
+        main.Close()
+
+        Dim number As String = "R" & CStr(n).PadLeft(5, "0"c)
+        Assert.Equal({number, "Status : Job Saved", "G" & CStr(n + 1).PadLeft(5, "0"c)}, seen.Take(3))
+        Assert.Contains(number, seen(3))
+        Assert.DoesNotContain(number, seen(4))
+        Assert.Equal(n + 1, Seed())
+        Dim job As DataRow = Rows("SELECT j.*, c.ConstructionCodeDescription FROM aJobs j INNER JOIN aConstructionCodes c ON j.ConstructionCodeID = c.ConstructionCodeID WHERE JobNumber = '" & number & "'")(0)
+        Assert.Equal({"Tank farm", "0299", "cara@client.example", "B31.3"}, {job("JobDescription"), job("JobPhone"), job("JobEmail"), job("ConstructionCodeDescription")})
+        Assert.Equal(mCustomerID, CInt(job("CompanyID")))
+        Assert.Equal(2L, CLng(Rows("SELECT COUNT(*) FROM aConstructionCodes WHERE ConstructionCodeDescription IN ('AS4041', 'B31.3')")(0)(0)))
+        Assert.Equal("1:25;" & mHydroID & ":0", String.Join(";", Rows("SELECT TestID, JobTestPercentage FROM aJobTests WHERE JobID = " & job("JobID") & " ORDER BY TestID").Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))))
+        Assert.Equal("Shop fab", Rows("SELECT JobSectionDescription FROM aJobSections WHERE JobID = " & job("JobID"))(0)(0))
+    End Sub
+
+End Class
