@@ -1051,6 +1051,13 @@ INSERT INTO aProcedures (ProcedureID, ProcedureDescription, ProcedureIsActive) V
 
 INSERT INTO aWeldTypes (WeldTypeID, WeldTypeDescription) VALUES (1, N'Butt');
 
+INSERT INTO aMaterials (MaterialID, MaterialDescription) VALUES (1, N'Carbon Steel');
+INSERT INTO aMaterials (MaterialID, MaterialDescription) VALUES (2, N'Stainless Steel');
+
+INSERT INTO aPasses (PassID, PassDescription) VALUES (1, N'Root');
+INSERT INTO aPasses (PassID, PassDescription) VALUES (2, N'Fill');
+INSERT INTO aPasses (PassID, PassDescription) VALUES (3, N'Cap');
+
 INSERT INTO aQuoteSections (QuoteSectionID, QuoteSectionDescription, QuoteSectionCode) VALUES (5, N'Transport To Site', N'TransportToSite');
 INSERT INTO aQuoteSections (QuoteSectionID, QuoteSectionDescription, QuoteSectionCode) VALUES (6, N'Fit Support', N'FitSupport');
 INSERT INTO aQuoteSections (QuoteSectionID, QuoteSectionDescription, QuoteSectionCode) VALUES (7, N'On Site Install', N'OnSiteInstall');

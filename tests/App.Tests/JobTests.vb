@@ -66,7 +66,7 @@ Public Class JobTests
     End Sub
 
     Private Shared mReady As Boolean
-    Private Shared mCustomerID, mEmployeeCoID, mWelder1, mWelder2, mPartID, mHydroID, mSurfaceID As Integer
+    Private Shared mCustomerID, mEmployeeCoID, mWelder1, mWelder2, mPartID, mHydroID, mSurfaceID, mProcessID As Integer
 
     ''' <summary>Reference rows the jobs need that no form here adds: a customer with a contact, welders, a part, tests.</summary>
     Private Shared Sub Setup()
@@ -84,6 +84,7 @@ Public Class JobTests
         mCustomerID = Rows("SELECT CompanyID FROM xCompanies WHERE CompanyCode = 'JOBCUST'")(0)(0)
         clsDatabaseFunctions.ContactInsert("", "Buyer", "Cara", "Client", "", "0299", "", "", "", "cara@client.example", "", True, 1, mCustomerID, 0, Nothing)
         clsDatabaseFunctions.ProcessesInsert("GTAW")
+        mProcessID = Rows("SELECT MAX(ProcessID) FROM aProcesses")(0)(0)
         clsDatabaseFunctions.PartCategoryInsert("Fittings")
         clsDatabaseFunctions.PartsInsert("FLG-150", "Flange", "Flange 150NB", True, 10, Now, "", 0, "", "", "", "", "", "", False, False,
             Rows("SELECT MAX(PartCategoryID) FROM aPartCategories")(0)(0), 1)
@@ -164,6 +165,86 @@ Public Class JobTests
         Assert.Equal(2L, CLng(Rows("SELECT COUNT(*) FROM aConstructionCodes WHERE ConstructionCodeDescription IN ('AS4041', 'B31.3')")(0)(0)))
         Assert.Equal("1:25;" & mHydroID & ":0", String.Join(";", Rows("SELECT TestID, JobTestPercentage FROM aJobTests WHERE JobID = " & job("JobID") & " ORDER BY TestID").Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))))
         Assert.Equal("Shop fab", Rows("SELECT JobSectionDescription FROM aJobSections WHERE JobID = " & job("JobID"))(0)(0))
+    End Sub
+
+    ''' <summary>A job with spool S1, two job parts from heats H1 and H2, weld W1 joining them with welder WA, an RT test and
+    ''' its NDT request, and a section; returns the job number.</summary>
+    Private Shared Function ArrangeJob(ByVal number As String) As String
+        Setup()
+        clsDatabaseFunctions.JobInsert(number, "0", "", "Job " & number, Now, 1, 1, 1, "", mCustomerID, 0, "", "", mWelder2, False, "", False, "")
+        Dim job As Long = Rows("SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "'")(0)(0)
+        clsDatabaseFunctions.JobSectionsInsert(job, "Section A", False)
+        clsDatabaseFunctions.SpoolsInsert("S1", Now, "", 1, "0", "D-1", False, "", False, "", False, "", Now, False, False, job)
+        Dim spool As Long = Rows("SELECT SpoolID FROM aSpools WHERE JobID = " & job)(0)(0)
+        For Each heat As String In {"H1", "H2"}
+            clsDatabaseFunctions.JobPartsInsert(mPartID, job, heat, "C" & heat, "", "B" & heat, False, False, "", False, 0, 0, 0, 0, 0, False, False, 1, spool, False, 0, 0)
+        Next
+        Dim p1 As Long = Rows("SELECT MIN(JobPartID) FROM aJobParts WHERE JobID = " & job)(0)(0)
+        clsDatabaseFunctions.WeldsInsert("W1", spool, Now, "", 1, False, True, Now, True, Now, True, 0, "", "RPT-1", True, False, "D-1", 0, 1,
+            p1, "Flange 150NB", "H1", "CH1", 0, "BH1", p1 + 1, "Flange 150NB", "H2", "CH2", 0, "BH2", 1, 1)
+        Dim weld As Long = clsDatabaseFunctions.WeldGetWeldID(spool, "W1")
+        clsDatabaseFunctions.JobPartsWeld(p1, weld, 1)
+        clsDatabaseFunctions.JobPartsWeld(p1 + 1, weld, 1)
+        clsDatabaseFunctions.WeldEmployeeLinkInsert(weld, mWelder1, mProcessID, 1)
+        clsDatabaseFunctions.WeldTestInsert(weld, 4)
+        clsDatabaseFunctions.NDTRequestInsert(False, Now, weld, False, "", "W1", "", "D-1", 0, 0, "", "", "", "", "", job, "", 0, "", "", "")
+        Return number
+    End Function
+
+    ''' <summary>Opens the job from frmMain's "Jobs" list as the user does, hands the list to onView and each opening of
+    ''' frmJobEdit (the program reopens it after a spool) to onJob.</summary>
+    Private Shared Sub OpenJob(ByVal number As String, ByVal onView As Action(Of frmJobView), ByVal onJob As Action(Of frmJobEdit, Integer))
+        Dim opened As Integer = 0
+        Handlers.Clear()
+        Handlers("frmJobView") = Sub(f)
+                                     Dim v = CType(f, frmJobView)
+                                     v.rdViewAll.Checked = True
+                                     Press(v, "Search")
+                                     v.dg.ActiveRow = RowOf(v.dg, "JobNumber", number)
+                                     If onView IsNot Nothing Then onView(v)
+                                     Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "Edit Job"))
+                                 End Sub
+        Handlers("frmJobEdit") = Sub(f)
+                                     opened += 1
+                                     onJob(CType(f, frmJobEdit), opened)
+                                 End Sub
+        Dim main As frmMain = Ui.Open(Of frmMain)()
+        Act(Sub() Ui.ClickItem(main.UltraExplorerBar1, "Jobs"))
+        main.Close()
+    End Sub
+
+    ''' <summary>Jobs 90, 91, 98-101 and 103: from the list a job's NDT requests and the job itself; in the job its welders,
+    ''' administration, a section's quote and final quote, and a spool found by the spool search.</summary>
+    <Fact>
+    Public Sub EditJobOpensItsForms()
+        Dim seen As New List(Of String)
+        OpenJob(ArrangeJob("R90001"),
+                Sub(v) Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "NDT Request")),
+                Sub(j, opened)
+                    If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
+                    Dim w As UltraGridRow = j.dgEmployees.Rows(0)
+                    seen.Add(w.Cells("Name").Value & " " & w.Cells("Count").Value & " " & w.Cells("Test").Value)
+                    Act(Sub() Ui.ClickItem(j.UltraExplorerBar1, "Administration"))
+                    j.dgSections.ActiveRow = j.dgSections.Rows(0)
+                    Act(Sub() Ui.ClickItem(j.UltraExplorerBar1, "Quote"))
+                    Act(Sub() Ui.ClickItem(j.UltraExplorerBar1, "Final Quote"))
+                    j.txtSpoolNumber.Text = "S"
+                    j.btnSpoolSearch.PerformClick()
+                    j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
+                    Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
+                End Sub)
+        Handlers("frmNDTRequestView") = Sub(f) seen.Add(f.Name & " " & CType(f, frmNDTRequestView).dg.Rows(0).Cells("NDTRequestWeldNo").Value)
+        Handlers("frmAdministration") = Sub(f) seen.Add(f.Name)
+        Handlers("frmQuotes") = Sub(f) seen.Add(f.Name & " " & gJobSectionID)
+        Handlers("frmReportViewer") = Sub(f) seen.Add(CType(f, frmReportViewer).CrystalReportViewer1.Lines(0))
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       seen.Add(s.txtNumber.Text & " " & s.txtSpoolNumber.Text)
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
+                                   End Sub
+        Assert.Equal({"frmNDTRequestView W1", "Arc, Ann 1 1", "frmAdministration",
+                      "frmQuotes " & Rows("SELECT JobSectionID FROM aJobSections WHERE JobSectionDescription = 'Section A'")(0)(0),
+                      "rptQuoteReport", "R90001 S1"}, seen)
     End Sub
 
 End Class
