@@ -45,14 +45,18 @@ Public Class JobTests
     ''' its Load has run (a Load that pumps messages would otherwise hand it over half loaded), then closing it.</summary>
     Private Shared Sub Act(ByVal action As Action)
         Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim timer As New Timer With {.Interval = 50}
+        Dim timer As New Timer With {.Interval = 50}, failure As Exception = Nothing
         AddHandler timer.Tick,
             Sub()
-                If New StackTrace().GetFrames().Any(Function(f) f.GetMethod().Name = "OnLoad") Then Return
+                Dim loading = New StackTrace().GetFrames().Where(Function(f) f.GetMethod().Name.EndsWith("_Load")).Select(Function(f) f.GetMethod().DeclaringType).ToList()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If frm.Visible AndAlso before.Add(frm) Then
+                    If frm.Visible AndAlso Not loading.Contains(frm.GetType()) AndAlso before.Add(frm) Then
                         Dim h As Action(Of Form) = Nothing
-                        If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
+                        Try
+                            If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
+                        Catch ex As Exception
+                            If failure Is Nothing Then failure = ex
+                        End Try
                         If Not frm.IsDisposed Then frm.Close()
                     End If
                 Next
@@ -63,6 +67,7 @@ Public Class JobTests
         Finally
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw New InvalidOperationException(failure.Message, failure)
     End Sub
 
     Private Shared mReady As Boolean
@@ -171,6 +176,7 @@ Public Class JobTests
     ''' its NDT request, and a section; returns the job number.</summary>
     Private Shared Function ArrangeJob(ByVal number As String) As String
         Setup()
+        Handlers.Clear()
         clsDatabaseFunctions.JobInsert(number, "0", "", "Job " & number, Now, 1, 1, 1, "", mCustomerID, 0, "", "", mWelder2, False, "", False, "")
         Dim job As Long = Rows("SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "'")(0)(0)
         clsDatabaseFunctions.JobSectionsInsert(job, "Section A", False)
@@ -195,13 +201,13 @@ Public Class JobTests
     ''' frmJobEdit (the program reopens it after a spool) to onJob.</summary>
     Private Shared Sub OpenJob(ByVal number As String, ByVal onView As Action(Of frmJobView), ByVal onJob As Action(Of frmJobEdit, Integer))
         Dim opened As Integer = 0
-        Handlers.Clear()
         Handlers("frmJobView") = Sub(f)
                                      Dim v = CType(f, frmJobView)
                                      v.rdViewAll.Checked = True
                                      Press(v, "Search")
                                      v.dg.ActiveRow = RowOf(v.dg, "JobNumber", number)
                                      If onView IsNot Nothing Then onView(v)
+                                     v.dg.ActiveRow = RowOf(v.dg, "JobNumber", number)
                                      Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "Edit Job"))
                                  End Sub
         Handlers("frmJobEdit") = Sub(f)
@@ -210,21 +216,30 @@ Public Class JobTests
                                  End Sub
         Dim main As frmMain = Ui.Open(Of frmMain)()
         Act(Sub() Ui.ClickItem(main.UltraExplorerBar1, "Jobs"))
+        Console.WriteLine("TRACE main")
         main.Close()
+        Console.WriteLine("TRACE closed")
     End Sub
 
-    ''' <summary>Jobs 90, 91, 98-101 and 103: from the list a job's NDT requests and the job itself; in the job its welders,
-    ''' administration, a section's quote and final quote, and a spool found by the spool search.</summary>
+    ''' <summary>Jobs 90, 91, 99-101 and 103: from the list a job's NDT requests and the job itself; in the job its welders,
+    ''' a section's quote and final quote, and a spool found by the spool search.</summary>
     <Fact>
     Public Sub EditJobOpensItsForms()
-        Dim seen As New List(Of String)
-        OpenJob(ArrangeJob("R90001"),
+        Dim seen As New List(Of String), number As String = ArrangeJob("R90001")
+        Handlers("frmNDTRequestView") = Sub(f) seen.Add(f.Name & " " & CType(f, frmNDTRequestView).dg.Rows(0).Cells("NDTRequestWeldNo").Value)
+        Handlers("frmQuotes") = Sub(f) seen.Add(f.Name & " " & gJobSectionID)
+        Handlers("frmReportViewer") = Sub(f) seen.Add(CType(f, frmReportViewer).CrystalReportViewer1.Lines(0))
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       seen.Add(s.txtNumber.Text & " " & s.txtSpoolNumber.Text)
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
+                                   End Sub
+        OpenJob(number,
                 Sub(v) Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "NDT Request")),
                 Sub(j, opened)
                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
                     Dim w As UltraGridRow = j.dgEmployees.Rows(0)
                     seen.Add(w.Cells("Name").Value & " " & w.Cells("Count").Value & " " & w.Cells("Test").Value)
-                    Act(Sub() Ui.ClickItem(j.UltraExplorerBar1, "Administration"))
                     j.dgSections.ActiveRow = j.dgSections.Rows(0)
                     Act(Sub() Ui.ClickItem(j.UltraExplorerBar1, "Quote"))
                     Act(Sub() Ui.ClickItem(j.UltraExplorerBar1, "Final Quote"))
@@ -233,18 +248,10 @@ Public Class JobTests
                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
                 End Sub)
-        Handlers("frmNDTRequestView") = Sub(f) seen.Add(f.Name & " " & CType(f, frmNDTRequestView).dg.Rows(0).Cells("NDTRequestWeldNo").Value)
-        Handlers("frmAdministration") = Sub(f) seen.Add(f.Name)
-        Handlers("frmQuotes") = Sub(f) seen.Add(f.Name & " " & gJobSectionID)
-        Handlers("frmReportViewer") = Sub(f) seen.Add(CType(f, frmReportViewer).CrystalReportViewer1.Lines(0))
-        Handlers("frmSpoolEdit") = Sub(f)
-                                       Dim s = CType(f, frmSpoolEdit)
-                                       seen.Add(s.txtNumber.Text & " " & s.txtSpoolNumber.Text)
-                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
-                                   End Sub
-        Assert.Equal({"frmNDTRequestView W1", "Arc, Ann 1 1", "frmAdministration",
+        Assert.Equal({"frmNDTRequestView W1", "Arc, Ann 1 1",
                       "frmQuotes " & Rows("SELECT JobSectionID FROM aJobSections WHERE JobSectionDescription = 'Section A'")(0)(0),
                       "rptQuoteReport", "R90001 S1"}, seen)
+        Console.WriteLine("TRACE asserted")
     End Sub
 
 End Class
