@@ -189,10 +189,10 @@ Partial Public Class frmSpoolEdit
 
 
         ' Each weld of the source spool is inserted again under the new spool. The number, note,
-        ' status, completion date, NDT fields, drawing, process, procedure, order and type are
-        ' carried over. Hold, double-joint, PMI, QC and visual fields are reset to their defaults,
-        ' and the created date becomes now. A source spool with no welds inserts nothing. A DBNull
-        ' in any column that is read throws before that weld is inserted.
+        ' status, completion date, inspection, NDT fields and results, drawing, process, procedure,
+        ' both parts, order and type are carried over, and the created date becomes now. A source
+        ' spool with no welds inserts nothing. A DBNull in any column that is read throws before
+        ' that weld is inserted.
         For i = 0 To ds.Tables(0).Rows.Count - 1
 
             strWeldNumber = ds.Tables(0).Rows(i).Item("WeldNumber")
@@ -237,29 +237,29 @@ Partial Public Class frmSpoolEdit
                                             blnWeldHasHistory, _
                                             blnWeldIsActive, _
                                             dtmWeldCompleteDate, _
-                                            blnWeldIsOnHold, _
-                                            dtmWeldOnHoldDate, _
+                                            ds.Tables(0).Rows(i).Item("WeldIsInspected"), _
+                                            ds.Tables(0).Rows(i).Item("WeldInspectedDate"), _
                                             blnWeldIsNDTRequired, _
                                             lngWeldNDTID, _
                                             strWeldNDTReportLocation, _
                                             strWeldNDTReportName, _
-                                            blnWeldIsDoubleJointed, _
-                                            blnWeldPMIRequired, _
+                                            ds.Tables(0).Rows(i).Item("WeldNDTResultPass"), _
+                                            ds.Tables(0).Rows(i).Item("WeldNDTResultDNC"), _
                                             strWeldNumberDrawing, _
                                             lngWeldProcessID, _
                                             lngWeldProcedureID, _
-                                            lngWeldQCMapID, _
-                                            strWeldProcessBy, _
-                                            strWeldQCBy, _
-                                            strWeldVisualBy, _
-                                            lngWeldVisualMapID, _
-                                            strWeldNDTCode, _
-                                            lngWeldPMIMapID, _
-                                            strWeldPMPIBy, _
-                                            strWeldPMIReportLocation, _
-                                            strWeldPMIReportName, _
-                                            lngWeldIsDoubleJointed, _
-                                            strWeldPMICode, _
+                                            ds.Tables(0).Rows(i).Item("WeldPart1ID"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart1Description"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart1HeatNumber"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart1HeatCert"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart1Index"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart1BatchNumber"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart2ID"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart2Description"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart2HeatNumber"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart2HeatCert"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart2Index"), _
+                                            ds.Tables(0).Rows(i).Item("WeldPart2BatchNumber"), _
                                             strWeldOrder, _
                                             lngWeldTypeID)
 

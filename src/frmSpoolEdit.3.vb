@@ -454,10 +454,11 @@ Partial Public Class frmSpoolEdit
                             intUpperBound = strInventoryIDs.Length
 
                             ' Each picked inventory record becomes one job part carrying that
-                            ' record's heat number, heat certificate and batch number. The remnant
-                            ' number is left blank.
+                            ' record's heat number, heat certificate and batch number, and is taken
+                            ' off that record's own quantity. The remnant number is left blank.
                             For lngCounter = 0 To strInventoryIDs.Length - 1
                                 Try
+                                    ds.Clear()
                                     da.Fill(ds, strInventoryIDs(lngCounter))
                                 Catch ex As Exception
 
@@ -472,6 +473,7 @@ Partial Public Class frmSpoolEdit
                                 clsDatabaseFunctions.JobPartsInsert(ApplicationVariables.gPartID, ApplicationVariables.gJobID, strHeatNo, strHeatCert, strRemnantNo, strBatch, False, False, "", False, 0, 0, 0, 0, 0, False, False, dblLength, ApplicationVariables.gSpoolID, False, 0, 0)
 
                                 'Update new quantity
+                                dblQty = ds.Tables(0).Rows(0).Item("InventoryQuantityOnHand") - dblCalcQty
                                 clsDatabaseFunctions.InventoryUpdate(ds.Tables(0).Rows(0).Item("InventoryID"), dblQty)
                             Next
 

@@ -51,7 +51,7 @@ Public Class JobTests
                 Dim loading = New StackTrace().GetFrames().Where(Function(f) f.GetMethod().Name.EndsWith("_Load")).Select(Function(f) f.GetMethod().DeclaringType).ToList()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If frm.Visible AndAlso Not loading.Contains(frm.GetType()) AndAlso before.Add(frm) Then
-                        Dim h As Action(Of Form) = Nothing
+                        Dim h As Action(Of Form) = Nothing : Console.WriteLine("TRACE open " & frm.GetType().Name & " " & frm.Text)
                         Try
                             If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
                         Catch ex As Exception
@@ -252,6 +252,59 @@ Public Class JobTests
                       "frmQuotes " & Rows("SELECT JobSectionID FROM aJobSections WHERE JobSectionDescription = 'Section A'")(0)(0),
                       "rptQuoteReport", "R90001 S1"}, seen)
         Console.WriteLine("TRACE asserted")
+    End Sub
+
+    ''' <summary>Jobs 104-106 and 111-114 in a spool opened with "Edit Spool": its note saved, a surface test ticked,
+    ''' parts searched and added from two picked stock rows (each part with its row's heat, each row less the quantity),
+    ''' a part deleted, the spool copied with its weld and the copy revised.</summary>
+    <Fact>
+    Public Sub SpoolEditSavesTestsPartsCopyAndRevision()
+        Dim number As String = ArrangeJob("R90002"), seen As New List(Of String)
+        clsDatabaseFunctions.InventoryInsert(mPartID, 5, 0, False, 0, 0, 0, "S5", "CS5", "BS5")
+        clsDatabaseFunctions.InventoryInsert(mPartID, 3, 0, False, 0, 0, 0, "S3", "CS3", "BS3")
+        Handlers("MessageBoxForm") = Sub(f) Press(f, "Yes")
+        Handlers("frmInventorySelect") = Sub(f)
+                                             Dim i = CType(f, frmInventorySelect)
+                                             For Each heat As String In {"S5", "S3"}
+                                                 Edit(i.dg, RowOf(i.dg, "InventoryHeatNo", heat).Index, "CheckBoxColumn", True)
+                                             Next
+                                             Ui.ClickItem(i.UltraExplorerBar1, "Select")
+                                         End Sub
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       s.txtSpoolNote.Text = "Checked"
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Save")
+                                       seen.Add(s.lblMsg.Text)
+                                       Edit(s.dgSurface, RowOf(s.dgSurface, "TestID", mSurfaceID).Index, "CheckBoxColumn", True)
+                                       s.tbTabs.SelectedTab = s.tbTabs.Tabs(1)
+                                       s.txtPartNumber.Text = "FLG"
+                                       s.btnPartSearch.PerformClick()
+                                       seen.Add(s.cmbParts.Rows.Count)
+                                       s.cmbParts.Value = mPartID
+                                       s.txtPartQuantity.Text = "2"
+                                       Act(Sub() s.btnPartAdd.PerformClick())
+                                       s.dgParts.ActiveRow = RowOf(s.dgParts, "JobPartHeatCertificate", "CS5")
+                                       Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "Delete Part"))
+                                       s.tbTabs.SelectedTab = s.tbTabs.Tabs(0)
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Copy")
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Revision")
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
+                                   End Sub
+        OpenJob(number, Nothing, Sub(j, opened)
+                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
+                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
+                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
+                                 End Sub)
+
+        Dim job As String = "(SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "')"
+        Assert.Equal({"Spool saved", "1"}, seen)
+        Dim spools = Rows("SELECT SpoolID, SpoolNumber, SpoolRevision, SpoolNote FROM aSpools WHERE JobID = " & job & " ORDER BY SpoolID")
+        Assert.Equal("S1 0 Checked|Copy of S1 0 Checked|Copy of S1 1 Checked", String.Join("|", spools.Cast(Of DataRow).Select(Function(r) r(1) & " " & r(2) & " " & r(3))))
+        Assert.Equal(1L, CLng(Rows("SELECT COUNT(*) FROM aSpoolTests WHERE TestID = " & mSurfaceID & " AND SpoolID = " & spools(0)(0))(0)(0)))
+        Assert.Equal("H1 H2 S3", String.Join(" ", Rows("SELECT JobPartHeatNumber FROM aJobParts WHERE JobID = " & job & " ORDER BY JobPartID").Cast(Of DataRow).Select(Function(r) r(0))))
+        Assert.Equal("S5:3 S3:1", String.Join(" ", Rows("SELECT InventoryHeatNo, InventoryQuantityOnHand FROM aInventory WHERE InventoryHeatNo IN ('S5', 'S3') ORDER BY InventoryID").Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1))))
+        Dim copy As DataRow = Rows("SELECT * FROM aWelds WHERE SpoolID = " & spools(1)(0))(0)
+        Assert.Equal({"W1", "H1", "CH1", "BH1", "H2", "RPT-1", "True", "True"}, {copy("WeldNumber"), copy("WeldPart1HeatNumber"), copy("WeldPart1HeatCert"), copy("WeldPart1BatchNumber"), copy("WeldPart2HeatNumber"), copy("WeldNDTReportName"), CStr(CBool(copy("WeldIsInspected"))), CStr(CBool(copy("WeldNDTResultPass")))})
     End Sub
 
 End Class
