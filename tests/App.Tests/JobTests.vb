@@ -307,4 +307,75 @@ Public Class JobTests
         Assert.Equal({"W1", "H1", "CH1", "BH1", "H2", "RPT-1", "True", "True"}, {copy("WeldNumber"), copy("WeldPart1HeatNumber"), copy("WeldPart1HeatCert"), copy("WeldPart1BatchNumber"), copy("WeldPart2HeatNumber"), copy("WeldNDTReportName"), CStr(CBool(copy("WeldIsInspected"))), CStr(CBool(copy("WeldNDTResultPass")))})
     End Sub
 
+    ''' <summary>Adds a welder with the process and the root pass in the weld's add-row.</summary>
+    Private Shared Sub AddWelder(ByVal w As frmWeldEdit, ByVal welder As Integer)
+        w.dgEmployees.AddNewRow()
+        Dim row As Integer = w.dgEmployees.ActiveRow.Index
+        Edit(w.dgEmployees, row, "WeldEmployeeLinkEmployeeID", welder)
+        Edit(w.dgEmployees, row, "WeldEmployeeLinkProcessID", mProcessID)
+        Edit(w.dgEmployees, row, "WeldEmployeeLinkPassID", 1)
+    End Sub
+
+    ''' <summary>Jobs 101, 104, 108-110 and 115-121 from a spool added with "Add Spool": a new weld numbered W1 with its two
+    ''' parts' heats, welders with process and pass, an NDT test raising its request and, unticked, removing it, a copy
+    ''' numbered W2, a field weld FW1, then the weld edited again to swap its welder and repaired as RW1.</summary>
+    <Fact>
+    Public Sub WeldEditSavesCopiesRepairsAndTests()
+        Dim number As String = ArrangeJob("R90003"), seen As New List(Of String), welds As Integer = 0
+        Dim part As Long = Rows("SELECT MIN(JobPartID) FROM aJobParts WHERE JobPartHeatNumber = 'H1'")(0)(0)
+        Dim request As Func(Of String) = Function() Rows("SELECT COUNT(*) FROM aNDTRequest r INNER JOIN aWeldTests t ON r.WeldID = t.WeldID WHERE r.WeldID = " & gWeldID)(0)(0).ToString()
+        Handlers("frmWeldEdit") = Sub(f)
+                                      Dim w = CType(f, frmWeldEdit)
+                                      welds += 1
+                                      seen.Add(w.txtWeldNumber.Text)
+                                      If welds = 2 Then Ui.ClickItem(w.UltraExplorerBar1, "Save / Exit") : Return
+                                      If welds = 3 Then
+                                          seen.Add(w.txtPart1HeatNo.Text & " " & w.dgEmployees.Rows.Count)
+                                          w.dgEmployees.ActiveRow = w.dgEmployees.Rows(0)
+                                          Ui.ClickItem(w.UltraExplorerBar1, "Delete")
+                                          AddWelder(w, mWelder2)
+                                          Ui.ClickItem(w.UltraExplorerBar1, "Repair")
+                                          seen.Add(w.txtWeldNumber.Text)
+                                          Return
+                                      End If
+                                      w.cmbPart1.Value = part
+                                      w.cmbPart2.Value = part + 1
+                                      seen.Add(w.txtPart1HeatNo.Text & w.txtPart1HeatCert.Text & w.txtPart1Batch.Text & " " & w.txtPart2HeatNo.Text)
+                                      AddWelder(w, mWelder1)
+                                      Dim rt As Integer = RowOf(w.dgNDT, "TestDescription", "RT").Index
+                                      Edit(w.dgNDT, rt, "CheckBoxColumn", True)
+                                      seen.Add(w.lblMsg.Text & " " & request())
+                                      Edit(w.dgNDT, rt, "CheckBoxColumn", False)
+                                      seen.Add(request())
+                                      Ui.ClickItem(w.UltraExplorerBar1, "Save")
+                                      seen.Add(w.lblMsg.Text)
+                                      Ui.ClickItem(w.UltraExplorerBar1, "Copy")
+                                      seen.Add(w.txtWeldNumber.Text)
+                                  End Sub
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       s.txtSpoolNumber.Text = "S2"
+                                       s.txtSpoolDrawing.Text = "D-2"
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Save")
+                                       s.tbTabs.SelectedTab = s.tbTabs.Tabs(2)
+                                       Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "New Weld"))
+                                       Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "New Field"))
+                                       s.dgWelds.ActiveRow = RowOf(s.dgWelds, "WeldNumber", "W1")
+                                       Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "Edit Weld"))
+                                       s.tbTabs.SelectedTab = s.tbTabs.Tabs(0)
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
+                                   End Sub
+        OpenJob(number, Nothing, Sub(j, opened) Ui.ClickItem(j.UltraExplorerBar1, If(opened = 1, "Add Spool", "Exit")))
+
+        Assert.Equal({"W1", "H1CH1BH1 H2", "Weld Added to NDT Request Form. 1", "0", "Weld saved.", "W2", "FW1", "W1", "H1 1", "RW1"}, seen)
+        Dim spool As String = "(SELECT SpoolID FROM aSpools WHERE SpoolNumber = 'S2' AND SpoolDrawing = 'D-2')"
+        Assert.Equal("FW1 True False|RW1 True False|W1 False True|W2 True False", String.Join("|", Rows("SELECT WeldNumber, WeldIsActive, WeldHasHistory FROM aWelds WHERE SpoolID = " & spool & " ORDER BY WeldNumber").Cast(Of DataRow).Select(Function(r) r(0) & " " & CBool(r(1)) & " " & CBool(r(2)))))
+        Dim w1 As DataRow = Rows("SELECT * FROM aWelds WHERE WeldNumber = 'W1' AND SpoolID = " & spool)(0)
+        Assert.Equal({part, part + 1}, {CLng(w1("WeldPart1ID")), CLng(w1("WeldPart2ID"))})
+        Assert.Equal(w1("WeldOrder"), Rows("SELECT WeldOrder FROM aWelds WHERE WeldNumber = 'RW1' AND SpoolID = " & spool)(0)(0))
+        Assert.Equal(CStr(mWelder2), Rows("SELECT WeldEmployeeLinkEmployeeID FROM aWeldEmployeeLink WHERE WeldID = " & w1("WeldID"))(0)(0).ToString())
+        Assert.Equal(1L, CLng(Rows("SELECT COUNT(*) FROM aWeldEmployeeLink WHERE WeldID = " & w1("WeldID"))(0)(0)))
+        Assert.Equal(w1("WeldID").ToString(), Rows("SELECT JobPartWeld2 FROM aJobParts WHERE JobPartID = " & part)(0)(0).ToString())
+    End Sub
+
 End Class
