@@ -378,4 +378,45 @@ Public Class JobTests
         Assert.Equal(w1("WeldID").ToString(), Rows("SELECT JobPartWeld2 FROM aJobParts WHERE JobPartID = " & part)(0)(0).ToString())
     End Sub
 
+    ''' <summary>Saves a file dialog under path as the user does: the name typed, then the Save button.</summary>
+    Private Shared Sub SaveAs(ByVal dialog As Form, ByVal path As String)
+        All(dialog).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+        Press(dialog, "Save")
+    End Sub
+
+    Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(All(x)))
+    End Function
+
+    ''' <summary>Jobs 107, 122 and 123: "Traceability" from a spool builds two rows per weld with its welder, procedure and
+    ''' tests, and "Excel" writes them to the file picked.</summary>
+    <Fact>
+    Public Sub TraceabilityRowsPerWeldAndExcel()
+        Dim number As String = ArrangeJob("R90004"), file As String = Path.Combine(Path.GetTempPath(), "trace-" & Guid.NewGuid().ToString("N") & ".xls")
+        Dim shown As String = ""
+        Handlers("DialogForm") = Sub(f) SaveAs(f, file)
+        Handlers("frmTraceabilityView") = Sub(f)
+                                              Dim t = CType(f, frmTraceabilityView)
+                                              shown = String.Join("|", t.dg.Rows.Select(Function(r) r.Cells("TraceabilityWeldNumber").Value & " " & r.Cells("TraceabilityHeatNo").Value))
+                                              Act(Sub() Ui.ClickItem(t.UltraExplorerBar1, "Excel"))
+                                          End Sub
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "Traceability"))
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
+                                   End Sub
+        OpenJob(number, Nothing, Sub(j, opened)
+                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
+                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
+                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
+                                 End Sub)
+
+        Assert.Equal("W1 H1|W1 H2", shown)
+        Dim trace = Rows("SELECT TraceabilityWelderID1, TraceabilityProcedure, TraceabilityRT, TraceabilityPass1 FROM aTraceability WHERE JobID = (SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "')")
+        Assert.Equal("WA Default RT|WA Default RT", String.Join("|", trace.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2))))
+        Dim sheet As String = IO.File.ReadAllText(file)
+        Assert.Contains("Weld No.", sheet)
+        Assert.Contains("H2", sheet)
+    End Sub
+
 End Class
