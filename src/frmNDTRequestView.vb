@@ -428,17 +428,20 @@ Public Class frmNDTRequestView
 
     ''' <summary>
     ''' Each open request of the job is passed to NDTRequestUpdate by its first column before
-    ''' anything is shown. A label is only ever switched to "yes" here and never reset, so one row
-    ''' asking for a test is enough. InStr matches anywhere in the text, so a type such as "UT/RT"
-    ''' marks both labels.
+    ''' anything is shown, and the requests are read again for their test types. A label is only
+    ''' ever switched to "yes" here and never reset, so one row asking for a test is enough. InStr
+    ''' matches anywhere in the text, so a type such as "UT/RT" marks both labels.
     ''' </summary>
     Private Sub frmNDTRequestView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim dsNDTDetails As DataSet = clsDatabaseFunctions.NDTRequestGetDataset(0, False, False, gJobID)
 
-
         For x As Integer = 0 To dsNDTDetails.Tables(0).Rows.Count - 1
             clsDatabaseFunctions.NDTRequestUpdate(dsNDTDetails.Tables(0).Rows(x).Item(0))
+        Next
+        dsNDTDetails = clsDatabaseFunctions.NDTRequestGetDataset(0, False, False, gJobID)
+
+        For x As Integer = 0 To dsNDTDetails.Tables(0).Rows.Count - 1
             If InStr(dsNDTDetails.Tables(0).Rows(x).Item("NDTRequestNDTType"), "UT") > 0 Then
                 lblUT.Text = "UT : yes"
             End If

@@ -51,7 +51,7 @@ Public Class JobTests
                 Dim loading = New StackTrace().GetFrames().Where(Function(f) f.GetMethod().Name.EndsWith("_Load")).Select(Function(f) f.GetMethod().DeclaringType).ToList()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If frm.Visible AndAlso Not loading.Contains(frm.GetType()) AndAlso before.Add(frm) Then
-                        Dim h As Action(Of Form) = Nothing : Console.WriteLine("TRACE open " & frm.GetType().Name & " " & frm.Text)
+                        Dim h As Action(Of Form) = Nothing
                         Try
                             If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
                         Catch ex As Exception
@@ -113,7 +113,6 @@ Public Class JobTests
     <Fact>
     Public Sub NewJobsTakeTheSeedAndSave()
         Setup()
-        AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine("THREADEX " & e.Exception.ToString())
         Dim n As Integer = Seed(), seen As New List(Of String), jobs As Integer = 0
         Dim main As frmMain = Ui.Open(Of frmMain)()
         Handlers.Clear()
@@ -216,9 +215,7 @@ Public Class JobTests
                                  End Sub
         Dim main As frmMain = Ui.Open(Of frmMain)()
         Act(Sub() Ui.ClickItem(main.UltraExplorerBar1, "Jobs"))
-        Console.WriteLine("TRACE main")
         main.Close()
-        Console.WriteLine("TRACE closed")
     End Sub
 
     ''' <summary>Jobs 90, 91, 99-101 and 103: from the list a job's NDT requests and the job itself; in the job its welders,
@@ -249,9 +246,8 @@ Public Class JobTests
                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
                 End Sub)
         Assert.Equal({"frmNDTRequestView W1", "Arc, Ann 1 1",
-                      "frmQuotes " & Rows("SELECT JobSectionID FROM aJobSections WHERE JobSectionDescription = 'Section A'")(0)(0),
+                      "frmQuotes " & Rows("SELECT JobSectionID FROM aJobSections s INNER JOIN aJobs j ON s.JobID = j.JobID WHERE JobNumber = '" & number & "'")(0)(0),
                       "rptQuoteReport", "R90001 S1"}, seen)
-        Console.WriteLine("TRACE asserted")
     End Sub
 
     ''' <summary>Jobs 104-106 and 111-114 in a spool opened with "Edit Spool": its note saved, a surface test ticked,
@@ -417,6 +413,48 @@ Public Class JobTests
         Dim sheet As String = IO.File.ReadAllText(file)
         Assert.Contains("Weld No.", sheet)
         Assert.Contains("H2", sheet)
+    End Sub
+
+    ''' <summary>Jobs 91 and 124-129: "NDT Request" from the job list shows the open request filled from its weld, saves an
+    ''' OD typed in the grid and the header fields on the next click, exports the grid to Excel, shows the report and mails
+    ''' its PDF into the outbox as HTML. The body comes from RWSignature.htm beside the program (Application.StartupPath,
+    ''' the test host's folder here), so the shipped template is put through the form's own filling.</summary>
+    <Fact>
+    Public Sub NDTRequestsListEditsAndOutputs()
+        Dim number As String = ArrangeJob("R90005"), dir As String = Path.Combine(Path.GetTempPath(), "ndt-" & Guid.NewGuid().ToString("N"))
+        Dim files As New Queue(Of String)({Path.Combine(dir, "requests.xls"), Path.Combine(dir, "request.pdf")}), seen As New List(Of String)
+        Directory.CreateDirectory(dir)
+        DatabaseFixture.SetAppSetting("OutlookOutbox", Path.Combine(dir, "Outbox"))
+        Handlers("DialogForm") = Sub(f) SaveAs(f, files.Dequeue())
+        Handlers("frmReportViewer") = Sub(f) seen.Add(CType(f, frmReportViewer).CrystalReportViewer1.Text)
+        Handlers("frmNDTRequestView") = Sub(f)
+                                            Dim n = CType(f, frmNDTRequestView)
+                                            Dim r As UltraGridRow = n.dg.Rows(0)
+                                            seen.Add(n.lblRT.Text & " " & String.Join(" ", {"NDTRequestWeldNo", "NDTRequestSpoolNo", "NDTRequestWPS", "NDTRequestWelderCode", "NDTRequestWeldPass", "NDTRequestNDTType"}.Select(Function(k) r.Cells(k).Value)))
+                                            Edit(n.dg, 0, "NDTRequestOD", 168.3)
+                                            n.txtLocation.Text = "Bay 3"
+                                            n.txtVisual.Text = "50"
+                                            Act(Sub() Ui.ClickItem(n.UltraExplorerBar1, "Excel"))
+                                            Act(Sub() Ui.ClickItem(n.UltraExplorerBar1, "PDF"))
+                                            Act(Sub() Ui.ClickItem(n.UltraExplorerBar1, "Email"))
+                                            seen.Add(CStr(Ui.Invoke(n, "ParseContents", File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RWSignature.htm")))))
+                                            Ui.ClickItem(n.UltraExplorerBar1, "Exit")
+                                        End Sub
+        OpenJob(number, Sub(v) Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "NDT Request")), Sub(j, opened) Ui.ClickItem(j.UltraExplorerBar1, "Exit"))
+
+        Assert.Equal("RT : yes W1 S1 Default WA Root RT", seen(0))
+        Assert.Contains("TextRT: RT : yes", seen(1))
+        Dim request As DataRow = Rows("SELECT * FROM aNDTRequest WHERE NDTRequestJobID = (SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "')")(0)
+        Assert.Equal({"168.3", "Bay 3", "50"}, {CStr(request("NDTRequestOD")), CStr(request("NDTRequestLocation")), CStr(request("NDTRequestVisual"))})
+        Assert.Contains("W1", File.ReadAllText(Path.Combine(dir, "requests.xls")))
+        Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(dir, "Outbox"), "*.eml").Single())
+        Assert.Contains("Subject: Request NDT Test", mail)
+        Assert.Contains("/request.pdf", mail)
+        Assert.Contains("Content-Type: text/html", mail)
+        Assert.Contains("Requesting NDT test, see attached document.", seen(2))
+        Assert.Contains("admin@fabricator.example", seen(2))
+        Assert.DoesNotContain("!", seen(2))
+        Assert.StartsWith("%PDF", File.ReadAllText(Directory.GetFiles(Path.Combine(dir, "Outbox"), "request.pdf", SearchOption.AllDirectories).Single()))
     End Sub
 
 End Class
