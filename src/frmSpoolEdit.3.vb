@@ -412,9 +412,9 @@ Partial Public Class frmSpoolEdit
             End If
 
 
-            ' Only the first stock row that covers the need is used. dblQty is what that row has
-            ' left, for example 10 on hand less 2.5 needed gives 7.5. If no row covers the need,
-            ' blnFound stays False and no prompt is shown.
+            ' The first stock row that covers the need decides whether stock is offered. dblQty is
+            ' what a row has left, for example 10 on hand less 2.5 needed gives 7.5. If no row
+            ' covers the need, blnFound stays False and no prompt is shown.
             For lngCounter = 0 To dsAvailable.Tables(0).Rows.Count - 1
                 If dsAvailable.Tables(0).Rows(lngCounter).Item("InventoryQuantityOnHand") >= dblCalcQty Then
                     'Found row with enough quantity in stock

@@ -11,22 +11,13 @@ Public Class JobTests
         Return clsDatabaseFunctions.SQLExecuteDataset(sql).Tables(0).Rows
     End Function
 
-    ''' <summary>Clicks the button (or explorer item) of a form or control showing text, "&amp;" aside.</summary>
+    ''' <summary>Clicks the visible button of a form showing text, "&amp;" aside.</summary>
     Private Shared Sub Press(ByVal parent As Control, ByVal text As String)
-        For Each c As Control In parent.Controls
-            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text AndAlso c.Visible Then CType(c, Button).PerformClick() : Return
-        Next
-        For Each c As Control In parent.Controls
-            If c.Controls.Count > 0 AndAlso Find(c, text) Then Press(c, text) : Return
-        Next
-        Throw New ArgumentException("no button " & text)
+        All(parent).OfType(Of Button)().First(Function(b) b.Visible AndAlso b.Text.Replace("&", "") = text).PerformClick()
     End Sub
 
-    Private Shared Function Find(ByVal parent As Control, ByVal text As String) As Boolean
-        For Each c As Control In parent.Controls
-            If (TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text AndAlso c.Visible) OrElse Find(c, text) Then Return True
-        Next
-        Return False
+    Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(All(x)))
     End Function
 
     ''' <summary>Types a value into a grid cell as the user does; the grid raises its events.</summary>
@@ -379,10 +370,6 @@ Public Class JobTests
         All(dialog).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
         Press(dialog, "Save")
     End Sub
-
-    Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(All(x)))
-    End Function
 
     ''' <summary>Jobs 107, 122 and 123: "Traceability" from a spool builds two rows per weld with its welder, procedure and
     ''' tests, and "Excel" writes them to the file picked.</summary>
