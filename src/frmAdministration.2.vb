@@ -191,9 +191,8 @@ Partial Public Class frmAdministration
                 strSupplier = .Row.Cells(3).Value
                 strDeliveryDoc = .Row.Cells(4).Value
                 sngQuantity = .Row.Cells(5).Value
-                ' Column 6 is hidden in the layout and never read, so the receive document is
-                ' always sent empty.
-                strReceiveDoc = ""
+                ' Column 6 (part number) is hidden in the layout; its text is "" on a new row.
+                strReceiveDoc = .Row.Cells(6).Text
                 strHeatNbr = .Row.Cells(7).Value
                 strUsed = .Row.Cells(8).Value
                 sngSum = .Row.Cells(9).Value

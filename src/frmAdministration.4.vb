@@ -350,7 +350,7 @@ Partial Public Class frmAdministration
             ' e.Rows.
             llngID = CLng(dgVariations.ActiveRow.Cells(0).Value)
             ' Need to retroactively determine which charge type is being deleted (temporary solution).
-            llngTypeID = clsDatabaseFunctions.ChargeTypeCheck(CStr(dgVariations.ActiveRow.Cells(3).Value), "")
+            llngTypeID = clsDatabaseFunctions.ChargeTypeCheck(CStr(dgVariations.ActiveRow.Cells("ChargeTypeDescription").Value), "")
         Catch ex As Exception
 
         End Try
@@ -363,7 +363,7 @@ Partial Public Class frmAdministration
         Try
             ' Need to pass the ChargeTypeID as well for deletion.
             If llngID > 0 Then
-                clsDatabaseFunctions.HydroHourDelete(llngID, gJobID, llngTypeID)
+                clsDatabaseFunctions.VariationDelete(llngID, gJobID, llngTypeID)
             End If
 
         Catch ex As Exception

@@ -349,8 +349,9 @@ Partial Public Class frmAdministration
                                 dblAmount, dblCostEx, dblCostIn)
 
                         ' CInt rounds a fractional quantity to the nearest whole number, with
-                        ' halves going to the even number: 2.5 gives 2 and 3.5 gives 4.
-                        clsDatabaseFunctions.InventoryInsert(lngPartID, CInt(dblQty), intLocID, blnCertAtt, intRollNo, intSubRollNo, lngCertID, strHeatNo, strHeatCert, strCommentCode)
+                        ' halves going to the even number: 2.5 gives 2 and 3.5 gives 4. The stock goes
+                        ' to location intLocID; the roll and certificate values have no slot here.
+                        clsDatabaseFunctions.InventoryInsert(lngPartID, CInt(dblQty), 0, False, 0, 0, intLocID, strHeatNo, strHeatCert, "")
                     Else
                         ' Declining saves the row as not received. Reloading the grid then clears
                         ' the ticked box still shown on screen.

@@ -244,7 +244,7 @@ Partial Public Class frmJobEdit
         Dim dblPriceQuoted As Double = 0.0
 
         'Get hours
-        Dim dtsQuoteSummary As DataSet = clsDatabaseFunctions.QuoteSummaryGetDataset(ApplicationVariables.gJobID)
+        Dim dtsQuoteSummary As DataSet = clsDatabaseFunctions.QuoteSummaryGetDataset(ApplicationVariables.gJobSectionID)
 
         'Load hours
         If dtsQuoteSummary.Tables(0).Rows.Count > 0 Then
