@@ -448,8 +448,18 @@ Namespace Infragistics.Win.UltraWinGrid
                     If SameValue(p.Key, value) Then Return p.Value
                 Next
             End If
-            If Not String.IsNullOrEmpty(mFormat) AndAlso TypeOf value Is IFormattable Then Return CType(value, IFormattable).ToString(mFormat, Nothing)
+            If Not String.IsNullOrEmpty(mFormat) AndAlso TypeOf value Is IFormattable AndAlso Not FormatFails(value) Then Return CType(value, IFormattable).ToString(mFormat, Nothing)
             Return Convert.ToString(value)
+        End Function
+
+        Friend Function FormatFails(value As Object) As Boolean
+            If String.IsNullOrEmpty(mFormat) OrElse Not TypeOf value Is IFormattable Then Return False
+            Try
+                CType(value, IFormattable).ToString(mFormat, Nothing)
+                Return False
+            Catch ex As FormatException
+                Return True
+            End Try
         End Function
 
         Friend Shared Function SameValue(a As Object, b As Object) As Boolean

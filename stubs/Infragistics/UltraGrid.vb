@@ -613,7 +613,9 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Private Sub View_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
             Dim col = ColumnAt(CType(sender, DataGridView), e.ColumnIndex)
-            If col Is Nothing OrElse col.ValueList Is Nothing OrElse Not TypeOf CType(sender, DataGridView).Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn Then Return
+            If col Is Nothing OrElse Not TypeOf CType(sender, DataGridView).Columns(e.ColumnIndex) Is DataGridViewTextBoxColumn Then Return
+            ' Besides value lists: a format the value's type does not take (integer "d" on a decimal) shows the plain value.
+            If col.ValueList Is Nothing AndAlso Not col.FormatFails(e.Value) Then Return
             e.Value = col.DisplayText(e.Value)
             e.FormattingApplied = True
         End Sub

@@ -62,6 +62,13 @@ Friend Module GridUser
         Return said
     End Function
 
+    ''' <summary>Answers a save dialog with a file name.</summary>
+    Sub SaveAs(ByVal dialog As Form, ByVal file As String)
+        IO.File.Delete(file)
+        dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = file
+        dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+    End Sub
+
     ''' <summary>Clicks a message box button; gives the message.</summary>
     Function Press(ByVal frm As Form, ByVal button As String) As String
         Dim text = Ui.MessageText(frm)
@@ -250,6 +257,35 @@ Public Class AdministrationTests
         Delete(frm.dgAdminParts, 1)
         Assert.Equal(1, Sql(query).Count)
         frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GridNavigationShowsTheRow()
+        For Each task In {"Cut", "Fit"}
+            Run("INSERT INTO aWorkHours (WorkHourDate, WorkHourTask, WorkHourQuantity, ChargeTypeID, JobID, WorkHourName) VALUES ('2024-01-02', '" & task & "', 1, 1, 1209, '0')")
+        Next
+        Dim frm = Open(1209)
+        frm.tbTabControls.Tabs("Work Hours").Selected = True
+        Dim shown As New List(Of String)
+        For Each button In {frm.btnLast, frm.btnPrevious, frm.btnNext, frm.btnFirstRow}
+            button.PerformClick()
+            shown.Add(frm.txtRowIndex.Text)
+        Next
+        Assert.Equal({"2 of 2", "1 of 2", "2 of 2", "1 of 2"}, shown)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ExportExcelWritesTheTabsGridAndExitCloses()
+        Run("INSERT INTO aWorkHours (WorkHourDate, WorkHourTask, WorkHourQuantity, ChargeTypeID, JobID, WorkHourName) VALUES ('2024-01-02', 'Grind', 1, 1, 1210, '0')")
+        Dim frm = Open(1210)
+        frm.tbTabControls.Tabs("Work Hours").Selected = True
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "admin1210.xls")
+        Ui.Answer(Sub() Ui.ClickItem(frm.UltraExplorerBar2, "Export Excel"), Sub(dialog) SaveAs(dialog, file))
+        Assert.Contains("Grind", IO.File.ReadAllText(file))
+        Assert.Equal("Grid Exported Successfully...", frm.lblMsg.Text)
+        Ui.ClickItem(frm.UltraExplorerBar2, "Exit")
+        Assert.True(frm.IsDisposed)
     End Sub
 
 End Class
