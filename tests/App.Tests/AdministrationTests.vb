@@ -93,24 +93,39 @@ Public Class AdministrationTests
         Run("INSERT INTO aParts (PartID, PartNumber, PartDescription, PartIsActive, PartCategoryID) VALUES (1290, 'FL100', 'Flange 100', 1, 1290)")
     End Sub
 
-    Private Shared Function Open(ByVal job As Integer) As frmAdministration
-        If CInt(Sql("SELECT COUNT(*) FROM aJobs WHERE JobID = " & job)(0)(0)) = 0 Then Run("INSERT INTO xCompanies (CompanyID, CompanyCode, CompanyName, CompanyTypeID, CompanyIsActive) VALUES (" & job & ", 'C" & job & "', 'Acme Mining', 2, 1)")
-        If CInt(Sql("SELECT COUNT(*) FROM aJobs WHERE JobID = " & job)(0)(0)) = 0 Then Run("INSERT INTO aJobs (JobID, JobNumber, JobDescription, CompanyID) VALUES (" & job & ", 'R" & job & "', 'Pipe rack', " & job & ")")
-        gJobID = job
+    ''' <summary>A job of Acme Mining, chosen as frmJobView leaves it for frmJobEdit (gJobID).</summary>
+    Private Shared Sub MakeJob(ByVal n As Integer)
+        If CInt(Sql("SELECT COUNT(*) FROM aJobs WHERE JobID = " & n)(0)(0)) = 0 Then
+            Run("INSERT INTO xCompanies (CompanyID, CompanyCode, CompanyName, CompanyTypeID, CompanyIsActive) VALUES (" & n & ", 'C" & n & "', 'Acme Mining', 2, 1)")
+            Run("INSERT INTO aJobs (JobID, JobNumber, JobDescription, CompanyID) VALUES (" & n & ", 'R" & n & "', 'Pipe rack', " & n & ")")
+        End If
+        gJobID = n
+    End Sub
+
+    Private Shared Function Open(ByVal n As Integer) As frmAdministration
+        MakeJob(n)
         Return Ui.Open(Of frmAdministration)()
     End Function
 
     <Fact>
-    Public Sub LoadSeedsSummariesAndShowsTheJob()
-        Dim frm = Open(1201)
-        Assert.Equal("Job Number : R1201", frm.lblJobNumber.Text)
-        Assert.Equal("Customer : Acme Mining", frm.lblCustomer.Text)
-        Dim types = Sql("SELECT COUNT(*) FROM aChargeType")(0)(0)
-        Assert.Equal(types, Sql("SELECT COUNT(*) FROM aWorkSummary WHERE JobID = 1201")(0)(0))
-        Assert.Equal(1, frm.dgHydroSummary.Rows.Count)
-        Assert.Equal("Hydro Test", frm.dgHydroSummary.Rows(0).Cells(1).Value)
-        Assert.Equal("Total (ex gst) = $0.00", frm.lblTotalWork.Text)
-        frm.Close()
+    Public Sub AdministrationFromJobEditShowsTheJobAndSeedsSummaries()
+        MakeJob(1201)
+        gScreenX = 1024 : gScreenY = 768 ' as the start-up sets them
+        Dim job = Ui.Open(Of frmJobEdit)()
+        Dim shown As New List(Of String)
+        Ui.Answer(Sub() Ui.ClickItem(job.UltraExplorerBar1, "Administration"),
+                  Sub(f)
+                      Try
+                          Dim frm = CType(f, frmAdministration)
+                          shown.AddRange({frm.lblJobNumber.Text, frm.lblCustomer.Text, frm.lblTotalWork.Text, CStr(frm.dgHydroSummary.Rows.Count),
+                                          CStr(frm.dgHydroSummary.Rows(0).Cells(1).Value)})
+                      Finally
+                          f.Close()
+                      End Try
+                  End Sub)
+        job.Close()
+        Assert.Equal({"Job Number : R1201", "Customer : Acme Mining", "Total (ex gst) = $0.00", "1", "Hydro Test"}, shown)
+        Assert.Equal(Sql("SELECT COUNT(*) FROM aChargeType")(0)(0), Sql("SELECT COUNT(*) FROM aWorkSummary WHERE JobID = 1201")(0)(0))
     End Sub
 
     <Fact>

@@ -91,12 +91,16 @@ Public Class QuoteTests
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "quote1305.xls")
         Ui.Answer(Sub() Ui.ClickItem(job.UltraExplorerBar1, "Quote"),
                   Sub(frm)
-                      Dim quote = CType(frm, frmQuotes)
-                      Type(quote.dgDeMobilsation, -1, "QuoteDescription", "Crane")
-                      Type(quote.dgDeMobilsation, 0, "QuoteRate", "250", "QuoteUnit", "2")
-                      quote.TabControl.Tabs("Costing Total").Selected = True
-                      Ui.Answer(Sub() Ui.ClickItem(quote.UltraExplorerBar2, "Export Excel"), Sub(dialog) SaveAs(dialog, file))
-                      Ui.ClickItem(quote.UltraExplorerBar2, "Exit")
+                      Try
+                          Dim quote = CType(frm, frmQuotes)
+                          Type(quote.dgDeMobilsation, -1, "QuoteDescription", "Crane")
+                          Type(quote.dgDeMobilsation, 0, "QuoteRate", "250", "QuoteUnit", "2")
+                          quote.TabControl.Tabs("Costing Total").Selected = True
+                          Ui.Answer(Sub() Ui.ClickItem(quote.UltraExplorerBar2, "Export Excel"), Sub(dialog) SaveAs(dialog, file))
+                          Ui.ClickItem(quote.UltraExplorerBar2, "Exit")
+                      Finally
+                          frm.Close()
+                      End Try
                   End Sub)
         Assert.Equal(1305L, gJobSectionID)
         Assert.Contains("500", IO.File.ReadAllText(file))
