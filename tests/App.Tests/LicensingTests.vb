@@ -20,6 +20,11 @@ Public Class LicensingTests
         Return 0
     End Function
 
+    ' Stops the restart screen's countdown before it restarts the test host.
+    Private Shared Sub StopCountdown(ByVal frm As Form)
+        CType(frm.GetType().GetProperty("trm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Timer).Dispose()
+    End Sub
+
     Private Shared Sub FillDetails(ByVal frm As frmLicensing)
         frm.txtCompany.Text = "Acme Steel"
         frm.txtAddress.Text = "1 Forge Road"
@@ -63,6 +68,7 @@ Public Class LicensingTests
             Ui.Answer(Sub() mdlStartUp.Main(),
                       Sub(frm)
                           seen.Add(frm.GetType().Name & ":" & Ui.MessageText(frm))
+                          If TypeOf frm Is frmRestartScreen Then StopCountdown(frm)
                           If TypeOf frm Is frmLicensing Then
                               FillDetails(frm)
                               Ui.Answer(Sub() CType(frm, frmLicensing).btn30Trial.PerformClick(), Sub(box) seen.Add(box.Text & ":" & Ui.MessageText(box)))
@@ -168,8 +174,7 @@ Public Class LicensingTests
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        ' Stop the countdown before it restarts the test host.
-        CType(frm.GetType().GetProperty("trm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Timer).Dispose()
+        StopCountdown(frm)
         Assert.Equal("Program will restart in 9 seconds", frm.lblmsg.Text)
         frm.Close()
     End Sub
