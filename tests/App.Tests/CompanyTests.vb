@@ -11,36 +11,22 @@ Public Class CompanyTests
         DatabaseFixture.SetAppSetting("DefaultPicturePath", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "cross.jpg"))
     End Sub
 
-    ''' <summary>Ui.Answer; a failure in use is raised after the action, also where the program's own Try would swallow it.</summary>
-    Private Shared Sub Answer(ByVal action As Action, ByVal use As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Ui.Answer(action,
-            Sub(frm)
-                Try
-                    use(frm)
-                Catch ex As Exception
-                    If failure Is Nothing Then failure = ex
-                End Try
-            End Sub)
-        If failure IsNot Nothing Then Throw failure
-    End Sub
-
     ''' <summary>Clicks the main window's item and hands the form it opens to use.</summary>
     Private Shared Sub FromMain(ByVal item As String, ByVal use As Action(Of Form))
         Dim main As frmMain = Ui.Open(Of frmMain)()
-        Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, item), use)
+        Ui.Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, item), use)
         main.Close()
     End Sub
 
     ''' <summary>Clicks an explorer bar item of a group; the form it opens is handed to use.</summary>
     Private Shared Sub Click(ByVal bar As UltraExplorerBar, ByVal group As String, ByVal item As String, Optional ByVal use As Action(Of Form) = Nothing)
         Dim button As Button = bar.Controls.OfType(Of Button)().First(Function(b) b.Text = item AndAlso CType(b.Tag, UltraExplorerBarItem).Group.Text = group)
-        Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
+        Ui.Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
     End Sub
 
     ''' <summary>Clicks a button; the form it opens (a message box too) is handed to use.</summary>
     Private Shared Sub Press(ByVal button As Button, Optional ByVal use As Action(Of Form) = Nothing)
-        Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
+        Ui.Answer(Sub() button.PerformClick(), If(use, Sub(frm) Return))
     End Sub
 
     ''' <summary>Answers a message box with the button showing text.</summary>
@@ -113,7 +99,7 @@ Public Class CompanyTests
                 view.dg.ActiveRow = view.dg.Rows.First(Function(r) CStr(r.Cells("CompanyCode").Value) = "STF")
                 Ui.Invoke(view, "dg_Click", view.dg, EventArgs.Empty)
                 view.dgEmployee.ActiveRow = view.dgEmployee.Rows.Single()
-                Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty),
+                Ui.Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty),
                        Sub(edit) opened = CType(edit, frmContactEdit).txtCode.Text)
             End Sub)
         Assert.Equal("STF", opened)
@@ -221,7 +207,7 @@ Public Class CompanyTests
                 view.dg.ActiveRow = view.dg.Rows.First(Function(r) CStr(r.Cells("CompanyCode").Value) = code)
                 Ui.Invoke(view, "dg_Click", view.dg, EventArgs.Empty)
                 view.dgEmployee.ActiveRow = view.dgEmployee.Rows(0)
-                Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty), Sub(edit) use(CType(edit, frmContactEdit)))
+                Ui.Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty), Sub(edit) use(CType(edit, frmContactEdit)))
             End Sub)
     End Sub
 
@@ -350,7 +336,7 @@ Public Class CompanyTests
                         Dim procedure As frmEmployeeProcedures = CType(frm, frmEmployeeProcedures)
                         Assert.Equal("Pat, WLD", procedure.txtName.Text)
                         procedure.cmbProcedures.Text = "Default"
-                        Answer(Sub() procedure.dtExpireDate.Value = Today.AddDays(-1), Sub(box) message = Ui.MessageText(box))
+                        Ui.Answer(Sub() procedure.dtExpireDate.Value = Today.AddDays(-1), Sub(box) message = Ui.MessageText(box))
                         Assert.Equal(Today, CDate(procedure.dtExpireDate.Value).Date)
                         procedure.dtExpireDate.Value = Today.AddYears(1)
                         Press(procedure.btnSaveExit)

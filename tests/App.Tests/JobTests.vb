@@ -32,33 +32,13 @@ Public Class JobTests
     ''' <summary>What to do with each form (by type name) that an action opens; handlers open further forms through Act.</summary>
     Private Shared ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
 
-    ''' <summary>Runs action, handing every form it opens (modal or message box) to the handler of its type once
-    ''' its Load has run (a Load that pumps messages would otherwise hand it over half loaded), then closing it.</summary>
+    ''' <summary>Runs action, handing every form it opens (modal or message box) to the handler of its type.</summary>
     Private Shared Sub Act(ByVal action As Action)
-        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim timer As New Timer With {.Interval = 50}, failure As Exception = Nothing
-        AddHandler timer.Tick,
-            Sub()
-                Dim loading = New StackTrace().GetFrames().Where(Function(f) f.GetMethod().Name.EndsWith("_Load")).Select(Function(f) f.GetMethod().DeclaringType).ToList()
-                For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If frm.Visible AndAlso Not loading.Contains(frm.GetType()) AndAlso before.Add(frm) Then
-                        Dim h As Action(Of Form) = Nothing
-                        Try
-                            If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
-                        Catch ex As Exception
-                            If failure Is Nothing Then failure = ex
-                        End Try
-                        If Not frm.IsDisposed Then frm.Close()
-                    End If
-                Next
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw New InvalidOperationException(failure.Message, failure)
+        Ui.Answer(action,
+            Sub(frm)
+                Dim h As Action(Of Form) = Nothing
+                If Handlers.TryGetValue(frm.GetType().Name, h) Then h(frm)
+            End Sub)
     End Sub
 
     Private Shared mReady As Boolean

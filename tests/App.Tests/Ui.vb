@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports System.Collections.Generic
 Imports System.Reflection
 
@@ -7,16 +8,22 @@ Imports System.Reflection
 ''' </summary>
 Public Module Ui
 
-    ''' <summary>Runs action; each form it opens is passed to onOpen (which may close it) and then closed.</summary>
+    ''' <summary>Runs action; each form it opens is passed to onOpen (which may close it) once its Load has run
+    ''' (a Load that pumps messages would otherwise hand it over half loaded), and then closed. A failure in onOpen
+    ''' is raised after the action, also where the program's own Try would swallow it.</summary>
     Public Sub Answer(ByVal action As Action, ByVal onOpen As Action(Of Form))
         Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim timer As New Timer With {.Interval = 50}
+        Dim timer As New Timer With {.Interval = 50}, failure As Exception = Nothing
         AddHandler timer.Tick,
             Sub()
+                Dim loading = New StackTrace().GetFrames().Where(Function(f) f.GetMethod().Name.EndsWith("_Load")).Select(Function(f) f.GetMethod().DeclaringType).ToList()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If Not before.Contains(frm) AndAlso frm.Visible Then
-                        before.Add(frm)
-                        onOpen(frm)
+                    If frm.Visible AndAlso Not loading.Contains(frm.GetType()) AndAlso before.Add(frm) Then
+                        Try
+                            onOpen(frm)
+                        Catch ex As Exception
+                            If failure Is Nothing Then failure = ex
+                        End Try
                         If Not frm.IsDisposed Then frm.Close()
                     End If
                 Next
@@ -28,6 +35,7 @@ Public Module Ui
             timer.Stop()
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw New InvalidOperationException(failure.Message, failure)
     End Sub
 
     ''' <summary>The text of a message box form (Mono keeps it in a private field).</summary>
