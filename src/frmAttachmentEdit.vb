@@ -1,4 +1,6 @@
 Public Class frmAttachmentEdit
+    ' The owner of the attachment being edited, read when the form loads.
+    Dim intForeignID As Integer
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.Close()
@@ -22,8 +24,7 @@ Public Class frmAttachmentEdit
         If ApplicationVariables.gAttachmentID = 0 Then
             clsDatabaseFunctions.AttachmentInsert(txtFileName.Text, CInt(cmbType.Value), ApplicationVariables.gAttachmentForiegnID)
         Else
-            Dim ds As DataSet = clsDatabaseFunctions.AttachmentGetDataset(ApplicationVariables.gAttachmentID)
-            clsDatabaseFunctions.AttachmentUpdate(ApplicationVariables.gAttachmentID, txtFileName.Text, CInt(cmbType.Value), ds.Tables(0).Rows(0)(1))
+            clsDatabaseFunctions.AttachmentUpdate(ApplicationVariables.gAttachmentID, txtFileName.Text, CInt(cmbType.Value), intForeignID)
         End If
 
         Me.Close()
@@ -35,9 +36,10 @@ Public Class frmAttachmentEdit
         cmbType.ValueMember = "AttachmentTypeID"
         cmbType.DataBind()
 
-        ' Fields are read by position: column 3 holds the file name, column 4 the type ID.
+        ' Fields are read by position: column 1 holds the owner, 3 the file name, 4 the type ID.
         If ApplicationVariables.gAttachmentID > 0 Then
             Dim ds As DataSet = clsDatabaseFunctions.AttachmentGetDataset(ApplicationVariables.gAttachmentID)
+            intForeignID = ds.Tables(0).Rows(0)(1)
             txtFileName.Text = ds.Tables(0).Rows(0)(3)
             cmbType.Value = ds.Tables(0).Rows(0)(4)
         End If
