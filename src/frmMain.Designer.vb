@@ -40,6 +40,7 @@ Partial Class frmMain
         Dim UltraExplorerBarItem13 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         Dim UltraExplorerBarItem14 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         Dim UltraExplorerBarItem15 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
+        Dim UltraExplorerBarItem29 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         Dim UltraExplorerBarGroup4 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup
         Dim UltraExplorerBarItem16 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         Dim UltraExplorerBarItem17 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
@@ -55,12 +56,13 @@ Partial Class frmMain
         Dim UltraExplorerBarItem27 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         Dim UltraExplorerBarItem28 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
         Me.UltraExplorerBar1 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+        Me.pnlForm = New System.Windows.Forms.Panel
         CType(Me.UltraExplorerBar1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'UltraExplorerBar1
         '
-        Me.UltraExplorerBar1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.UltraExplorerBar1.Dock = System.Windows.Forms.DockStyle.Left
         UltraExplorerBarItem1.Key = "Jobs"
         UltraExplorerBarItem1.Text = "Jobs"
         UltraExplorerBarItem28.Key = "Orders"
@@ -120,13 +122,15 @@ Partial Class frmMain
         UltraExplorerBarItem20.Text = "Import CSV"
         UltraExplorerBarItem21.Key = "MYOB Test"
         UltraExplorerBarItem21.Text = "MYOB Test"
+        UltraExplorerBarItem29.Key = "Import Parts"
+        UltraExplorerBarItem29.Text = "Import Parts"
         UltraExplorerBarItem22.Key = "Licensing"
         UltraExplorerBarItem22.Text = "Licensing"
         UltraExplorerBarItem23.Key = "Active Code Creator"
         UltraExplorerBarItem23.Text = "Active Code Creator"
         UltraExplorerBarItem24.Key = "About"
         UltraExplorerBarItem24.Text = "About"
-        UltraExplorerBarGroup4.Items.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem() {UltraExplorerBarItem16, UltraExplorerBarItem17, UltraExplorerBarItem18, UltraExplorerBarItem19, UltraExplorerBarItem20, UltraExplorerBarItem21, UltraExplorerBarItem22, UltraExplorerBarItem23, UltraExplorerBarItem24})
+        UltraExplorerBarGroup4.Items.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem() {UltraExplorerBarItem16, UltraExplorerBarItem17, UltraExplorerBarItem18, UltraExplorerBarItem19, UltraExplorerBarItem20, UltraExplorerBarItem21, UltraExplorerBarItem29, UltraExplorerBarItem22, UltraExplorerBarItem23, UltraExplorerBarItem24})
         UltraExplorerBarGroup4.Key = "System"
         UltraExplorerBarGroup4.Text = "System"
         Me.UltraExplorerBar1.Groups.AddRange(New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup() {UltraExplorerBarGroup1, UltraExplorerBarGroup2, UltraExplorerBarGroup3, UltraExplorerBarGroup4})
@@ -135,11 +139,20 @@ Partial Class frmMain
         Me.UltraExplorerBar1.Size = New System.Drawing.Size(240, 700)
         Me.UltraExplorerBar1.TabIndex = 0
         '
+        'pnlForm
+        '
+        Me.pnlForm.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlForm.Location = New System.Drawing.Point(240, 0)
+        Me.pnlForm.Name = "pnlForm"
+        Me.pnlForm.Size = New System.Drawing.Size(784, 700)
+        Me.pnlForm.TabIndex = 1
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(240, 700)
+        Me.ClientSize = New System.Drawing.Size(1024, 700)
+        Me.Controls.Add(Me.pnlForm)
         Me.Controls.Add(Me.UltraExplorerBar1)
         Me.Name = "frmMain"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -149,4 +162,5 @@ Partial Class frmMain
 
     End Sub
     Friend WithEvents UltraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+    Friend WithEvents pnlForm As System.Windows.Forms.Panel
 End Class

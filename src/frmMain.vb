@@ -61,6 +61,12 @@ Public Class frmMain
                 frm = New frmImportCSV
             Case "MYOB Test"
                 frm = New FRMMYOBTEST
+            Case "Import Parts"
+                ' Parts and their categories come from MYOB's items, as the company views import their cards.
+                Dim myob As New clsMYOB
+                myob.ImportParts()
+                MsgBox("Data Import Complete...", MsgBoxStyle.Information, e.Item.Text)
+                Exit Sub
             Case "Licensing"
                 frm = New frmLicensing
             Case "Active Code Creator"
@@ -70,7 +76,20 @@ Public Class frmMain
             Case Else
                 Exit Sub
         End Select
-        frm.ShowDialog()
+        ' The list views (borderless, made to fill a main window) show in pnlForm one at a time;
+        ' the others keep their border and are dialogs.
+        If frm.FormBorderStyle = FormBorderStyle.None Then
+            For Each shown As Form In pnlForm.Controls.OfType(Of Form)().ToList()
+                shown.Close()
+            Next
+            frm.TopLevel = False
+            frm.WindowState = FormWindowState.Normal
+            frm.Dock = DockStyle.Fill
+            pnlForm.Controls.Add(frm)
+            frm.Show()
+        Else
+            frm.ShowDialog()
+        End If
     End Sub
 
 End Class

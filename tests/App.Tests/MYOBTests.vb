@@ -65,7 +65,7 @@ Public Class MYOBFixture
 End Class
 
 ''' <summary>
-''' MYOB imports (jobs 59-61 from frmCompanyView's "Data Import" items, 86 from frmMYOBTest) against the stand-in.
+''' MYOB imports (jobs 59-61 from frmCompanyView's "Data Import" items, 86 from frmMYOBTest, parts from frmMain) against the stand-in.
 ''' </summary>
 <Collection("app")>
 Public Class MYOBTests
@@ -128,6 +128,21 @@ Public Class MYOBTests
         Import("MYOB Test", "Import Employees")
         row = Assert.Single(clsDatabaseFunctions.SQLExecuteDataset(String.Format(sql, "Fitter")).Tables(0).Rows)
         Assert.Equal({"", "", "1", staff}, row.ItemArray.Select(Function(v) CStr(v)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub PartsImportFromTheMainWindowIsFoundByThePartsSearch()
+        myob.Execute("INSERT INTO Items (ItemID, ItemNumber, ItemName, ItemDescription, CustomField3) VALUES " &
+                     "(401, 'P-401', 'Flange 401', 'Flange', 'Cat 401;5'), (402, 'P-402', 'Gasket 402', 'Gasket', 'Cat 401')")
+        Dim main As frmMain = Ui.Open(Of frmMain)()
+        Ui.Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, "Import Parts"), Sub(box) Assert.Equal("Data Import Complete...", Ui.MessageText(box)))
+        main.Close()
+        Dim ps As frmPartsSelect = Ui.Open(Of frmPartsSelect)()
+        ps.txtNumber.Text = "P-40"
+        ps.btnSearch.PerformClick()
+        Assert.Equal({"P-401 Flange Cat 401", "P-402 Gasket Cat 401"},
+                     ps.dg.Rows.Select(Function(r) String.Join(" ", r.Cells("PartNumber").Value, r.Cells("PartDescription").Value, r.Cells("PartCategoryDescription").Value)))
+        ps.Close()
     End Sub
 
     <Fact>

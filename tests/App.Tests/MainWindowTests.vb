@@ -26,4 +26,17 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    <Fact>
+    Public Sub ListViewsShowInsideTheMainWindowOneAtATime()
+        Dim main As frmMain = Ui.Open(Of frmMain)()
+        Ui.ClickItem(main.UltraExplorerBar1, "Departments")
+        Dim first As Form = Assert.Single(main.pnlForm.Controls.OfType(Of Form)())
+        Assert.IsType(Of frmDepartmentView)(first)
+        Assert.True(first.Visible And Not first.TopLevel)
+        Ui.ClickItem(main.UltraExplorerBar1, "Customers")
+        Assert.IsType(Of frmCompanyView)(Assert.Single(main.pnlForm.Controls.OfType(Of Form)()))
+        Assert.True(first.IsDisposed)
+        main.Close()
+    End Sub
+
 End Class

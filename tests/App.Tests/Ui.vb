@@ -8,13 +8,13 @@ Imports System.Reflection
 ''' </summary>
 Public Module Ui
 
-    ''' <summary>Runs action; each form it opens is passed to onOpen (which may close it) once its Load has run
+    ''' <summary>Runs action; each form it opens or shows is passed to onOpen (which may close it) once its Load has run
     ''' (a Load that pumps messages would otherwise hand it over half loaded), and then closed. A failure in onOpen
     ''' is raised after the action, also where the program's own Try would swallow it.</summary>
     Public Sub Answer(ByVal action As Action, ByVal onOpen As Action(Of Form))
         Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim timer As New Timer With {.Interval = 50}, failure As Exception = Nothing
-        AddHandler timer.Tick,
+        Dim scan As Action =
             Sub()
                 Dim loading = New StackTrace().GetFrames().Where(Function(f) f.GetMethod().Name.EndsWith("_Load")).Select(Function(f) f.GetMethod().DeclaringType).ToList()
                 For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -28,9 +28,13 @@ Public Module Ui
                     End If
                 Next
             End Sub
+        AddHandler timer.Tick, Sub() scan()
         timer.Start()
         Try
             action()
+            ' A form the action shows inside another one (frmMain's list views) is handed over once the action returns.
+            timer.Stop()
+            scan()
         Finally
             timer.Stop()
             timer.Dispose()
