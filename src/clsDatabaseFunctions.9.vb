@@ -230,7 +230,7 @@ Partial Public Class clsDatabaseFunctions
         dtaOrders.Fill(dstOrders, strNumber, strDescription)
 
         If dstOrders.Tables(0).Rows.Count > 0 Then
-            ' When several orders match, only the first row's OrderID is used. When none match,
+            ' When several orders match, the newest (first row) OrderID is used. When none match,
             ' the Int64 default of 0 is returned, so 0 means not found.
             lngOrderID = dstOrders.Tables(0).Rows(0).Item("OrderID")
         End If

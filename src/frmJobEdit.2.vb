@@ -300,6 +300,7 @@ Partial Public Class frmJobEdit
                 cmbSupervisor.Value = dtsJob.Tables(0).Rows(0).Item(14)
 
                 'Refresh rate
+                If dgSections.Rows.Count > 0 Then ApplicationVariables.gJobSectionID = dgSections.Rows(0).Cells(0).Value Else ApplicationVariables.gJobSectionID = 0
                 QuotePrice()
 
             End If
@@ -453,9 +454,10 @@ Partial Public Class frmJobEdit
             Dim strSeedNumber As String = Mid(aryString(0), 2)
             ' The first character (the G or R job type) is dropped and only the text before any
             ' underscore is used. For example, "G00042_A" gives "00042", which is stored as seed
-            ' 43. Non-numeric text throws and leaves the stored seed unchanged.
+            ' 43. Non-numeric text throws and leaves the stored seed unchanged. Only a job not yet
+            ' saved (gJobID 0) moves it, so re-saving an older job does not move it back.
             intSeed = CInt(strSeedNumber) + 1
-            Call clsDatabaseFunctions.DefaultUpdate(intSeedID, "Seed Number", intSeed)
+            If ApplicationVariables.gJobID = 0 Then Call clsDatabaseFunctions.DefaultUpdate(intSeedID, "Seed Number", intSeed)
         Catch exError As Exception
             'Eat it needed so I can add an alpha person number
         End Try

@@ -2,9 +2,9 @@ Public Class frmJobView
 
     Private Sub PopulateDG(ByVal strNumber As String, ByVal strDescription As String)
 
-        ' When a number is typed, the radio filter is skipped and job type 5 is passed with the
-        ' typed text.
-        Dim intJobType As Integer = 5
+        ' When a number is typed, the radio filter is skipped and no status (0) is passed with the
+        ' typed text, as View All does.
+        Dim intJobType As Integer = 0
 
         ' With no number, the checked radio supplies the number prefix and type code; View All
         ' leaves the number empty and passes 0.

@@ -179,8 +179,8 @@ Public Class frmOrderEdit
             clsDatabaseFunctions.OrdersUpdate(gOrderID, strDescription, 0, blnComplete)
         Else
             clsDatabaseFunctions.OrdersInsert(strDescription, strNumber, dtOrderDate, 0, blnComplete)
-            ' The new order's ID is found from its number and description, so those two values
-            ' must single out the row just inserted.
+            ' The new order's ID is found from its number and description; the newest match is
+            ' the row just inserted.
             gOrderID = clsDatabaseFunctions.OrdersGetID(strNumber, strDescription)
         End If
 

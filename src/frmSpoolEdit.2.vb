@@ -124,7 +124,7 @@ Partial Public Class frmSpoolEdit
 
                 Dim SpoolData As DataSet
                 ' The new ID is found again by job, spool number and drawing, and the first row is
-                ' taken. This depends on that combination matching only the spool just inserted.
+                ' taken: the newest, the spool just inserted, not an older revision.
                 SpoolData = clsDatabaseFunctions.SpoolsGetDataset(gJobID, strSpoolNumber, strSpoolDrawing)
                 gSpoolID = SpoolData.Tables(0).Rows(0).Item("SpoolID")
                 SpoolData.Clear()

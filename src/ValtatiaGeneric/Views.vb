@@ -440,7 +440,7 @@ Namespace ValtatiaGeneric
     Public Class avwSpoolsDataAdapter : Inherits DataAdapterBase
         Public Function Fill(ds As DataSet, JobID As Object, Number As Object, Drawing As Object) As Integer
             Return Query(ds, "SpoolID, SpoolNumber, SpoolDrawing, SpoolDate, SpoolRevision, SpoolStatusID",
-                         "JobID, SpoolNumber%, SpoolDrawing%", JobID, Number, Drawing)
+                         "JobID, SpoolNumber%, SpoolDrawing% | ORDER BY SpoolID DESC", JobID, Number, Drawing)
         End Function
     End Class
 
@@ -568,7 +568,7 @@ Namespace ValtatiaGeneric
     Public Class avwOrderGetIDDataAdapter : Inherits DataAdapterBase
         Public Function Fill(ds As DataSet, Number As Object, Description As Object) As Integer
             Return Query(ds, "OrderID",
-                         "OrderNumber?, OrderDescription?", Number, Description)
+                         "OrderNumber?, OrderDescription? | ORDER BY OrderID DESC", Number, Description)
         End Function
     End Class
 

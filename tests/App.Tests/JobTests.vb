@@ -424,4 +424,66 @@ Public Class JobTests
         Assert.StartsWith("%PDF", File.ReadAllText(Directory.GetFiles(Path.Combine(dir, "Outbox"), "request.pdf", SearchOption.AllDirectories).Single()))
     End Sub
 
+    ''' <summary>Job 87: a job number typed in the list finds that active job.</summary>
+    <Fact>
+    Public Sub TypedNumberFindsTheActiveJob()
+        Dim number As String = ArrangeJob("R90006"), shown As String = Nothing
+        OpenJob(number, Sub(v)
+                            v.txtNumber.Text = number
+                            Press(v, "Search")
+                            shown = String.Join(",", v.dg.Rows.Select(Function(r) CStr(r.Cells("JobNumber").Value)))
+                        End Sub, Sub(j, opened) Ui.ClickItem(j.UltraExplorerBar1, "Exit"))
+        Assert.Equal(number, shown)
+    End Sub
+
+    ''' <summary>Job 92: after "New R Job" is left, saving an older job does not move the seed.</summary>
+    <Fact>
+    Public Sub SavingAnOlderJobKeepsTheSeed()
+        Dim number As String = ArrangeJob("R90007"), n As Integer = Seed(), saved As String = Nothing
+        OpenJob(number, Sub(v) Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "New R Job")),
+                Sub(j, opened)
+                    If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Save") : saved = j.lblMsg.Text
+                    Ui.ClickItem(j.UltraExplorerBar1, "Exit")
+                End Sub)
+        Assert.Equal("Status : Job Saved", saved)
+        Assert.Equal(n, Seed())
+    End Sub
+
+    ''' <summary>Jobs 90/99: an opened job shows the quote of its first section; the next, with no section, $0.00.</summary>
+    <Fact>
+    Public Sub OpenedJobShowsItsOwnQuotePrice()
+        Dim quoted As String = ArrangeJob("R90008"), seen As New List(Of String)
+        clsDatabaseFunctions.QuoteSummaryInsert(1000, 0, 0, 0, 0, 0, 0, 50, 0, 0, 20, 0, Rows("SELECT JobSectionID FROM aJobSections s INNER JOIN aJobs j ON s.JobID = j.JobID WHERE JobNumber = '" & quoted & "'")(0)(0))
+        clsDatabaseFunctions.JobInsert("R90009", "0", "", "No sections", Now, 1, 1, 1, "", mCustomerID, 0, "", "", mWelder2, False, "", False, "")
+        OpenJob("R90009", Sub(v)
+                              v.dg.ActiveRow = RowOf(v.dg, "JobNumber", quoted)
+                              Act(Sub() Ui.ClickItem(v.UltraExplorerBar1, "Edit Job"))
+                          End Sub,
+                Sub(j, opened)
+                    seen.Add(j.lblLabourEquipment.Text & " " & j.lblMaterial.Text)
+                    Ui.ClickItem(j.UltraExplorerBar1, "Exit")
+                End Sub)
+        Assert.Equal({"$1,020.00 $50.00", "$0.00 $0.00"}, seen)
+    End Sub
+
+    ''' <summary>Job 106: after "Revision" the next "Save" writes the new revision; the old one stays as it was.</summary>
+    <Fact>
+    Public Sub SpoolRevisionThenSaveKeepsTheOldRevision()
+        Dim number As String = ArrangeJob("R90010")
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Revision")
+                                       s.txtSpoolNote.Text = "Rev 1"
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Save")
+                                       Ui.ClickItem(s.UltraExplorerBar1, "Exit")
+                                   End Sub
+        OpenJob(number, Nothing, Sub(j, opened)
+                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
+                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
+                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
+                                 End Sub)
+        Dim spools = Rows("SELECT SpoolNumber, SpoolRevision, SpoolNote FROM aSpools WHERE JobID = (SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "') ORDER BY SpoolID")
+        Assert.Equal("S1 0 |S1 1 Rev 1", String.Join("|", spools.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2))))
+    End Sub
+
 End Class

@@ -185,4 +185,19 @@ Public Class OrderTests
         frm.Close()
     End Sub
 
+    ''' <summary>Job 152: a new order with the number and description of an earlier one is saved again as itself.</summary>
+    <Fact>
+    Public Sub SavedOrderStaysOnTheNewOrder()
+        NewOrder("S-156")
+        gOrderID = 0
+        Dim frm As frmOrderEdit = Ui.Open(Of frmOrderEdit)()
+        frm.txtNumber.Text = "PO-S-156"
+        frm.txtDescription.Text = "Order S-156"
+        Ui.ClickItem(frm.UltraExplorerBar1, "Save")
+        frm.txtDescription.Text = "Order S-156 again"
+        Ui.ClickItem(frm.UltraExplorerBar1, "Save")
+        frm.Close()
+        Assert.Equal({"Order S-156", "Order S-156 again"}, Rows("SELECT OrderDescription FROM aOrders WHERE OrderNumber = 'PO-S-156' ORDER BY OrderID").Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+    End Sub
+
 End Class
