@@ -454,7 +454,7 @@ Public Class clsMYOB
                 dsCompany.Clear()
 
                 'Get Default Picture
-                If ApplicationVariables.gContactPicture Is Nothing Then
+                If picPicturesByte Is Nothing Then
                     If System.IO.File.Exists(System.Configuration.ConfigurationManager.AppSettings.Item("DefaultPicturePath")) Then
                         myPicPath = System.Configuration.ConfigurationManager.AppSettings.Item("DefaultPicturePath")
                     Else

@@ -227,7 +227,6 @@ Partial Class frmContactEdit
         '
         'btnDepartment
         '
-        Me.btnDepartment.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnDepartment.Location = New System.Drawing.Point(669, 117)
         Me.btnDepartment.Name = "btnDepartment"
         Me.btnDepartment.Size = New System.Drawing.Size(42, 22)
@@ -581,7 +580,6 @@ Partial Class frmContactEdit
         '
         'btnDelete
         '
-        Me.btnDelete.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnDelete.Location = New System.Drawing.Point(650, 305)
         Me.btnDelete.Name = "btnDelete"
         Me.btnDelete.Size = New System.Drawing.Size(103, 45)
@@ -598,7 +596,6 @@ Partial Class frmContactEdit
         '
         'btnAdd
         '
-        Me.btnAdd.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAdd.Location = New System.Drawing.Point(650, 203)
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.Size = New System.Drawing.Size(103, 45)
@@ -680,7 +677,6 @@ Partial Class frmContactEdit
         '
         'btnClearPicture
         '
-        Me.btnClearPicture.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnClearPicture.Location = New System.Drawing.Point(650, 305)
         Me.btnClearPicture.Name = "btnClearPicture"
         Me.btnClearPicture.Size = New System.Drawing.Size(103, 45)
@@ -689,7 +685,6 @@ Partial Class frmContactEdit
         '
         'btnAddPicture
         '
-        Me.btnAddPicture.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAddPicture.Location = New System.Drawing.Point(650, 254)
         Me.btnAddPicture.Name = "btnAddPicture"
         Me.btnAddPicture.Size = New System.Drawing.Size(103, 45)
@@ -780,7 +775,6 @@ Partial Class frmContactEdit
         '
         'btnAddProcedures
         '
-        Me.btnAddProcedures.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAddProcedures.Location = New System.Drawing.Point(650, 3)
         Me.btnAddProcedures.Name = "btnAddProcedures"
         Me.btnAddProcedures.Size = New System.Drawing.Size(103, 36)

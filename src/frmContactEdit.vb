@@ -241,6 +241,8 @@ Public Class frmContactEdit
                 , Me.txtLastName.Text, Me.txtInitials.Text, Me.txtPhone1.Text, Me.txtPhone2.Text _
                 , Me.txtMobile.Text, Me.txtFax.Text, Me.txtEmail.Text, Me.txtNote.Text, Me.chkIsActive.Checked _
                 , Me.cmbSalutation.Value, gCompanyID, Me.cmbDepartment.Value, gContactPicture)
+                gContactID = ValidateData(gCompanyID, Me.txtCode.Text)
+                gAttachmentForiegnID = gContactID
             End If
 
 

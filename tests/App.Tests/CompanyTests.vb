@@ -308,6 +308,40 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
+    Public Sub NewContactSavedTwiceThenGivenAnAttachment()
+        clsDatabaseFunctions.CompanyInsert("TWO", "Twice Co", "", True, "", 2, "", "")
+        clsDatabaseFunctions.DepartmentInsert("ENG", "Engineering", True)
+        clsDatabaseFunctions.AttachmentTypeInsert("Sketch")
+        EditCustomer("TWO",
+            Sub(edit) Click(edit.UltraExplorerBar1, "Contacts", "Insert",
+                Sub(frm)
+                    Assert.Null(SaveContact(frm, "TW1", "Tess"))
+                    Assert.Null(SaveContact(frm, "TW1", "Tina"))
+                    CType(frm, frmContactEdit).UltraTabControl1.Tabs(1).Selected = True
+                    Press(CType(frm, frmContactEdit).btnAdd,
+                        Sub(att)
+                            CType(att, frmAttachmentEdit).txtFileName.Text = "tw1.pdf"
+                            CType(att, frmAttachmentEdit).cmbType.Text = "Sketch"
+                            Press(CType(att, frmAttachmentEdit).btnSaveExit)
+                        End Sub)
+                End Sub))
+        Dim row As DataRow = Rows("SELECT c.ContactFirstName, a.AttachmentFileName FROM xContacts c JOIN xAttachment a ON a.ForeignID = c.ContactID WHERE c.ContactCode = 'TW1'").Cast(Of DataRow)().Single()
+        Assert.Equal({"Tina", "tw1.pdf"}, row.ItemArray)
+    End Sub
+
+    <Fact>
+    Public Sub ContactFormStaysOpenAfterEachAction()
+        AddContact("OPN", 3)
+        EditContact("Employees", "OPN",
+            Sub(contact)
+                For Each button As Button In {contact.btnDepartment, contact.btnAdd, contact.btnDelete, contact.btnAddPicture, contact.btnClearPicture, contact.btnAddProcedures}
+                    Press(button)
+                    Assert.Equal(DialogResult.None, contact.DialogResult)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DepartmentAddedFromTheContactByButtonOrByTyping()
         AddContact("DEP", 2)
         EditContact("Customers", "DEP",

@@ -131,6 +131,30 @@ Public Class MYOBTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeOpenedThenImportedAgainStillOpens()
+        clsDatabaseFunctions.CompanyInsert("CREW", "Our Crew", "", True, "", 3, "", "")
+        Dim staff As Object = clsDatabaseFunctions.CompanyGetDataset("", "", "Employee", True, True).Tables(0).Rows(0)(0)
+        myob.Execute("INSERT INTO Employees VALUES (303, 'E303', 'Gail', 'Grinder', '', 'N', 'Y', 'F');" &
+                     "INSERT INTO Address (CardRecordID, Location) VALUES (303, 1)")
+        Dim message As String = Nothing
+        Dim main As frmMain = Ui.Open(Of frmMain)()
+        Ui.Answer(Sub() Ui.ClickItem(main.UltraExplorerBar1, "Employees"),
+            Sub(frm)
+                Dim view As frmCompanyView = CType(frm, frmCompanyView)
+                For pass As Integer = 1 To 2
+                    Ui.ClickItem(view.UltraExplorerBar2, "Employees")
+                    view.dg.ActiveRow = view.dg.Rows.First(Function(r) r.Cells(0).Value.Equals(staff))
+                    Ui.Invoke(view, "dg_Click", view.dg, EventArgs.Empty)
+                    view.dgEmployee.ActiveRow = view.dgEmployee.Rows.First(Function(r) CStr(r.Cells(2).Value) = "Grinder")
+                    Ui.Answer(Sub() Ui.Invoke(view, "dgEmployee_DoubleClick", view.dgEmployee, EventArgs.Empty),
+                              Sub(edit) If TypeOf edit IsNot frmContactEdit Then message = Ui.MessageText(edit))
+                Next
+            End Sub)
+        main.Close()
+        Assert.Null(message)
+    End Sub
+
+    <Fact>
     Public Sub OrderIsSentToMYOBForTheTickedSupplier()
         OrderTests.NewOrder("M-153S", "orders@m153.example")
         Dim frm As frmOrderEdit = Ui.Open(Of frmOrderEdit)()
