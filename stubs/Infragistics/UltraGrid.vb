@@ -154,7 +154,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 mSources(0) = New BindingSource(table, "")
             ElseIf TypeOf mDataSource Is DataView Then
                 table = CType(mDataSource, DataView).Table
-                mSources(0) = New BindingSource(mDataSource, "")
+                mSources(0) = New BindingSource With {.Filter = CType(mDataSource, DataView).RowFilter, .DataSource = mDataSource}
             Else
                 mSources(0) = New BindingSource(mDataSource, mDataMember)
             End If
@@ -199,6 +199,8 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub Parent_CurrentChanged(sender As Object, e As EventArgs)
+            Dim drv = TryCast(mSources(0).Current, DataRowView)
+            If drv IsNot Nothing Then mSources(1).DataSource = drv.CreateChildView(drv.Row.Table.ChildRelations(0))
             If mLayout.Bands.Count > 1 Then Defer(Sub() RaiseInitializeRows(1))
         End Sub
 
@@ -236,7 +238,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Sub AddNewRow()
             If mSources(0) Is Nothing OrElse Not mSources(0).AllowNew Then Return
             Dim v = mViews(0)
-            If v.IsCurrentCellInEditMode Then v.EndEdit()
+            If v.IsCurrentCellInEditMode AndAlso Not v.EndEdit() Then v.CancelEdit()
             Dim item = mSources(0).AddNew()
             Dim drv = TryCast(item, DataRowView)
             For Each c In mLayout.Bands(0).Columns

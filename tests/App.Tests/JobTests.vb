@@ -345,6 +345,64 @@ Public Class JobTests
         Assert.Equal(w1("WeldID").ToString(), Rows("SELECT JobPartWeld2 FROM aJobParts WHERE JobPartID = " & part)(0)(0).ToString())
     End Sub
 
+    ''' <summary>Opens the job's first spool with "Edit Spool"; the spool form goes to its handler.</summary>
+    Private Shared Sub OpenSpool(ByVal number As String)
+        OpenJob(number, Nothing, Sub(j, opened)
+                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
+                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
+                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
+                                 End Sub)
+    End Sub
+
+    ''' <summary>Job 111: adding an elbow from stock offers only the elbow's stock rows, and the job part takes its heat.</summary>
+    <Fact>
+    Public Sub SpoolPartFromStockOffersOnlyItsOwnStock()
+        Dim number As String = ArrangeJob("R90111"), shown As String = Nothing
+        clsDatabaseFunctions.PartsInsert("ELB-90", "Elbow", "Elbow 90", True, 10, Now, "", 0, "", "", "", "", "", "", False, False,
+            Rows("SELECT MAX(PartCategoryID) FROM aPartCategories")(0)(0), 1)
+        Dim elbow As Integer = Rows("SELECT PartID FROM aParts WHERE PartNumber = 'ELB-90'")(0)(0)
+        clsDatabaseFunctions.InventoryInsert(mPartID, 5, 0, False, 0, 0, 0, "P1", "CP1", "BP1")
+        clsDatabaseFunctions.InventoryInsert(elbow, 5, 0, False, 0, 0, 0, "E1", "CE1", "BE1")
+        Handlers("MessageBoxForm") = Sub(f) Press(f, "Yes")
+        Handlers("frmInventorySelect") = Sub(f)
+                                             Dim i = CType(f, frmInventorySelect)
+                                             shown = String.Join(" ", i.dg.Rows.Select(Function(r) r.Cells("InventoryHeatNo").Value))
+                                             Edit(i.dg, 0, "CheckBoxColumn", True)
+                                             Ui.ClickItem(i.UltraExplorerBar1, "Select")
+                                         End Sub
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       s.tbTabs.SelectedTab = s.tbTabs.Tabs(1)
+                                       s.txtPartNumber.Text = "ELB"
+                                       s.btnPartSearch.PerformClick()
+                                       s.cmbParts.Value = elbow
+                                       s.txtPartQuantity.Text = "1"
+                                       Act(Sub() s.btnPartAdd.PerformClick())
+                                   End Sub
+        OpenSpool(number)
+        Assert.Equal("E1", shown)
+        Assert.Equal("E1", Rows("SELECT JobPartHeatNumber FROM aJobParts WHERE PartID = " & elbow)(0)(0))
+    End Sub
+
+    ''' <summary>Job 119: in a weld that has a welder, two more added one after the other in the add-row are both stored.</summary>
+    <Fact>
+    Public Sub WeldEditAddsSeveralWelders()
+        Dim number As String = ArrangeJob("R90119")
+        Handlers("frmWeldEdit") = Sub(f)
+                                      AddWelder(CType(f, frmWeldEdit), mWelder2)
+                                      AddWelder(CType(f, frmWeldEdit), mWelder1)
+                                  End Sub
+        Handlers("frmSpoolEdit") = Sub(f)
+                                       Dim s = CType(f, frmSpoolEdit)
+                                       s.tbTabs.SelectedTab = s.tbTabs.Tabs(2)
+                                       s.dgWelds.ActiveRow = RowOf(s.dgWelds, "WeldNumber", "W1")
+                                       Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "Edit Weld"))
+                                   End Sub
+        OpenSpool(number)
+        Dim links = Rows("SELECT l.WeldEmployeeLinkEmployeeID FROM aWeldEmployeeLink l JOIN aWelds w ON l.WeldID = w.WeldID JOIN aSpools s ON w.SpoolID = s.SpoolID JOIN aJobs j ON s.JobID = j.JobID WHERE j.JobNumber = '" & number & "' ORDER BY l.WeldEmployeeLinkID")
+        Assert.Equal({mWelder1, mWelder2, mWelder1}, links.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+    End Sub
+
     ''' <summary>Saves a file dialog under path as the user does: the name typed, then the Save button.</summary>
     Private Shared Sub SaveAs(ByVal dialog As Form, ByVal path As String)
         All(dialog).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path

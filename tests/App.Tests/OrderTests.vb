@@ -72,6 +72,22 @@ Public Class OrderTests
         frm.Close()
     End Sub
 
+    ''' <summary>Job 151: the lines below are those of the order selected above.</summary>
+    <Fact>
+    Public Sub OrdersViewShowsTheSelectedOrdersLines()
+        NewOrder("V1-151") : NewOrder("V2-151")
+        Dim frm As frmOrdersView = Ui.Open(Of frmOrdersView)()
+        frm.txtOrderNumber.Text = "PO-V"
+        frm.btnSearch.PerformClick()
+        Dim lines As DataGridView = frm.dg.Controls.OfType(Of DataGridView)().Last()
+        For Each n As String In {"V2-151", "V1-151"}
+            frm.dg.ActiveRow = frm.dg.Rows.First(Function(r) CStr(r.Cells("OrderNumber").Value) = "PO-" & n)
+            Application.DoEvents()
+            Assert.Equal({n}, lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Part Number").Value)))
+        Next
+        frm.Close()
+    End Sub
+
     <Fact>
     Public Sub OrderEditBuildsAnOrderFromPartsJobsAndSuppliers()
         clsDatabaseFunctions.SQLExecuteNonQuery("INSERT INTO aPartCategories (PartCategoryID, PartCategoryDescription) VALUES (152, 'Pipe')")
