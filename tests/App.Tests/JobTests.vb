@@ -257,11 +257,7 @@ Public Class JobTests
                                        Ui.ClickItem(s.UltraExplorerBar1, "Revision")
                                        Ui.ClickItem(s.UltraExplorerBar1, "Exit")
                                    End Sub
-        OpenJob(number, Nothing, Sub(j, opened)
-                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
-                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
-                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
-                                 End Sub)
+        OpenSpool(number)
 
         Dim job As String = "(SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "')"
         Assert.Equal({"Spool saved", "1"}, seen)
@@ -426,11 +422,7 @@ Public Class JobTests
                                        Act(Sub() Ui.ClickItem(s.UltraExplorerBar1, "Traceability"))
                                        Ui.ClickItem(s.UltraExplorerBar1, "Exit")
                                    End Sub
-        OpenJob(number, Nothing, Sub(j, opened)
-                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
-                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
-                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
-                                 End Sub)
+        OpenSpool(number)
 
         Assert.Equal("W1 H1|W1 H2", shown)
         Dim trace = Rows("SELECT TraceabilityWelderID1, TraceabilityProcedure, TraceabilityRT, TraceabilityPass1 FROM aTraceability WHERE JobID = (SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "')")
@@ -535,11 +527,7 @@ Public Class JobTests
                                        Ui.ClickItem(s.UltraExplorerBar1, "Save")
                                        Ui.ClickItem(s.UltraExplorerBar1, "Exit")
                                    End Sub
-        OpenJob(number, Nothing, Sub(j, opened)
-                                     If opened = 2 Then Ui.ClickItem(j.UltraExplorerBar1, "Exit") : Return
-                                     j.dgSpools.ActiveRow = j.dgSpools.Rows(0)
-                                     Ui.ClickItem(j.UltraExplorerBar1, "Edit Spool")
-                                 End Sub)
+        OpenSpool(number)
         Dim spools = Rows("SELECT SpoolNumber, SpoolRevision, SpoolNote FROM aSpools WHERE JobID = (SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "') ORDER BY SpoolID")
         Assert.Equal("S1 0 |S1 1 Rev 1", String.Join("|", spools.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1) & " " & r(2))))
     End Sub
