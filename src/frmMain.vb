@@ -5,6 +5,12 @@ Imports Infragistics.Win.UltraWinExplorerBar
 ''' </summary>
 Public Class frmMain
 
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The main window fills the screen's working area, so a list view has its own width beside the bar.
+        Location = New Point(0, 0)
+        Size = New Size(gScreenX, gScreenY)
+    End Sub
+
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
         Dim frm As Form
         Select Case e.Item.Text
@@ -83,6 +89,9 @@ Public Class frmMain
                 shown.Close()
             Next
             frm.TopLevel = False
+            ' A view keeps at least its own (font-scaled) size; where the screen is narrower, the panel scrolls.
+            pnlForm.AutoScrollMinSize = frm.Size
+            pnlForm.AutoScrollPosition = Point.Empty
             frm.WindowState = FormWindowState.Normal
             frm.Dock = DockStyle.Fill
             pnlForm.Controls.Add(frm)

@@ -164,7 +164,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
             If table IsNot Nothing AndAlso table.ChildRelations.Count > 0 Then
                 Dim rel = table.ChildRelations(0)
-                mSources(1) = New BindingSource(mSources(0), rel.RelationName)
+                mSources(1) = New BindingSource(ChildRows(rel), "")
                 mViews(1).AutoGenerateColumns = True
                 mViews(1).DataSource = mSources(1)
                 mViews(1).Height = Math.Max(60, Height * 2 \ 5)
@@ -199,10 +199,15 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         Private Sub Parent_CurrentChanged(sender As Object, e As EventArgs)
-            Dim drv = TryCast(mSources(0).Current, DataRowView)
-            If drv IsNot Nothing Then mSources(1).DataSource = drv.CreateChildView(drv.Row.Table.ChildRelations(0))
+            mSources(1).DataSource = ChildRows(CType(mSources(0).List, DataView).Table.ChildRelations(0))
             If mLayout.Bands.Count > 1 Then Defer(Sub() RaiseInitializeRows(1))
         End Sub
+
+        ''' <summary>The child rows of the parent band's current row; none when it has no current row.</summary>
+        Private Function ChildRows(rel As DataRelation) As DataView
+            Dim drv = TryCast(mSources(0).Current, DataRowView)
+            Return If(drv IsNot Nothing, drv.CreateChildView(rel), New DataView(rel.ChildTable, "false", "", DataViewRowState.CurrentRows))
+        End Function
 
         ''' <summary>Applies the Override settings that change behaviour to the views.</summary>
         Private Sub ApplyOverride()

@@ -47,6 +47,7 @@ Public Class DatabaseFixture
         Connection = "Data Source=127.0.0.1," & port & ";Initial Catalog=SteelManufacturingSystem;User ID=sa;Password=stand-in"
         SetAppSetting("ConnectionString", Connection)
         mdlStartUp.gConnectionString = Connection
+        gScreenX = Screen.PrimaryScreen.WorkingArea.Width : gScreenY = Screen.PrimaryScreen.WorkingArea.Height ' as the start-up sets them
     End Sub
 
     ''' <summary>Sets an appSettings value for this process: Mono rebuilds AppSettings from its loaded configuration.</summary>

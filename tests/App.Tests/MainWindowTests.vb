@@ -37,6 +37,22 @@ Public Class MainWindowTests
         Assert.IsType(Of frmCompanyView)(Assert.Single(main.pnlForm.Controls.OfType(Of Form)()))
         Assert.True(first.IsDisposed)
         main.Close()
+
+        ' Job 87: the main window fills the screen's working area, and the Jobs list's View All lies inside it
+        ' (scrolled into view where the screen is narrower than the list).
+        gScreenX = Screen.PrimaryScreen.WorkingArea.Width : gScreenY = Screen.PrimaryScreen.WorkingArea.Height
+        main = Ui.Open(Of frmMain)()
+        Assert.Equal(Screen.PrimaryScreen.WorkingArea.Size, main.Size)
+        Ui.ClickItem(main.UltraExplorerBar1, "Jobs")
+        Dim viewAll As RadioButton = CType(main.pnlForm.Controls(0), frmJobView).rdViewAll
+        main.pnlForm.ScrollControlIntoView(viewAll)
+        Dim box As System.Drawing.Rectangle = viewAll.RectangleToScreen(viewAll.ClientRectangle)
+        Dim parent As Control = viewAll.Parent
+        Do While parent IsNot Nothing
+            Assert.True(parent.RectangleToScreen(parent.ClientRectangle).Contains(box), parent.Name & " cuts off View All")
+            parent = parent.Parent
+        Loop
+        main.Close()
     End Sub
 
 End Class

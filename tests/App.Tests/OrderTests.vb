@@ -72,7 +72,7 @@ Public Class OrderTests
         frm.Close()
     End Sub
 
-    ''' <summary>Job 151: the lines below are those of the order selected above.</summary>
+    ''' <summary>Job 151: the lines below are those of the order selected above, and none with no order.</summary>
     <Fact>
     Public Sub OrdersViewShowsTheSelectedOrdersLines()
         NewOrder("V1-151") : NewOrder("V2-151")
@@ -85,6 +85,13 @@ Public Class OrderTests
             Application.DoEvents()
             Assert.Equal({n}, lines.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Part Number").Value)))
         Next
+        ' A search that finds no order leaves the lines pane with the lines' columns and no rows.
+        frm.txtOrderNumber.Text = "PO-NONE"
+        frm.btnSearch.PerformClick()
+        Application.DoEvents()
+        Assert.Equal(0, frm.dg.Rows.Count)
+        Assert.Empty(lines.Rows.Cast(Of DataGridViewRow)())
+        Assert.Equal({"OrderID", "DetailID", "Part Number", "Quantity"}, lines.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.DataPropertyName))
         frm.Close()
     End Sub
 
