@@ -6,7 +6,7 @@ Imports Infragistics.Win.UltraWinExplorerBar
 Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' The main window fills the screen's working area, so a list view has its own width beside the bar.
+        ' The main window fills the screen's working area, as frmJobEdit and frmSpoolEdit size themselves from it.
         Location = New Point(0, 0)
         Size = New Size(gScreenX, gScreenY)
     End Sub
