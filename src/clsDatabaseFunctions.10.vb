@@ -52,10 +52,10 @@ Partial Public Class clsDatabaseFunctions
                 dtsRequest.aNDTRequest(0).NDTRequestMaterial = CStr(.Item("WeldPart1Description"))
                 dtsRequest.aNDTRequest(0).NDTRequestWPS = CStr(.Item("ProcedureDescription"))
                 ' ContactCode and PassDescription come through the LEFT OUTER JOIN, so a weld with
-                ' no aWeldEmployeeLink row gives DBNull here. CStr of DBNull throws, and the
-                ' method returns False without saving.
-                dtsRequest.aNDTRequest(0).NDTRequestWelderCode = CStr(.Item("ContactCode"))
-                dtsRequest.aNDTRequest(0).NDTRequestWeldPass = CStr(.Item("PassDescription"))
+                ' no aWeldEmployeeLink row gives DBNull here, which is written as an empty
+                ' string.
+                dtsRequest.aNDTRequest(0).NDTRequestWelderCode = .Item("ContactCode").ToString()
+                dtsRequest.aNDTRequest(0).NDTRequestWeldPass = .Item("PassDescription").ToString()
                 dtsRequest.aNDTRequest(0).NDTRequestNDTType = CStr(.Item("TestDescription"))
             End With
 
@@ -278,16 +278,15 @@ Partial Public Class clsDatabaseFunctions
 
     Public Shared Function OrderSuppliersGetDataset(ByVal lngOrderID As Long, ByVal lngSupplierID As Long) As DataSet
         Try
-            ' The result is assigned before Fill, so a failed Fill returns this empty dataset
-            ' rather than Nothing. Nothing is returned only when creating the dataset itself
-            ' fails.
+            ' The result is assigned before Fill. Nothing is returned when creating the dataset
+            ' or filling it fails.
             OrderSuppliersGetDataset = New ValtatiaGeneric.avwOrderSuppliersDataSet
             Dim adp As New ValtatiaGeneric.avwOrderSuppliersDataAdapter
 
             ' Fill dataset
             adp.Fill(CType(OrderSuppliersGetDataset, ValtatiaGeneric.avwOrderSuppliersDataSet), lngOrderID, lngSupplierID)
         Catch ex As Exception
-            ' Ignore
+            OrderSuppliersGetDataset = Nothing
         End Try
     End Function
 
@@ -539,13 +538,14 @@ Partial Public Class clsDatabaseFunctions
 
         Catch ex As Exception
             LogError("[" & Now & "] AdministrationPartsInsert - " & ex.Message)
+            GoodToGo = False
         End Try
 
         ' Runs after the Catch, so the connection is also closed after a failure. Closing a
         ' connection that never opened does nothing.
         Cn.Close()
-        ' The Boolean comparison is returned as a Long, so True arrives as -1. Failures show only
-        ' in the error log.
+        ' The Boolean comparison is returned as a Long, so True arrives as -1. Failures return 0
+        ' and are written to the error log.
         Return (GoodToGo = True)
     End Function
 
@@ -603,6 +603,7 @@ Partial Public Class clsDatabaseFunctions
             GoodToGo = True
         Catch ex As Exception
             LogError("[" & Now & "] AdministrationPartsUpdate - " & ex.Message)
+            GoodToGo = False
         End Try
 
         Cn.Close()
