@@ -275,7 +275,7 @@ Partial Public Class clsDatabaseFunctions
             objDA.Fill(objDS, strStatus)
         Else
             objDS = New xStatusDataSet
-            Dim objDA As New xStatesDataAdapter
+            Dim objDA As New xStatusDataAdapter
             objDA.Fill(objDS, ID)
         End If
 
@@ -370,6 +370,7 @@ Partial Public Class clsDatabaseFunctions
             objDSxDefault.xContacts(0).ContactNote = strNote
             objDSxDefault.xContacts(0).ContactIsActive = blnIsActive
             objDSxDefault.xContacts(0).SalutationID = intSaluteID
+            objDSxDefault.xContacts(0).CompanyID = intCoID
             objDSxDefault.xContacts(0).DepartmentID = intDepartmentID
             objDSxDefault.xContacts(0).ContactPicture = bytePicture
 

@@ -538,6 +538,9 @@ Namespace ValtatiaGeneric
         Public Function Fill(ds As DataSet) As Integer
             Return FillBy(ds, "")
         End Function
+        Public Function Fill(ds As DataSet, StatusID As Object) As Integer
+            Return FillBy(ds, "StatusID", StatusID)
+        End Function
     End Class
 
     Public Class xContactsDataSet : Inherits TypedDataSet
@@ -630,6 +633,11 @@ Namespace ValtatiaGeneric
         Public WriteOnly Property SalutationID As Integer
             Set(value As Integer)
                 Me("SalutationID") = value
+            End Set
+        End Property
+        Public WriteOnly Property CompanyID As Integer
+            Set(value As Integer)
+                Me("CompanyID") = value
             End Set
         End Property
     End Class
