@@ -69,9 +69,9 @@ Partial Public Class clsDatabaseFunctions
 
 #Region "AttachmentType"
     ''' <summary>
-    ''' Any exception from creating or filling the dataset is dropped here. The caller gets Nothing
-    ''' if construction failed, otherwise the created dataset, which may be empty. Callers must
-    ''' check for both.
+    ''' Any exception from creating or filling the dataset is caught here. The caller gets Nothing
+    ''' if construction or filling failed, otherwise the filled dataset, which may be empty. Callers
+    ''' must check for both.
     ''' </summary>
     Public Shared Function AttachmentTypeGetDataset(ByVal strTypeDescription As String, ByVal blnIsActive As Boolean) As DataSet
         'Gets a Dataset using vwAttachmentType view
@@ -80,6 +80,7 @@ Partial Public Class clsDatabaseFunctions
             Dim da As New ValtatiaGeneric.vwAttachmentTypeDataAdapter
             da.Fill(AttachmentTypeGetDataset, strTypeDescription, blnIsActive)
         Catch ex As Exception
+            Return Nothing
         End Try
     End Function
 
@@ -154,7 +155,7 @@ Partial Public Class clsDatabaseFunctions
 #Region "Jobs"
     ''' <summary>
     ''' Searches jobs by number and description prefix. A status ID of 0 means no status filter; any
-    ''' other value also limits the result to that status. Unlike the view-based getters, a failure
+    ''' other value also limits the result to that status. Unlike some view-based getters, a failure
     ''' here always returns Nothing.
     ''' </summary>
     Public Shared Function JobGetDataset(ByVal strNumber As String, ByVal strDescription As String, ByVal lngStatusID As Long) As DataSet
@@ -289,6 +290,7 @@ Partial Public Class clsDatabaseFunctions
             Dim da As New ValtatiaGeneric.avwMaterialsDataAdapter
             da.Fill(MaterialGetDataset, strDescription)
         Catch ex As Exception
+            Return Nothing
         End Try
     End Function
 
@@ -339,6 +341,7 @@ Partial Public Class clsDatabaseFunctions
             Dim da As New ValtatiaGeneric.avwConstructionCodesDataAdapter
             da.Fill(ConstructionCodeGetDataset, strDescription)
         Catch ex As Exception
+            Return Nothing
         End Try
     End Function
 
