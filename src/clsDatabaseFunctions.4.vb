@@ -6,8 +6,7 @@ Partial Public Class clsDatabaseFunctions
 
     ''' <summary>
     ''' Returns the first column of the first matching row, or 0 when there is none. If an exception
-    ''' is caught, the function ends with no Return, so Visual Basic returns the Integer default of
-    ''' 0.
+    ''' is caught, it is rethrown to the caller.
     ''' </summary>
     Public Shared Function EmployeeProceduresCheck(ByVal intContactID As Integer, ByVal intProcedureID As Integer) As Integer
         Try
@@ -23,6 +22,7 @@ Partial Public Class clsDatabaseFunctions
                 Return 0
             End If
         Catch ex As System.Exception
+            Throw
         End Try
     End Function
 
@@ -250,7 +250,7 @@ Partial Public Class clsDatabaseFunctions
 
     ''' <summary>
     ''' Behaves like EmployeeProceduresCheck: first column of the first match, otherwise 0. A caught
-    ''' exception also yields 0 because the function ends with no Return.
+    ''' exception is rethrown to the caller.
     ''' </summary>
     Public Shared Function PartsCheckNumber(ByVal strNumber As String) As Integer
         Try
@@ -265,6 +265,7 @@ Partial Public Class clsDatabaseFunctions
                 Return 0
             End If
         Catch ex As System.Exception
+            Throw
         End Try
     End Function
 

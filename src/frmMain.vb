@@ -70,7 +70,12 @@ Public Class frmMain
             Case "Import Parts"
                 ' Parts and their categories come from MYOB's items, as the company views import their cards.
                 Dim myob As New clsMYOB
-                myob.ImportParts()
+                Try
+                    myob.ImportParts()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, e.Item.Text)
+                    Exit Sub
+                End Try
                 MsgBox("Data Import Complete...", MsgBoxStyle.Information, e.Item.Text)
                 Exit Sub
             Case "Licensing"
