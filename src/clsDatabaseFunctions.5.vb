@@ -66,6 +66,7 @@ Partial Public Class clsDatabaseFunctions
             ' returns False with nothing written.
             da.Fill(ds, intID)
             ds.aClientSupply(0).ClientSupplySupplier = strSupplier
+            ds.aClientSupply(0).ClientSupplyDate = dtDate
             ds.aClientSupply(0).ClientSupplyDeliveryDocket = strDeliveryDocket
             ds.aClientSupply(0).ClientSupplyInvoiceNo = strInvoice
             ds.aClientSupply(0).ClientSupplyPartNumber = strPartNumber

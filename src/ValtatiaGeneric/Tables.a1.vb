@@ -621,6 +621,11 @@ Namespace ValtatiaGeneric
         Friend Sub New(builder As DataRowBuilder)
             MyBase.New(builder)
         End Sub
+        Public WriteOnly Property ClientSupplyDate As Date
+            Set(value As Date)
+                Me("ClientSupplyDate") = value
+            End Set
+        End Property
         Public WriteOnly Property ClientSupplyDeliveryDocket As String
             Set(value As String)
                 Me("ClientSupplyDeliveryDocket") = value
