@@ -474,7 +474,7 @@ Partial Public Class clsDatabaseFunctions
 
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -520,7 +520,7 @@ Partial Public Class clsDatabaseFunctions
 
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -594,6 +594,7 @@ Partial Public Class clsDatabaseFunctions
             ' An unknown ID fills no rows, so nothing is written.
             If ds.Tables(0).Rows.Count > 0 Then
                 ds.Tables("aQuotes").Rows(0)("QuoteDescription") = strDescription
+                If strOperation IsNot Nothing Then ds.Tables("aQuotes").Rows(0)("QuoteOperation") = strOperation
                 ' These Double values are converted by the DataRow to the column types when they
                 ' are assigned.
                 ds.Tables("aQuotes").Rows(0)("QuoteRate") = dblRate
@@ -611,6 +612,7 @@ Partial Public Class clsDatabaseFunctions
         Catch ex As Exception
             ' The message is stamped with the current time before it is logged.
             LogError("[" & Now & "] Quotes Update - " & ex.Message)
+            QuotesUpdate = False
 
         End Try
         ' The connection is closed after the Try, so it is closed whether the update succeeded or
