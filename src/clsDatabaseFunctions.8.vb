@@ -360,7 +360,7 @@ Partial Public Class clsDatabaseFunctions
                                         ByVal blnIsInspected As Boolean, _
                                         ByVal dtInspectDate As Date, _
                                         ByVal blnNDTRequired As Boolean, _
-                                        ByVal lngNDTTestID As Boolean, _
+                                        ByVal lngNDTTestID As Long, _
                                         ByVal strNDTReportLocation As String, _
                                         ByVal strNDTReportName As String, _
                                         ByVal blnNDTPass As Boolean, _
