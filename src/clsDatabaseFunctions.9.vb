@@ -292,13 +292,13 @@ Partial Public Class clsDatabaseFunctions
     Public Shared Function OrderJobsGetDataset(ByVal lngOrderID As Int64, ByVal lngJobID As Int64) As DataSet
         Dim dtsOrderJobs As DataSet = Nothing
         Try
-            ' Errors are swallowed. The caller then gets the dataset as far as it was filled,
-            ' which may be empty, rather than Nothing, so a missing result cannot be told from a
-            ' failed query.
+            ' On failure Nothing is returned, as with the other readers here, so a missing result
+            ' can be told from a failed query.
             dtsOrderJobs = New avwOrderJobsDataSet()
             Dim dtaOrderJobs As New avwOrderJobsDataAdapter()
             dtaOrderJobs.Fill(dtsOrderJobs, lngOrderID, lngJobID)
         Catch ex As Exception
+            dtsOrderJobs = Nothing
         End Try
         Return dtsOrderJobs
     End Function
@@ -457,7 +457,7 @@ Partial Public Class clsDatabaseFunctions
     Public Shared Function NDTRequestGetDataset(ByVal lngWeldID As Long, ByVal blnComplete As Boolean, ByVal blnCancelled As Boolean, ByVal lngJobID As Long) As DataSet
         Dim dtsNDTRequest As DataSet = Nothing
         Try
-            ' As with order jobs, a failed Fill is hidden. The caller receives an empty or partly
+            ' Unlike order jobs, a failed Fill is hidden. The caller receives an empty or partly
             ' filled dataset instead of an exception.
             dtsNDTRequest = New avwNDTRequestDataSet()
             Dim dtaNDTRequest As New avwNDTRequestDataAdapter()
