@@ -16,7 +16,7 @@ Public Class clsGeneralMethods
         Dim image() As Byte
 
         Try
-            fs = New FileStream(strFileName, FileMode.Open)
+            fs = New FileStream(strFileName, FileMode.Open, FileAccess.Read)
             Dim info As New FileInfo(strFileName)
             Dim length As Long = info.Length
             Dim numBytes As Integer = Convert.ToInt32(length)
@@ -46,7 +46,9 @@ Public Class clsGeneralMethods
 
         Try
             msMemoryStream = New MemoryStream(bytePicture)
-            imgPicture = Image.FromStream(msMemoryStream)
+            Using imgLoaded As Image = Image.FromStream(msMemoryStream)
+                imgPicture = New Bitmap(imgLoaded)
+            End Using
 
         Catch ex As Exception
             MessageBox.Show("GetImageFromByteArray :" & ex.Message)
