@@ -14,6 +14,8 @@ Public Class clsSecurity
 
     Private mCSPIV() As Byte = ByteConverter.GetBytes("YOUR_IV_")
 
+    Private Shared mRSA As New System.Security.Cryptography.RSACryptoServiceProvider
+
     Public Function DESEncryptString(ByVal strData As String) As String
 
         Dim strEncryptedData As String = ""
@@ -128,11 +130,9 @@ Public Class clsSecurity
 
             Dim arrOutput() As Byte
 
-            Dim RSA As New System.Security.Cryptography.RSACryptoServiceProvider
+            arrOutput = mRSA.Encrypt(arrDataToEncrypt, False)
 
-            arrOutput = RSA.Encrypt(arrDataToEncrypt, False)
-
-            RSAEncrypt = ByteConverter.GetString(arrOutput)
+            RSAEncrypt = Convert.ToBase64String(arrOutput)
 
         Catch ex As Exception
 
@@ -140,7 +140,7 @@ Public Class clsSecurity
 
         End Try
 
-        Return strData
+        Return RSAEncrypt
 
     End Function
 
@@ -150,13 +150,11 @@ Public Class clsSecurity
 
             Dim ByteConverter As New System.Text.ASCIIEncoding()
 
-            Dim arrDataToDecrypt() As Byte = ByteConverter.GetBytes(strData)
+            Dim arrDataToDecrypt() As Byte = Convert.FromBase64String(strData)
 
             Dim arrOutput() As Byte
 
-            Dim RSA As New System.Security.Cryptography.RSACryptoServiceProvider()
-
-            arrOutput = RSA.Decrypt(arrDataToDecrypt, False)
+            arrOutput = mRSA.Decrypt(arrDataToDecrypt, False)
 
             RSADecrypt = ByteConverter.GetString(arrOutput)
 
@@ -166,7 +164,7 @@ Public Class clsSecurity
 
         End Try
 
-        Return strData
+        Return RSADecrypt
 
     End Function
 
