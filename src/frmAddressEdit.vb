@@ -105,7 +105,7 @@ Public Class frmAddressEdit
         Me.cmbStates.DisplayLayout.Bands(0).Columns(1).Width = 250
     End Sub
 
-    Private Sub btnState_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnState.LostFocus
+    Private Sub btnState_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbStates.LostFocus
         If Not String.IsNullOrEmpty(cmbStates.Text) Then
             Dim id As Integer = AutoInsert(cmbStates.Text, Category.State)
             PoplulateStates(id)
