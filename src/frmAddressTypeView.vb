@@ -32,6 +32,7 @@ Public Class frmAddressTypeView
                 Dim f As New frmAddressTypeEdit
                 f.ShowDialog()
             Case "Update"
+                If dg.ActiveRow Is Nothing Then Exit Select
                 Dim x As Object = Nothing
                 If dg.ActiveRow IsNot Nothing Then x = dg.ActiveRow.Cells(0).Value
                 Try
@@ -51,9 +52,10 @@ Public Class frmAddressTypeView
                         If dg.ActiveRow IsNot Nothing Then
                             Dim x As Object = dg.ActiveRow.Cells(0).Value
                             Try
-                                ' Errors are ignored, so a failed status change shows no message.
-                                clsDatabaseFunctions.AddressTypeUpdateStatus(x, False)
+                                ' A failed status change is reported to the user.
+                                If Not clsDatabaseFunctions.AddressTypeUpdateStatus(x, False) Then Throw New Exception("The database did not accept the change.")
                             Catch ex As Exception
+                                MsgBox("The Address Type could not be deleted: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting Address Type")
                             End Try
                         End If
                 End Select
