@@ -50,7 +50,7 @@ Partial Public Class frmAdministration
         Try
             Dim mds As DataSet
             mds = clsDatabaseFunctions.CompanyGetDataset("", "", "Supplier", True, True)
-            ' Any failure here is swallowed, leaving the supplier list unbound with no message.
+            ' Any failure here is logged, leaving the supplier list unbound.
             With cmbCompany
                 .DataSource = mds
                 .DisplayMember = "CompanyName"
@@ -58,7 +58,7 @@ Partial Public Class frmAdministration
                 .DataBind()
             End With
         Catch ex As Exception
-
+            LogError("PopulatecmbCompany - " & ex.Message)
         End Try
     End Sub
 
@@ -96,6 +96,7 @@ Partial Public Class frmAdministration
                 .DataBind()
             End With
         Catch ex As Exception
+            LogError("PopulatecmbChargeType - " & ex.Message)
         End Try
     End Sub
 
@@ -168,8 +169,8 @@ Partial Public Class frmAdministration
 
     ''' <summary>
     ''' This runs when an edited row is committed. Cells are read by position, so a DBNull in any of
-    ''' them except the ID and Return cells raises a cast error that the empty Catch swallows, and
-    ''' the row is then not saved and nothing is reported.
+    ''' them except the ID and Return cells raises a cast error that the Catch logs and reports, and
+    ''' the row is then not saved.
     ''' </summary>
     Private Sub dgClientSupply_AfterRowUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.RowEventArgs) Handles dgClientSupply.AfterRowUpdate
         Try
@@ -207,12 +208,15 @@ Partial Public Class frmAdministration
                 ' An empty ID means the row has never been stored, so it is inserted. Otherwise
                 ' the existing record is updated.
                 If .Row.Cells(0).Value Is DBNull.Value Then
-                    clsDatabaseFunctions.ClientSupplyInsert(strPartNumber, datDelivery, strSupplier, strDeliveryDoc, strReceiveDoc, strHeatNbr, strUsed, sngQuantity, sngSum, ysnReturn, datUpdated, intUserID)
+                    If Not clsDatabaseFunctions.ClientSupplyInsert(strPartNumber, datDelivery, strSupplier, strDeliveryDoc, strReceiveDoc, strHeatNbr, strUsed, sngQuantity, sngSum, ysnReturn, datUpdated, intUserID) Then Throw New Exception("The database did not save the change.")
+                    PopulatedgClientSupply(gJobID, "", "")
                 Else
-                    clsDatabaseFunctions.ClientSupplyUpdate(.Row.Cells(0).Value, strPartNumber, datDelivery, strSupplier, strDeliveryDoc, strReceiveDoc, strHeatNbr, strUsed, sngQuantity, sngSum, ysnReturn, datUpdated, intUserID)
+                    If Not clsDatabaseFunctions.ClientSupplyUpdate(.Row.Cells(0).Value, strPartNumber, datDelivery, strSupplier, strDeliveryDoc, strReceiveDoc, strHeatNbr, strUsed, sngQuantity, sngSum, ysnReturn, datUpdated, intUserID) Then Throw New Exception("The database did not save the change.")
                 End If
             End With
         Catch ex As Exception
+            LogError("dgClientSupply_AfterRowUpdate - " & ex.Message)
+            System.Windows.Forms.MessageBox.Show("The client supply row could not be saved - " & ex.Message)
         End Try
     End Sub
 
@@ -251,6 +255,8 @@ Partial Public Class frmAdministration
 
 #Region " Hydro Hours Grid "
 
+    Private mlstHydroHourDeletes As New System.Collections.Generic.List(Of Object())
+
     Private Sub PopulatedgHydroHours(ByVal intJobID As Integer)
         Try
             Dim mdsHydroHours As DataSet
@@ -265,9 +271,13 @@ Partial Public Class frmAdministration
 
     Private Sub dgHydroHours_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgHydroHours.BeforeRowsDeleted
         Try
-            ' Only the active row is read, whichever rows are being deleted.
-            llngID = dgHydroHours.ActiveRow.Cells(0).Value
-            llngTypeID = clsDatabaseFunctions.ChargeTypeCheck(dgHydroHours.ActiveRow.Cells(3).Value, "")
+            ' Each stored row being deleted is read, and its ID and charge type kept.
+            mlstHydroHourDeletes.Clear()
+            For Each objRow As UltraGridRow In e.Rows
+                If Not objRow.Cells(0).Value Is DBNull.Value Then
+                    mlstHydroHourDeletes.Add(New Object() {objRow.Cells(0).Value, clsDatabaseFunctions.ChargeTypeCheck(objRow.Cells(3).Value, "")})
+                End If
+            Next
         Catch ex As Exception
 
         End Try
@@ -276,11 +286,17 @@ Partial Public Class frmAdministration
     Private Sub dgHydroHours_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgHydroHours.AfterRowsDeleted
         Try
             ' Only a row with a positive stored ID is deleted from the database.
-            If llngID > 0 Then
-                clsDatabaseFunctions.HydroHourDelete(llngID, gJobID, llngTypeID)
-            End If
+            For Each arrDelete As Object() In mlstHydroHourDeletes
+                llngID = arrDelete(0)
+                llngTypeID = arrDelete(1)
+                If llngID > 0 Then
+                    If Not clsDatabaseFunctions.HydroHourDelete(llngID, gJobID, llngTypeID) Then MessageBox.Show("The hydro hour row could not be deleted.")
+                End If
+            Next
+            mlstHydroHourDeletes.Clear()
         Catch ex As Exception
-
+            LogError("dgHydroHours_AfterRowsDeleted - " & ex.Message)
+            System.Windows.Forms.MessageBox.Show("The hydro hour row could not be deleted - " & ex.Message)
         End Try
     End Sub
 
@@ -312,12 +328,14 @@ Partial Public Class frmAdministration
                 ' An empty ID marks a row not yet stored, which is inserted. Any other row is
                 ' updated by its ID.
                 If .Row.Cells(0).Value Is DBNull.Value Then
-                    clsDatabaseFunctions.HydroHourInsert(datHour, strTask, sngQuantity, intChargeTypeID, intJobID, strRENSAVIAEmployee)
+                    If Not clsDatabaseFunctions.HydroHourInsert(datHour, strTask, sngQuantity, intChargeTypeID, intJobID, strRENSAVIAEmployee) Then Throw New Exception("The database did not save the change.")
                 Else
-                    clsDatabaseFunctions.HydroHourUpdate(.Row.Cells(0).Value, datHour, strTask, sngQuantity, intChargeTypeID, strRENSAVIAEmployee)
+                    If Not clsDatabaseFunctions.HydroHourUpdate(.Row.Cells(0).Value, datHour, strTask, sngQuantity, intChargeTypeID, strRENSAVIAEmployee) Then Throw New Exception("The database did not save the change.")
                 End If
             End With
         Catch ex As Exception
+            LogError("dgHydroHours_AfterRowUpdate - " & ex.Message)
+            System.Windows.Forms.MessageBox.Show("The hydro hour row could not be saved - " & ex.Message)
         End Try
     End Sub
 
