@@ -8,6 +8,8 @@ Imports ValtatiaGeneric
 Partial Public Class frmAdministration
     Inherits System.Windows.Forms.Form
 
+    Private mlstDeletedWorkHours As New System.Collections.Generic.List(Of Object())
+
     Private Sub dgHydroHours_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles dgHydroHours.InitializeRow
         'insert appropriate charge type from charges table
         Dim aHydroHoursDataSet As New aHydroHoursDataSet
@@ -37,13 +39,14 @@ Partial Public Class frmAdministration
 
         Try
             Dim HydroSummaryDataset As DataSet
-            ' Any failure is swallowed, and the grid keeps whatever data source it had before.
+            ' Any failure clears the grid and is reported.
             HydroSummaryDataset = clsDatabaseFunctions.HydroSummaryGetDataset(lngJobID)
 
             dgHydroSummary.DataSource = HydroSummaryDataset
             dgHydroSummary.DataBind()
         Catch ex As Exception
-
+            dgHydroSummary.DataSource = Nothing
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -79,16 +82,21 @@ Partial Public Class frmAdministration
                 dblTotalCost = dblFactor * dblTotalHrs
                 dblCost = dblFactor * dblQty
 
-                ' CInt rounds to the nearest whole hour, with halves going to the even number (2.5
-                ' becomes 2). The database still receives the unrounded dblTotalHrs.
-                e.Cell.Row.Cells(6).Value = CInt(dblQuotedHrs - dblQty)        'ie variance hrs
-                ' The Double is turned into text under the current culture and then parsed back as
-                ' Decimal.
-                e.Cell.Row.Cells(7).Value = Decimal.Parse(dblCost)
-                e.Cell.Row.Cells(8).Value = Decimal.Parse(dblTotalCost)       'hrs x variance (ie total cost)
+                RemoveHandler dgHydroSummary.AfterCellUpdate, AddressOf dgHydroSummary_AfterCellUpdate
+                Try
+                    ' CInt rounds to the nearest whole hour, with halves going to the even number (2.5
+                    ' becomes 2). The database still receives the unrounded dblTotalHrs.
+                    e.Cell.Row.Cells(6).Value = CInt(dblQuotedHrs - dblQty)        'ie variance hrs
+                    ' The Double is turned into text under the current culture and then parsed back as
+                    ' Decimal.
+                    e.Cell.Row.Cells(7).Value = Decimal.Parse(dblCost)
+                    e.Cell.Row.Cells(8).Value = Decimal.Parse(dblTotalCost)       'hrs x variance (ie total cost)
+                Finally
+                    AddHandler dgHydroSummary.AfterCellUpdate, AddressOf dgHydroSummary_AfterCellUpdate
+                End Try
 
                 'update db
-                clsDatabaseFunctions.HydroSummaryUpdate(e.Cell.Row.Cells(0).Value, dblFactor, dblQty, dblQuotedHrs, dblTotalHrs, dblCost, dblTotalCost, True)
+                If Not clsDatabaseFunctions.HydroSummaryUpdate(e.Cell.Row.Cells(0).Value, dblFactor, dblQty, dblQuotedHrs, dblTotalHrs, dblCost, dblTotalCost, True) Then Throw New Exception("The database did not save the change.")
 
                 'total
                 lblTotalHydro.Text = "Total (ex gst) = " & String.Format("{0:C}", clsDatabaseFunctions.HydroSummaryGetRunningTotal(gJobID))
@@ -97,7 +105,7 @@ Partial Public Class frmAdministration
             MessageBox.Show(ex.Message)
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -187,8 +195,13 @@ Partial Public Class frmAdministration
             dblQty = e.Cell.Row.Cells(10).Value
             dblDD = e.Cell.Row.Cells(8).Value
 
-            e.Cell.Row.Cells(9).Value = Decimal.Parse(dblQty * dblDD)
-            e.Cell.Row.Cells(11).Value = Decimal.Parse(dblQty * 1.1)
+            RemoveHandler dgVariationMaterials.AfterCellUpdate, AddressOf dgVariationMaterials_AfterCellUpdate
+            Try
+                e.Cell.Row.Cells(9).Value = Decimal.Parse(dblQty * dblDD)
+                e.Cell.Row.Cells(11).Value = Decimal.Parse(dblQty * 1.1)
+            Finally
+                AddHandler dgVariationMaterials.AfterCellUpdate, AddressOf dgVariationMaterials_AfterCellUpdate
+            End Try
 
         Catch ex As Exception
         End Try
@@ -233,12 +246,14 @@ Partial Public Class frmAdministration
             ' A DBNull key in hidden column 0 marks a row not yet in the database, so it is
             ' inserted. Otherwise the existing record is updated by that key.
             If e.Row.Cells(0).Value Is DBNull.Value Then
-                clsDatabaseFunctions.VariationMaterialInsert(strTempID, strTempDate, strTempMaterial, intTempDD, strTempSupplier, strTempHeatNo, strTempHeatCert, dblQty, dblDD, dblExCost, dblIncCost, intTempJob)
+                If Not clsDatabaseFunctions.VariationMaterialInsert(strTempID, strTempDate, strTempMaterial, intTempDD, strTempSupplier, strTempHeatNo, strTempHeatCert, dblQty, dblDD, dblExCost, dblIncCost, intTempJob) Then Throw New Exception("The database did not save the change.")
+                PopulatedgVariationMaterials(gJobID)
             Else
-                clsDatabaseFunctions.VariationMaterialUpdate(e.Row.Cells(0).Value, strTempID, strTempDate, strTempMaterial, intTempDD, strTempSupplier, strTempHeatNo, strTempHeatCert, dblQty, dblDD, dblExCost, dblIncCost, intTempJob)
+                If Not clsDatabaseFunctions.VariationMaterialUpdate(e.Row.Cells(0).Value, strTempID, strTempDate, strTempMaterial, intTempDD, strTempSupplier, strTempHeatNo, strTempHeatCert, dblQty, dblDD, dblExCost, dblIncCost, intTempJob) Then Throw New Exception("The database did not save the change.")
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -300,14 +315,18 @@ Partial Public Class frmAdministration
 
     Private Sub dgWorkHours_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgWorkHours.BeforeRowsDeleted
         Try
-            ' The id and charge type are captured here because the row is gone by the time
-            ' AfterRowsDeleted runs; llngID and llngTypeID carry them across. Only the active row
-            ' is recorded, even when several rows are selected for deletion.
+            ' The id and charge type are captured here because the rows are gone by the time
+            ' AfterRowsDeleted runs; mlstDeletedWorkHours carries them across. Every row selected
+            ' for deletion is recorded.
             llngID = 0
-            ' llngID is reset to 0 first, so a new row that was never saved (DBNull id, conversion
-            ' throws) leaves it at 0 and AfterRowsDeleted makes no database call.
-            llngID = dgWorkHours.ActiveRow.Cells(0).Value
-            llngTypeID = clsDatabaseFunctions.ChargeTypeCheck(dgWorkHours.ActiveRow.Cells(3).Value, "")
+            ' A new row that was never saved (DBNull id) is not recorded, so AfterRowsDeleted
+            ' makes no database call for it.
+            mlstDeletedWorkHours.Clear()
+            For Each ugRow As UltraGridRow In e.Rows
+                If ugRow.Cells(0).Value IsNot DBNull.Value Then
+                    mlstDeletedWorkHours.Add(New Object() {ugRow.Cells(0).Value, clsDatabaseFunctions.ChargeTypeCheck(ugRow.Cells(3).Value, "")})
+                End If
+            Next
         Catch ex As Exception
 
         End Try
@@ -315,13 +334,18 @@ Partial Public Class frmAdministration
 
     Private Sub dgWorkHours_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgWorkHours.AfterRowsDeleted
         Try
-            If llngID > 0 Then
-                clsDatabaseFunctions.WorkHoursDelete(llngID, ApplicationVariables.gJobID, llngTypeID)
-            End If
+            For Each objDeleted As Object() In mlstDeletedWorkHours
+                llngID = objDeleted(0)
+                llngTypeID = objDeleted(1)
+                If llngID > 0 Then
+                    If Not clsDatabaseFunctions.WorkHoursDelete(llngID, ApplicationVariables.gJobID, llngTypeID) Then MessageBox.Show("The work hours row could not be deleted.")
+                End If
+            Next
+            mlstDeletedWorkHours.Clear()
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -358,14 +382,14 @@ Partial Public Class frmAdministration
             ' A DBNull key in column 0 means the row is new, so it is inserted with the current
             ' job. An existing row is updated by its key, without passing the job id.
             If e.Row.Cells(0).Value Is DBNull.Value Then
-                clsDatabaseFunctions.WorkHoursInsert(dtmStartDate, strTempType, dblHours, dblCharge, intTempJobID, strNotes)
+                If Not clsDatabaseFunctions.WorkHoursInsert(dtmStartDate, strTempType, dblHours, dblCharge, intTempJobID, strNotes) Then Throw New Exception("The database did not save the change.")
             Else
-                clsDatabaseFunctions.WorkHoursUpdate(e.Row.Cells(0).Value, dtmStartDate, strTempType, dblHours, dblCharge, strNotes)
+                If Not clsDatabaseFunctions.WorkHoursUpdate(e.Row.Cells(0).Value, dtmStartDate, strTempType, dblHours, dblCharge, strNotes) Then Throw New Exception("The database did not save the change.")
             End If
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 End Class
