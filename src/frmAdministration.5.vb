@@ -4,7 +4,7 @@ Partial Public Class frmAdministration
     Inherits System.Windows.Forms.Form
 
 #Region "Member Variables"
-
+    Private lstDeletedPartIDs As New List(Of Long)
 #End Region
 
 #Region "Methods"
@@ -33,13 +33,11 @@ Partial Public Class frmAdministration
             tblVariations.Columns.Add(Column)
             '******************************************************
 
-            Dim intYear As Integer = intCounter
             For intID As Integer = 1 To intCounter
                 Dim CustomersRow As DataRow = tblVariations.NewRow()
                 CustomersRow("VariationID") = intID
-                CustomersRow("VariationNumber") = "Variation " & intYear
+                CustomersRow("VariationNumber") = "Variation " & intID
                 tblVariations.Rows.Add(CustomersRow)
-                intYear = intCounter - 1
             Next
         Catch ex As Exception
         End Try
@@ -73,7 +71,7 @@ Partial Public Class frmAdministration
         Try
             ' Cell 4 is read-only in the layout, so only edits to cells 3 or 5 recalculate and
             ' save the row.
-            If e.Cell.Row.Cells(3).IsActiveCell Or e.Cell.Row.Cells(5).IsActiveCell Then
+            If e.Cell.IsActiveCell AndAlso (e.Cell.Row.Cells(3).IsActiveCell Or e.Cell.Row.Cells(5).IsActiveCell) Then
 
                 dblStdRate = CDbl(e.Cell.Row.Cells(3).Value)
                 dblCostPrice = CDbl(e.Cell.Row.Cells(4).Value)
@@ -102,8 +100,8 @@ Partial Public Class frmAdministration
                 e.Cell.Row.Cells(8).Value = Decimal.Parse(CStr(dblTotalMargin))
 
                 ' The row is saved on every recalculation, not when the row is left.
-                clsDatabaseFunctions.VariationSummaryUpdate(CLng(e.Cell.Row.Cells(1).Value), dblStdRate, _
-                                                            dblCostPrice, dblAmount, dblMargin, dblCostAmount, dblTotalMargin, intVariationID, True)
+                If Not clsDatabaseFunctions.VariationSummaryUpdate(CLng(e.Cell.Row.Cells(1).Value), dblStdRate, _
+                                                            dblCostPrice, dblAmount, dblMargin, dblCostAmount, dblTotalMargin, intVariationID, True) Then Throw New Exception("The database did not save the change.")
                 ' The total is read after the save, so it includes this row's new values.
                 lblTotalVariation.Text = "Total (ex gst) = " & _
                                          String.Format("{0:C}", clsDatabaseFunctions.VariationSummaryGetRunningTotal(gJobID))
@@ -112,7 +110,7 @@ Partial Public Class frmAdministration
         Catch ex As StackOverflowException
             MessageBox.Show(ex.Message)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub dgVariationSummary_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgVariationSummary.InitializeLayout
@@ -121,7 +119,7 @@ Partial Public Class frmAdministration
 
         ' Opens the child rows of the first variation, so their details are visible when the
         ' screen loads.
-        dgVariationSummary.Rows(0).ExpandAll()
+        If dgVariationSummary.Rows.Count > 0 Then dgVariationSummary.Rows(0).ExpandAll()
 
         ' Band 0 is the Variations table and band 1 is the Details table. The hidden columns hold
         ' IDs.
@@ -183,11 +181,16 @@ Partial Public Class frmAdministration
             Dim cost As Double = CDbl(e.Cell.Row.Cells("AdministrationPartCostEx").Value)
             Dim qty As Double = CDbl(e.Cell.Row.Cells("AdministrationPartQty").Value)
 
-            ' Amount is the line total, cost ex tax times quantity: 20 × 3 gives 60.
-            e.Cell.Row.Cells("AdministrationPartAmount").Value = Decimal.Parse(CStr(cost * qty))
+            RemoveHandler dgAdminParts.AfterCellUpdate, AddressOf dgAdminParts_AfterCellUpdate
+            Try
+                ' Amount is the line total, cost ex tax times quantity: 20 × 3 gives 60.
+                e.Cell.Row.Cells("AdministrationPartAmount").Value = Decimal.Parse(CStr(cost * qty))
 
-            ' Cost inc adds ten percent to the unit cost, not to the line total: 20 gives 22.
-            e.Cell.Row.Cells("AdministrationPartCostInc").Value = Decimal.Parse(CStr(cost * 1.1))
+                ' Cost inc adds ten percent to the unit cost, not to the line total: 20 gives 22.
+                e.Cell.Row.Cells("AdministrationPartCostInc").Value = Decimal.Parse(CStr(cost * 1.1))
+            Finally
+                AddHandler dgAdminParts.AfterCellUpdate, AddressOf dgAdminParts_AfterCellUpdate
+            End Try
         Catch ex As Exception
 
         End Try
@@ -201,15 +204,22 @@ Partial Public Class frmAdministration
     Private Sub dgAdminParts_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgAdminParts.BeforeRowsDeleted
 
         ' Received parts are already in inventory and cannot be deleted, so cancelling keeps the
-        ' row.
-        If dgAdminParts.ActiveRow.Cells("AdministrationPartIsReceived").Value = True Then
+        ' rows.
+        Dim blnAnyReceived As Boolean = False
+        For Each rowDelete As UltraGridRow In e.Rows
+            If Not rowDelete.Cells("AdministrationPartIsReceived").Value Is DBNull.Value AndAlso CBool(rowDelete.Cells("AdministrationPartIsReceived").Value) Then blnAnyReceived = True
+        Next
+        If blnAnyReceived Then
 
             e.Cancel = True
 
         Else
 
-            ' The ID is kept in llngID because the row is gone by the time AfterRowsDeleted runs.
-            llngID = dgAdminParts.ActiveRow.Cells(0).Value
+            ' The IDs are kept because the rows are gone by the time AfterRowsDeleted runs.
+            lstDeletedPartIDs.Clear()
+            For Each rowDelete As UltraGridRow In e.Rows
+                If Not rowDelete.Cells(0).Value Is DBNull.Value Then lstDeletedPartIDs.Add(CLng(rowDelete.Cells(0).Value))
+            Next
 
 
         End If
@@ -219,14 +229,18 @@ Partial Public Class frmAdministration
 
         Try
             ' Zero means no ID was captured, so nothing is deleted in the database.
-            If llngID > 0 Then
+            For Each lngDeleteID As Long In lstDeletedPartIDs
+                If lngDeleteID > 0 Then
 
-                clsDatabaseFunctions.AdministrationPartsDelete(llngID)
+                    If Not clsDatabaseFunctions.AdministrationPartsDelete(lngDeleteID) Then MessageBox.Show("The part could not be deleted.")
 
-            End If
+                End If
+            Next
+            lstDeletedPartIDs.Clear()
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -309,18 +323,19 @@ Partial Public Class frmAdministration
                 '******************************
                 'execute insert procedure here
                 '******************************
-                clsDatabaseFunctions.AdministrationPartsInsert(dteDate, lngJobID, lngPartID, dblQty, strOrderNo, _
+                If clsDatabaseFunctions.AdministrationPartsInsert(dteDate, lngJobID, lngPartID, dblQty, strOrderNo, _
                                                                strInvoice, blnisReceived, blnActive, lngSupplierID, strDD, _
-                                                               strHeatNo, strHeatCert, dblAmount, dblCostEx, dblCostIn)
+                                                               strHeatNo, strHeatCert, dblAmount, dblCostEx, dblCostIn) = 0 Then Throw New Exception("The database did not save the change.")
+                PopulateAdministrationParts(gJobID)
 
             ElseIf e.Row.Cells("AdministrationPartIsReceived").Value = True Then
                 ' True when the database already holds this part as received. In that case this is
                 ' a plain edit, and no further inventory entry is made.
                 If clsDatabaseFunctions.AdministrationPartscheckReceived(e.Row.Cells(0).Value) Then
 
-                    clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
+                    If clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
                                                                    strOrderNo, strInvoice, blnisReceived, blnActive, lngSupplierID, strDD, strHeatNo, strHeatCert, _
-                                                                   dblAmount, dblCostEx, dblCostIn)
+                                                                   dblAmount, dblCostEx, dblCostIn) = 0 Then Throw New Exception("The database did not save the change.")
                 Else
 
                     ' This is the first time the part is marked received. The user confirms
@@ -338,15 +353,15 @@ Partial Public Class frmAdministration
                         Dim intSubRollNo As Integer = 1
                         Dim lngCertID As Long = 1
 
-                        strHeatNo = CStr(e.Row.Cells("AdministrationPartHeatNo").Value)
-                        strHeatCert = CStr(e.Row.Cells("AdministrationPartHeatCert").Value)
+                        If Not e.Row.Cells("AdministrationPartHeatNo").Value Is DBNull.Value Then strHeatNo = CStr(e.Row.Cells("AdministrationPartHeatNo").Value)
+                        If Not e.Row.Cells("AdministrationPartHeatCert").Value Is DBNull.Value Then strHeatCert = CStr(e.Row.Cells("AdministrationPartHeatCert").Value)
                         Dim strCommentCode As String = ""
 
                         ' The record is updated before stock is added. If the update throws, the
                         ' Catch skips the inventory insert.
-                        clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
+                        If clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
                                 strOrderNo, strInvoice, blnisReceived, blnActive, lngSupplierID, strDD, strHeatNo, strHeatCert, _
-                                dblAmount, dblCostEx, dblCostIn)
+                                dblAmount, dblCostEx, dblCostIn) = 0 Then Throw New Exception("The database did not save the change.")
 
                         ' CInt rounds a fractional quantity to the nearest whole number, with
                         ' halves going to the even number: 2.5 gives 2 and 3.5 gives 4. The stock goes
@@ -356,18 +371,23 @@ Partial Public Class frmAdministration
                         ' Declining saves the row as not received. Reloading the grid then clears
                         ' the ticked box still shown on screen.
                         blnisReceived = False
-                        clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
+                        If clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
                                                                       strOrderNo, strInvoice, blnisReceived, blnActive, lngSupplierID, strDD, strHeatNo, strHeatCert, _
-                                                                      dblAmount, dblCostEx, dblCostIn)
+                                                                      dblAmount, dblCostEx, dblCostIn) = 0 Then Throw New Exception("The database did not save the change.")
                         PopulateAdministrationParts(gJobID)
                     End If
 
                 End If
 
+            Else
+                If clsDatabaseFunctions.AdministrationPartsUpdate(e.Row.Cells(0).Value, dteDate, lngJobID, lngPartID, dblQty, _
+                                                               strOrderNo, strInvoice, blnisReceived, blnActive, lngSupplierID, strDD, strHeatNo, strHeatCert, _
+                                                               dblAmount, dblCostEx, dblCostIn) = 0 Then Throw New Exception("The database did not save the change.")
             End If
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -454,6 +474,7 @@ Partial Public Class frmAdministration
                 e.Row.Cells("AdministrationPartHeatCert").Activation = Activation.Disabled
                 e.Row.Cells("AdministrationPartQty").Activation = Activation.Disabled
                 e.Row.Cells("AdministrationPartAmount").Activation = Activation.Disabled
+                e.Row.Cells("AdministrationPartCostEx").Activation = Activation.Disabled
                 e.Row.Cells("AdministrationPartCostInc").Activation = Activation.Disabled
                 e.Row.Cells("AdministrationPartIsReceived").Activation = Activation.Disabled
                 e.Row.Cells("AdministrationPartIsActive").Activation = Activation.Disabled
