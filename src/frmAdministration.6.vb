@@ -203,7 +203,7 @@ Partial Public Class frmAdministration
                 " aChargeType LEFT OUTER JOIN " & _
                 " aVariations ON " & _
                 " aChargeType.ChargeTypeID =  aVariations.ChargeTypeID " & _
-                "WHERE( aVariations.JobID = " & lngJobID & ") OR (aVariations.JobID IS NULL) And ( aVariations.VariationNumber = " & j & ") " & _
+                "WHERE (( aVariations.JobID = " & lngJobID & ") And ( aVariations.VariationNumber = " & j & ")) OR (aVariations.JobID IS NULL) " & _
                 "GROUP BY " & _
                 " aChargeType.ChargeTypeID,  aChargeType.ChargeTypeDescription"
 

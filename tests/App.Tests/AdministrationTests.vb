@@ -232,6 +232,16 @@ Public Class AdministrationTests
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM aVariations WHERE JobID = " & job)(0)(0)))
         Assert.Equal(0.0, CDbl(Sql(summary)(0)(0)))
         frm.Close()
+
+        ' With two variations each summary gets its own variation's hours, under its own number (3, the next, has none).
+        For Each n In {1, 2}
+            Run("INSERT INTO aVariations (VariationNumber, VariationDescription, VariationQuantity, ChargeTypeID, JobID) VALUES (" & n & ", 'V', " & (2 * n + 1) & ", 1, " & job & ")")
+        Next
+        frm = Open(job)
+        frm.tbTabControls.Tabs("Variation Summary").Selected = True
+        Assert.Equal({3.0, 5.0, 0.0}, Sql(summary & " ORDER BY VariationSummaryNumber").Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
+        Assert.Equal({"Variation 1", "Variation 2", "Variation 3"}, frm.dgVariationSummary.Rows.Select(Function(r) CStr(r.Cells("VariationNumber").Value)))
+        frm.Close()
     End Sub
 
     <Fact>
@@ -279,6 +289,9 @@ Public Class AdministrationTests
         frm.Close()
 
         frm = Open(job)
+        ' A part not yet received takes an edit.
+        Type(frm.dgAdminParts, 1, "AdministrationPartQty", "5")
+        Assert.Equal(5.0, CDbl(Sql(query)(1)("AdministrationPartAmount")) / 20)
         Assert.Empty(Delete(frm.dgAdminParts, 0))
         Assert.Equal(2, Sql(query).Count)
         Delete(frm.dgAdminParts, 1)
