@@ -46,12 +46,13 @@ Public Class frmAttachmentTypeView
 
             Case "Update"
                 Try
-                    ' With no active row this throws, and the edit form is then opened with ID 0,
-                    ' the same value Insert sets.
+                    ' With no active row this throws, and the edit form is then not opened.
                     objAttachmentTypeID = dg.ActiveRow.Cells(0).Value
                     ApplicationVariables.gAttachmentTypeID = CInt(objAttachmentTypeID)
                 Catch ex As Exception
                     ApplicationVariables.gAttachmentTypeID = 0
+                    MsgBox("Please select an Attachment Type to update.", MsgBoxStyle.Exclamation, "Updating Attachment Type")
+                    Exit Sub
                 End Try
                 frmAttachmentTypeEdit = New frmAttachmentTypeEdit
                 frmAttachmentTypeEdit.ShowDialog()
@@ -64,9 +65,9 @@ Public Class frmAttachmentTypeView
                 If result = MsgBoxResult.Ok AndAlso dg.ActiveRow IsNot Nothing Then
                     objAttachmentTypeID = dg.ActiveRow.Cells(0).Value
                     Try
-                        clsDatabaseFunctions.AttachmentTypeUpdateStatus(CInt(objAttachmentTypeID), False)
+                        If Not clsDatabaseFunctions.AttachmentTypeUpdateStatus(CInt(objAttachmentTypeID), False) Then Throw New Exception("The database did not accept the change.")
                     Catch ex As Exception
-
+                        MsgBox("Attachment Type could not be deleted: " & ex.Message, MsgBoxStyle.Critical, "Deleting Attachment Type")
                     End Try
 
                 End If
