@@ -55,6 +55,7 @@ Public Class frmAttachmentView
 
 
                 ' The first column is taken as the attachment ID.
+                If dg.ActiveRow Is Nothing Then Exit Select
                 objID = dg.ActiveRow.Cells(0).Value
 
                 Try
@@ -80,6 +81,7 @@ Public Class frmAttachmentView
                         Dim ds As New xAttachmentDataSet
                         Dim da As New xAttachmentDataAdapter
 
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         objID = dg.ActiveRow.Cells(0).Value
 
                         Try
@@ -91,7 +93,7 @@ Public Class frmAttachmentView
                             da.Update(ds)
 
                         Catch ex As Exception
-
+                            MsgBox("Could not delete Attachment: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting Attachment")
                         End Try
 
                 End Select
