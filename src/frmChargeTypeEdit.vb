@@ -25,10 +25,10 @@ Public Class frmChargeTypeEdit
                 ' radio buttons are not set when editing.
                 strGroup = dstChargeType.Tables(0).Rows(0).Item(4)
                 intOrder = dstChargeType.Tables(0).Rows(0).Item(5)
-            Else
-                rdLabour.Checked = True
-                Application.DoEvents()
             End If
+        Else
+            rdLabour.Checked = True
+            Application.DoEvents()
         End If
     End Sub
 
@@ -39,9 +39,9 @@ Public Class frmChargeTypeEdit
 
         Try
             If gChargeID > 0 Then
-                ' Empty or non-numeric rate text makes CDbl throw; the empty Catch swallows it, so
+                ' Empty or non-numeric rate text makes CDbl throw; the Catch reports it, so
                 ' Close is skipped and the dialog stays open.
-                clsDatabaseFunctions.ChargeTypeUpdate(CInt(gChargeID), txtDescription.Text, CDbl(txtRate.Text), CDbl(txtHydroRate.Text), strGroup, intOrder)
+                If Not clsDatabaseFunctions.ChargeTypeUpdate(CInt(gChargeID), txtDescription.Text, CDbl(txtRate.Text), CDbl(txtHydroRate.Text), strGroup, intOrder) Then Throw New Exception("The database did not save the change.")
                 Close()
             Else
                 If Not String.IsNullOrEmpty(txtHydroRate.Text) Then
@@ -73,11 +73,12 @@ Public Class frmChargeTypeEdit
                 ' "Labour" is 4, this one gets 5.
                 intOrder = clsDatabaseFunctions.ChargeTypeGetLastOrder(strGroup) + 1
 
-                clsDatabaseFunctions.ChargeTypeInsert(txtDescription.Text, curRate, curHydroRate, strGroup, intOrder, strChargeType)
+                If Not clsDatabaseFunctions.ChargeTypeInsert(txtDescription.Text, curRate, curHydroRate, strGroup, intOrder, strChargeType) Then Throw New Exception("The database did not save the change.")
                 Close()
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
