@@ -59,19 +59,23 @@ Public Class frmChargeTypeView
 
             Case Is = "Update"
 
-                ' With no active row this throws, and the ID falls back to 0, the same value
-                ' Insert uses.
+                ' With no active row this throws, and the edit dialog is not opened.
                 Try
                     intID = dg.ActiveRow.Cells(0).Value
                     ApplicationVariables.gChargeID = CLng(intID)
                 Catch ex As Exception
                     ApplicationVariables.gChargeID = 0
+                    Exit Sub
                 End Try
 
         End Select
 
         frm = New frmChargeTypeEdit
-        frm.ShowDialog()
+        Try
+            frm.ShowDialog()
+        Finally
+            frm.Dispose()
+        End Try
 
         ' Reloads with the current search text whatever the dialog returns.
         Call PopulateDG(txtType.Text, "")
