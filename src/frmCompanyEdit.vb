@@ -4,7 +4,7 @@ Public Class frmCompanyEdit
 
     ''' <summary>
     ''' Checks run in the order code blank, code unique, name blank, and stop at the first failure.
-    ''' An exception skips every Return, so the function returns False with no message.
+    ''' An exception is shown in a message box and the function returns False.
     ''' </summary>
     Private Function ValidateEntry() As Boolean
         Try
@@ -33,7 +33,8 @@ Public Class frmCompanyEdit
             Return True
 
         Catch ex As Exception
-
+            MessageBox.Show("Error ValidateEntry" & ex.Message)
+            Return False
         End Try
 
     End Function
@@ -213,8 +214,11 @@ Public Class frmCompanyEdit
                     End Select
                 Case "Addresses"
                     ' Addresses need a saved company ID, so an unsaved company is inserted here
-                    ' first. This insert does not go through ValidateEntry.
+                    ' first. This insert goes through ValidateEntry.
                     If ApplicationVariables.gCompanyID = 0 Then
+                        If ValidateEntry() = False Then
+                            Exit Sub
+                        End If
                         clsDatabaseFunctions.CompanyInsert(txtCode.Text, txtName.Text, txtABN.Text, True, txtNote.Text, cmbCoType.Value, txtWebsite.Text, txtEmail.Text)
                         Dim objds As DataSet = clsDatabaseFunctions.CompanyGetDataset(txtCode.Text, txtName.Text, "", True, True)
                         If objds.Tables(0).Rows.Count = 1 Then
@@ -295,8 +299,7 @@ Public Class frmCompanyEdit
                                 Case MsgBoxResult.Yes
                                     Try
                                         ' If there is no active row, the exception is swallowed
-                                        ' and pkid stays 0, so ContactUpdateStatus is still called
-                                        ' with 0.
+                                        ' and pkid stays 0, so no contact is updated.
                                         pkid = 0
                                         If Not (dgContacts.ActiveRow.Cells(0).Value Is Nothing) Then
                                             pkid = dgContacts.ActiveRow.Cells(0).Value
@@ -305,8 +308,13 @@ Public Class frmCompanyEdit
 
                                     End Try
                                     ' False is passed as the contact's status, matching "marks
-                                    ' contacts inactive"; the grid is not reloaded afterwards.
-                                    clsDatabaseFunctions.ContactUpdateStatus(pkid, False)
+                                    ' contacts inactive"; the grid is reloaded afterwards.
+                                    If pkid = 0 Then
+                                        MessageBox.Show("Error - No contact selected.", "Remove Contact", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                    Else
+                                        clsDatabaseFunctions.ContactUpdateStatus(pkid, False)
+                                        PopulateContactGrid(ApplicationVariables.gCompanyID)
+                                    End If
                             End Select
                     End Select
             End Select
