@@ -16,14 +16,15 @@ Public Class frmCompanySelect
 
     Private Sub PopulateDGEmployee()
 
-        ' Any failure here is ignored and the staff grid keeps its last contents.
+        ' On failure the staff grid is cleared and the user is told.
         Try
             Dim ds As DataSet = clsDatabaseFunctions.ContactForCompanyGetDataset(intCoID)
 
             dgEmployee.DataSource = ds
             dgEmployee.DataBind()
         Catch ex As Exception
-
+            dgEmployee.DataSource = Nothing
+            MsgBox("Unable to load contacts for the selected company." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Contacts")
         End Try
 
     End Sub
@@ -71,6 +72,7 @@ Public Class frmCompanySelect
 
     Private Sub dgEmployee_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgEmployee.DoubleClick
         Try
+            If dgEmployee.ActiveRow Is Nothing Then Exit Sub
             Dim intContactID As Integer = dgEmployee.ActiveRow.Cells(0).Value
             ' The contact is passed through a global. The staff list is reloaded after the dialog
             ' closes so that edits show.
@@ -79,7 +81,7 @@ Public Class frmCompanySelect
             frmEmployee.ShowDialog()
             PopulateDGEmployee()
         Catch ex As Exception
-
+            MsgBox("Unable to edit the selected contact." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Contacts")
         End Try
     End Sub
 
