@@ -37,6 +37,7 @@ Public Class frmCompanyTypeView
 
             Case "Update"
                 Dim lngID As Object
+                If dg.ActiveRow Is Nothing Then Exit Select
                 lngID = dg.ActiveRow.Cells(0).Value
                 Try
                     ApplicationVariables.gCompanyTypeID = CType(lngID, Integer)
@@ -57,6 +58,7 @@ Public Class frmCompanyTypeView
                         Dim ds As New xCompanyTypesDataSet
                         Dim da As New xCompanyTypesDataAdapter
                         Dim lngID As Object
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         lngID = dg.ActiveRow.Cells(0).Value
                         Try
                             da.Fill(ds, lngID)
@@ -65,6 +67,7 @@ Public Class frmCompanyTypeView
 
                             da.Update(ds)
                         Catch ex As Exception
+                            MsgBox("Company Type could not be deleted: " & ex.Message, MsgBoxStyle.Exclamation, "Deleting Company Type")
 
                         End Try
 
