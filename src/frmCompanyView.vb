@@ -30,6 +30,7 @@ Public Class frmCompanyView
             dgEmployee.DataBind()
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Contacts")
         End Try
 
     End Sub
@@ -86,14 +87,16 @@ Public Class frmCompanyView
             Dim frmView As Form
             ' Column 0 of the contact dataset is taken as the contact ID, which frmContactEdit
             ' receives through gContactID.
+            If dgEmployee.ActiveRow Is Nothing Then Exit Sub
             int = CInt(dgEmployee.ActiveRow.Cells(0).Value)
             ApplicationVariables.gContactID = int
             frmView = New frmContactEdit
             frmView.ShowDialog()
+            frmView.Dispose()
             ' Reloaded after the dialog closes so edits to the contact show in the staff grid.
             PopulateDGEmployee()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Contact")
         End Try
 
     End Sub
@@ -221,6 +224,7 @@ Public Class frmCompanyView
                 ApplicationVariables.gCompanyID = 0
                 Dim frmView As New frmCompanyEdit()
                 frmView.ShowDialog()
+                frmView.Dispose()
 
             Case "Update"
 
@@ -234,6 +238,7 @@ Public Class frmCompanyView
                     End Try
                     Dim frmView As New frmCompanyEdit()
                     frmView.ShowDialog()
+                    frmView.Dispose()
                 Else
                     MsgBox("Need to select record to update.", MsgBoxStyle.OkCancel, "No Record Selected")
                 End If
