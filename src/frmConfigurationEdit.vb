@@ -27,8 +27,8 @@ Public Class frmConfigurationEdit
                 Return ""
             End If
 
-        Catch ex As Exception ' Key not exist
-            Return ""
+        Catch ex As Exception ' Lookup failed, pass the error to the caller
+            Throw
         End Try
 
     End Function
@@ -49,19 +49,20 @@ Public Class frmConfigurationEdit
             If Not String.IsNullOrEmpty(txtValue.Text) Then
                 errormessage = ValidateData(txtKey.Text)
                 If String.IsNullOrEmpty(errormessage) Then  ' no record exist, proceed to insert
-                    clsDatabaseFunctions.ConfigurationInsert(txtKey.Text, txtValue.Text, txtPC.Text)
+                    If Not clsDatabaseFunctions.ConfigurationInsert(txtKey.Text, txtValue.Text, txtPC.Text) Then Throw New Exception("The database did not save the change.")
                 Else
                     ret = MsgBox("Configuration Key already exist, do you want to update Configuration details?", MsgBoxStyle.OkCancel, "Configuration Details")
                     ' MsgBox returns 1 for OK and 2 for Cancel, so only OK updates the existing
                     ' entry.
                     If ret = 1 Then ' Update
-                        clsDatabaseFunctions.ConfigurationUpdate(txtKey.Text, txtValue.Text, txtPC.Text)
+                        If Not clsDatabaseFunctions.ConfigurationUpdate(txtKey.Text, txtValue.Text, txtPC.Text) Then Throw New Exception("The database did not save the change.")
                     ElseIf ret = 2 Then ' cancel
                     End If
                 End If
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Configuration Details")
+            Exit Sub
         End Try
         Me.Close()
     End Sub
