@@ -36,26 +36,30 @@ Public Class frmConfigurationView
             Select Case e.Item.Text
                 Case "Insert"
                     ApplicationVariables.gConfigurationKey = ""
-                    Dim oView As New frmConfigurationEdit
-                    oView.ShowDialog()
+                    Using oView As New frmConfigurationEdit
+                        oView.ShowDialog()
+                    End Using
                 Case "Update"
                     Dim value As Object
                     ' With no active row, ActiveRow is Nothing and the read throws, so the key is
-                    ' cleared and the editor opens exactly as for Insert.
+                    ' cleared and no editor opens.
                     Try
                         value = dg.ActiveRow.Cells(0).Value
                         ApplicationVariables.gConfigurationKey = CStr(value)
                     Catch ex As Exception
                         ApplicationVariables.gConfigurationKey = ""
+                        Exit Sub
                     End Try
-                    Dim oView As New frmConfigurationEdit
-                    oView.ShowDialog()
+                    Using oView As New frmConfigurationEdit
+                        oView.ShowDialog()
+                    End Using
 
             End Select
             ' Refreshes after any item click, including after a dialog that was cancelled; the
-            ' outer Catch silently swallows any failure here.
+            ' outer Catch reports any failure here to the user.
             PopulateDG(txtKey.Text, txtValue.Text, txtPC.Text)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
