@@ -1,8 +1,8 @@
 Public Class frmConstructionCodeEdit
 
     ''' <summary>
-    ''' True only if the code already has a row; any lookup error also returns False, which makes
-    ''' the caller insert.
+    ''' True only if the code already has a row; any lookup error is passed on to the caller
+    ''' rather than reported as a missing code.
     ''' </summary>
     Private Function ValidateData(ByVal strData As String) As Boolean
         Try
@@ -13,7 +13,7 @@ Public Class frmConstructionCodeEdit
                 Return False
             End If
         Catch ex As Exception
-            Return False
+            Throw
         End Try
     End Function
 
@@ -23,9 +23,14 @@ Public Class frmConstructionCodeEdit
             Exit Sub
         End If
 
-        If Me.ValidateData(txtValue.Text) = False Then
-            clsDatabaseFunctions.ConstructionCodeInsert(txtValue.Text)
-        End If
+        Try
+            If Me.ValidateData(txtValue.Text) = False Then
+                clsDatabaseFunctions.ConstructionCodeInsert(txtValue.Text)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End Try
 
         'get construction code and assign to gConstructionCodeID variable
         Dim ds As DataSet
