@@ -20,16 +20,15 @@ Public Class frmDefaultEdit
             If vError = 0 Then
                 ' A gDefaultID of 0 means a new default; any other value updates that row.
                 If gDefaultID = 0 Then
-                    clsDatabaseFunctions.DefaultInsert(txtKey.Text, txtValue.Text)
+                    If Not clsDatabaseFunctions.DefaultInsert(txtKey.Text, txtValue.Text) Then Throw New Exception("The database did not save the change.")
                 Else
-                    clsDatabaseFunctions.DefaultUpdate(gDefaultID, txtKey.Text, txtValue.Text)
+                    If Not clsDatabaseFunctions.DefaultUpdate(gDefaultID, txtKey.Text, txtValue.Text) Then Throw New Exception("The database did not save the change.")
                 End If
-
+                Me.Close()
             End If
         Catch ex As Exception
-
+            MsgBox("Default could not be saved: " & ex.Message, MsgBoxStyle.OkOnly, "Save Error")
         End Try
-        Me.Close()
 
     End Sub
 
