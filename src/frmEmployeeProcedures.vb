@@ -7,6 +7,8 @@ Imports ValtatiaGeneric
 
 Public Class frmEmployeeProcedures
 
+    Private mblnLoading As Boolean = False
+
     Private Sub PopulateProcedures()
         Dim ds As DataSet = clsDatabaseFunctions.ProceduresGetDataset("")
         With cmbProcedures
@@ -31,7 +33,9 @@ Handles cmbProcedures.InitializeLayout
             If ds.Tables(0).Rows.Count > 0 Then
                 txtName.Text = ds.Tables(0).Rows(0).Item(1) & ", " & ds.Tables(0).Rows(0).Item(2)
                 cmbProcedures.Value = ds.Tables(0).Rows(0).Item(3)
+                mblnLoading = True
                 dtExpireDate.Value = ds.Tables(0).Rows(0).Item(4)
+                mblnLoading = False
                 ' When editing, the contact comes from the stored assignment and replaces whatever
                 ' gContactID held before. The save uses this value.
                 gContactID = CInt(ds.Tables(0).Rows(0).Item(5))
@@ -53,20 +57,25 @@ Handles cmbProcedures.InitializeLayout
                 Dim intResult As Integer
                 ' With no contact (zero or less), nothing is saved and the form just closes.
                 If gContactID > 0 Then
-                    intResult = clsDatabaseFunctions.EmployeeProceduresCheck(gContactID, CInt(cmbProcedures.Value))
+                    If gEmployeeProcedureID > 0 Then
+                        intResult = CInt(gEmployeeProcedureID)
+                    Else
+                        intResult = clsDatabaseFunctions.EmployeeProceduresCheck(gContactID, CInt(cmbProcedures.Value))
+                    End If
                     ' A positive result is the ID of an existing assignment for this contact and
                     ' procedure, so it is updated rather than a second one being added.
                     If intResult > 0 Then
-                        clsDatabaseFunctions.EmployeeProceduresUpdate(intResult, gContactID, CInt(cmbProcedures.Value), CDate(dtExpireDate.Value), False)
+                        If Not clsDatabaseFunctions.EmployeeProceduresUpdate(intResult, gContactID, CInt(cmbProcedures.Value), CDate(dtExpireDate.Value), False) Then Throw New Exception("The database did not save the change.")
                     Else
-                        clsDatabaseFunctions.EmployeeProceduresInsert(gContactID, CInt(cmbProcedures.Value), CDate(dtExpireDate.Value), False)
+                        If Not clsDatabaseFunctions.EmployeeProceduresInsert(gContactID, CInt(cmbProcedures.Value), CDate(dtExpireDate.Value), False) Then Throw New Exception("The database did not save the change.")
                     End If
                 Else
                     Me.Close()
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
         Me.Close()
     End Sub
@@ -91,7 +100,7 @@ Handles cmbProcedures.InitializeLayout
     End Sub
 
     Private Sub dtExpireDate_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dtExpireDate.ValueChanged
-        If CheckDate() = False Then
+        If Not mblnLoading AndAlso CheckDate() = False Then
             ' Resetting the value raises ValueChanged again, but Now gives a difference of 0, so
             ' that second check passes and the handler stops.
             dtExpireDate.Value = Now
