@@ -87,10 +87,10 @@ Public Class frmEquipmentEdit
         If gEquipmentID > 0 Then
             ' An existing record's code cannot be edited.
             txtCode.Enabled = False
-            txtDescription.Focus()
+            txtDescription.Select()
         Else
             chkIsActive.Checked = True
-            txtCode.Focus()
+            txtCode.Select()
         End If
         Application.DoEvents()
 
