@@ -25,10 +25,13 @@ Public Class frmEquipmentView
             frm = New frmEquipmentEdit
             ' ShowDialog blocks until the edit form closes, so the refresh below sees its changes.
             frm.ShowDialog()
+            frm.Dispose()
             'Refresh grid after
             PopulateDG(txtCode.Text, txtDescription.Text)
         Catch ex As Exception
-
+            If dg.ActiveRow IsNot Nothing Then
+                MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
         End Try
     End Sub
 
@@ -65,19 +68,20 @@ Public Class frmEquipmentView
         Select Case e.Item.Text
             Case "Insert"
             Case "Update"
-                ' If no row is active, gEquipmentID stays 0 and Update opens the form as an
-                ' insert.
+                ' If no row is active, gEquipmentID is set to 0 and Update opens no form.
                 Try
                     _equipmentid = dg.ActiveRow.Cells(0).Value
                     gEquipmentID = CLng(_equipmentid)
                 Catch ex As Exception
                     gEquipmentID = 0
+                    Exit Sub
                 End Try
 
         End Select
         Dim frmNew As Form
         frmNew = New frmEquipmentEdit
         frmNew.ShowDialog()
+        frmNew.Dispose()
         'Refresh grid after
         PopulateDG(txtCode.Text, txtDescription.Text)
     End Sub
