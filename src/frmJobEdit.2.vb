@@ -97,8 +97,12 @@ Partial Public Class frmJobEdit
                         lblMsg.Text = "Status : Job Saved"
                     Else
                         ' SaveJobData also returns False when a new job's number already exists,
-                        ' and that case shows the same message.
-                        lblMsg.Text = "Status : All fields in red are required."
+                        ' and that case shows its own message.
+                        If ApplicationVariables.gJobID <= 0 AndAlso clsDatabaseFunctions.JobGetDataset(txtNumber.Text, "", 0).Tables(0).Rows.Count > 0 Then
+                            lblMsg.Text = "Status : Job number already exists."
+                        Else
+                            lblMsg.Text = "Status : All fields in red are required."
+                        End If
                     End If
 
                 Case "Save / Exit"
@@ -112,6 +116,8 @@ Partial Public Class frmJobEdit
                     'Save form
                     If SaveJobData(ApplicationVariables.gJobID, False) Then
                         Me.Close()
+                    ElseIf ApplicationVariables.gJobID <= 0 AndAlso clsDatabaseFunctions.JobGetDataset(txtNumber.Text, "", 0).Tables(0).Rows.Count > 0 Then
+                        lblMsg.Text = "Status : Job number already exists."
                     Else
                         lblMsg.Text = "Status : All fields in red are required."
                     End If
@@ -122,6 +128,7 @@ Partial Public Class frmJobEdit
                 Case "Administration"
                     Dim frmAdministration As New frmAdministration
                     frmAdministration.ShowDialog()
+                    frmAdministration.Dispose()
 
                 Case "Quote"
                     'Wait
@@ -138,6 +145,7 @@ Partial Public Class frmJobEdit
                         ApplicationVariables.gJobSectionID = dgSections.ActiveRow.Cells(0).Value
                         Dim frmQuoteJobEdit As New frmQuotes
                         frmQuoteJobEdit.ShowDialog()
+                        frmQuoteJobEdit.Dispose()
 
                         'Refresh rate
                         QuotePrice()
@@ -156,6 +164,7 @@ Partial Public Class frmJobEdit
                     ApplicationVariables.gRptFileName = "\Reports\rptQuoteReport.rpt"
                     Dim frmReportViewer As New frmReportViewer
                     frmReportViewer.ShowDialog()
+                    frmReportViewer.Dispose()
 
                 ' A spool id of 0 marks a new spool. The form only sets the flags and closes,
                 ' leaving gSpoolOpen and gSpoolID for whatever reads them next.
@@ -371,7 +380,7 @@ Partial Public Class frmJobEdit
         Dim lngTestID As Long
         Dim strWeldPercentage As String
         Dim dblWeldPercentage As Double
-        ' An error stops the remaining NDT rows, but SaveJobData still returns True.
+        ' An error stops the remaining NDT rows, and SaveJobData returns False.
         Try
             For i As Integer = 0 To dgNDT.Rows.Count - 1
 
@@ -404,7 +413,7 @@ Partial Public Class frmJobEdit
                 End If
             Next
         Catch ex As Exception
-            'Eat exception
+            Return False
         End Try
 
         'Insert or update hydros
@@ -438,7 +447,7 @@ Partial Public Class frmJobEdit
                 End If
             Next
         Catch ex As Exception
-            'Eat exception
+            Return False
         End Try
 
         'Done
