@@ -44,7 +44,7 @@ Partial Public Class frmJobEdit
     ''' <summary>
     ''' Returns the ID from the first row matching strCode, or 0 when nothing matches. Both branches
     ''' return the first row, so duplicate codes resolve to the first one. If an exception is
-    ''' caught, the function ends without a Return and yields 0, which callers treat as "not found".
+    ''' caught, the error is shown and -1 is returned, which callers treat as "lookup failed".
     ''' </summary>
     Private Function ValidateData(ByVal strCode As String) As Integer
         Try
@@ -59,7 +59,8 @@ Partial Public Class frmJobEdit
                 Return 0
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+            Return -1
         End Try
     End Function
     Private Sub PoplulateConstCode(ByVal intID As Integer)
@@ -84,6 +85,7 @@ Partial Public Class frmJobEdit
     Private Sub cmbConstCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbConstCode.LostFocus
         If Not String.IsNullOrEmpty(cmbConstCode.Text) Then
             Dim intID As Integer = ValidateData(cmbConstCode.Text)
+            If intID < 0 Then Return
             If intID <= 0 Then
                 intID = AutoInsert(cmbConstCode.Text, Category.Code)
             End If
@@ -203,12 +205,12 @@ Partial Public Class frmJobEdit
 #Region "NDT"
     Private Sub PopulatedgNDT()
         Try
-            ' Any exception while loading is swallowed, leaving the grid with its previous or no
+            ' Any exception while loading is shown, leaving the grid with its previous or no
             ' data source.
             Dim ds As DataSet = clsDatabaseFunctions.TestGetDataset("", "NDT")
             dgNDT.DataSource = ds
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -218,7 +220,7 @@ Partial Public Class frmJobEdit
         If e.Cell.Row.Cells("WeldPercentage").IsActiveCell Then
             Dim lngID As Long
             Dim lngTestID As Long = CType(e.Cell.Row.Cells("TestID").Value, Long)
-            Dim dblValue As Double = CType(e.Cell.Row.Cells("WeldPercentage").Value, Double)
+            Dim dblValue As Double = Val(Convert.ToString(e.Cell.Row.Cells("WeldPercentage").Value))
             ' lngID stays 0 unless this call sets it. A value above 0 means the job already has a
             ' row for this test, and that decides update or insert below.
             clsDatabaseFunctions.JobTestsGetPercentage(lngID, gJobID, lngTestID)
@@ -227,7 +229,7 @@ Partial Public Class frmJobEdit
             ' inserted. For 0 (or with no saved job) any existing row is deleted, which is the
             ' "enter 0 to remove" rule shown in lblMsg. Example: entering 25 on an unlinked test
             ' inserts (job, test, 25), and entering 0 later deletes it.
-            If e.Cell.Row.Cells("WeldPercentage").Value > 0 And gJobID > 0 Then
+            If dblValue > 0 And gJobID > 0 Then
                 If lngID > 0 Then
                     clsDatabaseFunctions.JobTestsUpdate(CType(lngID, Integer), CType(gJobID, Integer), CType(lngTestID, Integer), dblValue)
                 Else
