@@ -70,7 +70,7 @@ Partial Public Class frmJobEdit
         Dim strSectionDescription As String
         Dim blnSelect As Boolean
 
-        ' Any exception ends the handler quietly. The row is then neither saved nor refreshed.
+        ' Any exception ends the handler with a message. The row is then neither saved nor refreshed.
         Try
             '' set variables
             If e.Cell.Row.Cells("JobsectionDescription").Value Is DBNull.Value Then
@@ -90,18 +90,18 @@ Partial Public Class frmJobEdit
             ' Otherwise the existing section is updated.
             If e.Cell.Row.Cells("JobSectionID").Value Is DBNull.Value Then
                 '' code to insert new jobsection
-                clsDatabaseFunctions.JobSectionsInsert(gJobID, strSectionDescription, blnSelect)
+                If Not clsDatabaseFunctions.JobSectionsInsert(gJobID, strSectionDescription, blnSelect) Then Throw New Exception("The database did not save the change.")
             Else
                 '' code to update existing record
                 intID = e.Cell.Row.Cells("JobSectionID").Value
                 ' intID is declared Long, so a large JobSectionID passes through intact.
-                clsDatabaseFunctions.JobSectionsUpdate(intID, strSectionDescription, blnSelect)
+                If Not clsDatabaseFunctions.JobSectionsUpdate(intID, strSectionDescription, blnSelect) Then Throw New Exception("The database did not save the change.")
             End If
 
             '' populate section grid
             PopulatedgSections(gJobID)
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
@@ -181,7 +181,7 @@ Partial Public Class frmJobEdit
             Dim ds As DataSet = clsDatabaseFunctions.SpoolsGetDataset(lngJobID, strNumber, strDrawing)
             dgSpools.DataSource = ds
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
     End Sub
