@@ -35,7 +35,7 @@ Public Class frmJobView
 
     Private Sub dg_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles dg.DoubleClickRow
         Try
-            ' With no active row this throws, and the catch only clears gJobID.
+            ' With no active row this throws, and the catch clears gJobID and shows the error.
             Dim lngJobID As Long = CLng(dg.ActiveRow.Cells("JobID").Value)
             gJobID = lngJobID
             gJobUpdate = True
@@ -45,6 +45,7 @@ Public Class frmJobView
             PopulateDG(txtNumber.Text, txtDescription.Text)
         Catch ex As Exception
             gJobID = 0
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -109,6 +110,7 @@ Public Class frmJobView
                     gJobID = CLng(dg.ActiveRow.Cells(0).Value)
                     Dim frm1 As frmNDTRequestView = New frmNDTRequestView
                     frm1.ShowDialog()
+                    frm1.Dispose()
                     gJobID = 0
                 End If
         End Select
@@ -129,10 +131,11 @@ Public Class frmJobView
             frmJobForm = New frmJobEdit
             frmJobForm.ShowDialog()
             bReopen = gSpoolOpen
+            frmJobForm.Dispose()
             If bReopen Then
-                frmJobForm.Dispose()
                 frmJobForm = New frmSpoolEdit
                 frmJobForm.ShowDialog()
+                frmJobForm.Dispose()
             End If
             bReopen = gSpoolOpen
         Loop While bReopen
