@@ -14,6 +14,19 @@ Public Class frmJobsSelect
         dg.DataBind()
     End Sub
     Private Sub dg_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles dg.CellChange
+        Dim blnChecked As Boolean
+        Boolean.TryParse(e.Cell.Row.Cells("CheckBoxColumn").Text, blnChecked)
+        If Not blnChecked Then
+            ' An unticked row takes its ID out of the list.
+            Dim strWrapped As String = ("::" & strIDs & "::").Replace("::" & CStr(e.Cell.Row.Cells("JobID").Value) & "::", "::")
+            If strWrapped.Length > 4 Then
+                strIDs = strWrapped.Substring(2, strWrapped.Length - 4)
+            Else
+                strIDs = ""
+            End If
+            Exit Sub
+        End If
+
         If String.IsNullOrEmpty(strIDs) Then
             ' The first ID goes in with no leading separator.
             strIDs = e.Cell.Row.Cells("JobID").Value

@@ -614,6 +614,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Public ReadOnly Property Text As String
             Get
                 Dim gc = GridCell
+                If gc IsNot Nothing AndAlso gc.IsInEditMode AndAlso TypeOf gc Is DataGridViewCheckBoxCell Then Return Convert.ToString(CType(gc, IDataGridViewEditingCell).EditingCellFormattedValue)
                 If gc IsNot Nothing AndAlso gc.IsInEditMode AndAlso gc.DataGridView.EditingControl IsNot Nothing Then Return gc.DataGridView.EditingControl.Text
                 Return Column.DisplayText(Value)
             End Get
