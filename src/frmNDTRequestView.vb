@@ -98,6 +98,7 @@ Public Class frmNDTRequestView
 
         Dim ds As DataSet
         Dim filepath As String
+        Dim oRpt As CrystalDecisions.CrystalReports.Engine.ReportDocument
 
         Try
 
@@ -105,13 +106,13 @@ Public Class frmNDTRequestView
             Application.DoEvents()
 
 
-            Dim oRpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+            oRpt = New CrystalDecisions.CrystalReports.Engine.ReportDocument
 
             Dim rpt As String
             Dim oSaveFileDialog As New SaveFileDialog
 
 
-            oSaveFileDialog.Filter = "xls files (*.xls)|*.xls|All files (*.*)|*.*"
+            oSaveFileDialog.Filter = "pdf files (*.pdf)|*.pdf|All files (*.*)|*.*"
             oSaveFileDialog.FilterIndex = 1
             oSaveFileDialog.RestoreDirectory = True
 
@@ -163,13 +164,22 @@ Public Class frmNDTRequestView
 
         Catch ex As Exception
             MessageBox.Show("Report Error :" & ex.Message)
+            filepath = Nothing
         Finally
             If ds IsNot Nothing Then
                 ds.Dispose()
             End If
+            If oRpt IsNot Nothing Then
+                oRpt.Close()
+                oRpt.Dispose()
+            End If
         End Try
 
-        lblMsg.Text = "Exported Successfully..."
+        If String.IsNullOrEmpty(filepath) Then
+            lblMsg.Text = ""
+        Else
+            lblMsg.Text = "Exported Successfully..."
+        End If
 
         ' When the dialog was cancelled this is Nothing, and CreateEmail then adds no attachment.
         Return filepath
@@ -211,10 +221,10 @@ Public Class frmNDTRequestView
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' CheckOutlook must have returned True first, or moApp may be Nothing here.
-        oEmail = CType(moApp.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem), Microsoft.Office.Interop.Outlook.MailItem)
-
         Try
+            ' CheckOutlook must have returned True first, or moApp may be Nothing here. A failure
+            ' creating the item is handled by the Catch below.
+            oEmail = CType(moApp.CreateItem(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem), Microsoft.Office.Interop.Outlook.MailItem)
 
             With oEmail
                 .To = ""
@@ -241,9 +251,7 @@ Public Class frmNDTRequestView
 
 
         Catch ex As Exception
-            MessageBox.Show("Can not find the attachment file.", _
-            "Attachment Error", _
-            MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "Email Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         Me.Cursor = Cursors.Default
@@ -272,7 +280,7 @@ Public Class frmNDTRequestView
     End Function
 
     ''' <summary>
-    ''' If the file cannot be read, the exception message is returned in place of the contents.
+    ''' If the file cannot be read, empty contents are returned.
     ''' </summary>
     Public Function GetFileContents(ByVal FullPath As String) As String
 
@@ -285,7 +293,7 @@ Public Class frmNDTRequestView
 
             Return strContents
         Catch ex As Exception
-            Return ex.Message
+            Return String.Empty
         End Try
 
     End Function
@@ -330,11 +338,11 @@ Public Class frmNDTRequestView
             Else
                 strEmailAddress = CStr(ds.Tables(0).Rows(0).Item("ContactEmail"))
             End If
-            sbContactEmail.Append("<a href=&quot;mailto:" & strEmailAddress & "&quot;>" & strEmailAddress & "</a>")
+            sbContactEmail.Append("<a href='mailto:" & strEmailAddress & "'>" & strEmailAddress & "</a>")
         Else
             sbContactName.Append("<font style='font-family: tahoma;font-size: 10pt'>" & "Administrator" & "</font>")
             sbContactPosition.Append("<font style='font-family: tahoma;font-size: 10pt'>" & "Administrator" & "</font>")
-            sbContactEmail.Append("<a href=&quot;mailto:admin@fabricator.example&quot;>admin@fabricator.example</a>")
+            sbContactEmail.Append("<a href='mailto:admin@fabricator.example'>admin@fabricator.example</a>")
         End If
 
         ' Each token must match the signature template text exactly as written here, including

@@ -53,6 +53,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
             File.WriteAllBytes(fileName, PdfText(ReportLines(), PrintOptions.PaperOrientation = PaperOrientation.Landscape))
         End Sub
 
+        ' Closing lets go of the data the report was given.
+        Public Overridable Sub Close()
+            mTables.Clear()
+        End Sub
+
         ' The report as text lines: its name, the text objects, then each table's columns and rows.
         Public Function ReportLines() As List(Of String)
             Dim lines As New List(Of String) From {ReportName, ""}
