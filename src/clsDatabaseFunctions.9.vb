@@ -165,7 +165,7 @@ Partial Public Class clsDatabaseFunctions
         End Try
     End Function
 
-    Public Shared Function OrderPartsUpdate(ByVal lngID As Int64, ByVal intQuantity As Integer, ByVal blnIsCommitted As Boolean, ByVal intReceivedQuantity As Integer, ByVal intBackOrderQuantity As Integer) As Boolean
+    Public Shared Function OrderPartsUpdate(ByVal lngID As Int64, ByVal dblQuantity As Double, ByVal blnIsCommitted As Boolean, ByVal intReceivedQuantity As Integer, ByVal intBackOrderQuantity As Integer) As Boolean
         Dim dtaOrderParts As aOrderPartsDataAdapter
         Dim dstOrderParts As aOrderPartsDataSet
         Dim tran As New DeklaritTransaction
@@ -177,7 +177,7 @@ Partial Public Class clsDatabaseFunctions
             ' All four quantity and status fields are overwritten together. Received and
             ' back-order figures must be supplied even when unchanged.
             dstOrderParts.aOrderParts(0).OrderPartIsCommitted = blnIsCommitted
-            dstOrderParts.aOrderParts(0).OrderPartQuantity = intQuantity
+            dstOrderParts.aOrderParts(0).OrderPartQuantity = dblQuantity
             dstOrderParts.aOrderParts(0).OrderPartReceiveQuantity = intReceivedQuantity
             dstOrderParts.aOrderParts(0).OrderPartBackOrderQuantity = intBackOrderQuantity
             dtaOrderParts.Update(dstOrderParts)

@@ -9,10 +9,10 @@ Public Class frmOrderEdit
 #Region "Members"
     Private intIndex As Integer
     ''' <summary>
-    ''' Holds the OrderPartID between BeforeRowsDeleted and AfterRowsDeleted. A value of 0 means no
-    ''' ID was captured, and nothing is deleted.
+    ''' Holds the OrderPartIDs between BeforeRowsDeleted and AfterRowsDeleted. An ID of 0 means no
+    ''' ID was captured, and nothing is deleted for it.
     ''' </summary>
-    Private lngID As Long
+    Private lngIDs As New System.Collections.Generic.List(Of Long)
 #End Region
 #Region "Events"
 
@@ -76,26 +76,36 @@ Public Class frmOrderEdit
         ' AfterCellUpdate fires for any cell. This check limits the database write to edits of the
         ' quantity cell.
         If e.Cell.Row.Cells("OrderPartQuantity").IsActiveCell Then
-            Dim qty As Integer = CInt(e.Cell.Row.Cells("OrderPartQuantity").Value)
+            Dim qty As Double
+            If Not Double.TryParse(Convert.ToString(e.Cell.Row.Cells("OrderPartQuantity").Value), qty) Then Exit Sub
             clsDatabaseFunctions.OrderPartsUpdate(CLng(e.Cell.Row.Cells("OrderPartID").Value), qty, True, 0, 0)
         End If
     End Sub
 
     Private Sub dgParts_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgParts.AfterRowsDeleted
         Try
-            If Me.lngID > 0 Then
-                clsDatabaseFunctions.OrderPartsDelete(Me.lngID)
-            End If
+            For Each id As Long In Me.lngIDs
+                If id > 0 AndAlso Not clsDatabaseFunctions.OrderPartsDelete(id) Then
+                    Throw New Exception("The database did not delete it.")
+                End If
+            Next
         Catch ex As Exception
+            MessageBox.Show("The part could not be deleted: " & ex.Message, "Delete Part", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.BeginInvoke(New MethodInvoker(AddressOf PopulatedgParts))
         End Try
     End Sub
 
     Private Sub dgParts_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgParts.BeforeRowsDeleted
         Try
             ' The deleted row's OrderPartID has to be read here, while the row is still in the
-            ' grid, because AfterRowsDeleted gets no row to read. Only the active row's ID is
-            ' kept, so each delete removes one order part in the database.
-            Me.lngID = CLng(Me.dgParts.ActiveRow.Cells("OrderPartID").Value)
+            ' grid, because AfterRowsDeleted gets no row to read. Every deleted row's ID is
+            ' kept, so each deleted row removes its order part in the database.
+            Me.lngIDs.Clear()
+            For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                If Not IsDBNull(row.Cells("OrderPartID").Value) Then
+                    Me.lngIDs.Add(CLng(row.Cells("OrderPartID").Value))
+                End If
+            Next
         Catch ex As Exception
 
         End Try

@@ -29,9 +29,9 @@ Public Class OrderTests
     End Sub
 
     ' Ticks a grid's "Select" check box as a user does: the value, then the grid's CellChange handler.
-    Private Shared Sub Tick(ByVal frm As Form, ByVal grid As UltraGrid, ByVal row As Integer, Optional ByVal handler As String = "dg_CellChange")
+    Private Shared Sub Tick(ByVal frm As Form, ByVal grid As UltraGrid, ByVal row As Integer, Optional ByVal handler As String = "dg_CellChange", Optional ByVal ticked As Boolean = True)
         Dim cell As UltraGridCell = grid.Rows(row).Cells("CheckBoxColumn")
-        cell.Value = True
+        cell.Value = ticked
         If handler <> "" Then Ui.Invoke(frm, handler, grid, New CellEventArgs(cell))
     End Sub
 
@@ -134,14 +134,19 @@ Public Class OrderTests
                           Press(s, "Yes")
                       End If
                   End Sub)
-        Ui.Answer(Sub() Ui.ClickItem(frm.UltraExplorerBar1, "Select Suppliers"),
-                  Sub(s)
-                      Dim ss As frmSuppliersSelect = CType(s, frmSuppliersSelect)
-                      ss.txtDescription.Text = "E-152"
-                      ss.btnSearch.PerformClick()
-                      Tick(ss, ss.dg, 0)
-                      Ui.ClickItem(ss.UltraExplorerBar1, "Select")
-                  End Sub)
+        ' A supplier ticked and then unticked is not taken.
+        For Each untick In {True, False}
+            Ui.Answer(Sub() Ui.ClickItem(frm.UltraExplorerBar1, "Select Suppliers"),
+                      Sub(s)
+                          Dim ss As frmSuppliersSelect = CType(s, frmSuppliersSelect)
+                          ss.txtDescription.Text = "E-152"
+                          ss.btnSearch.PerformClick()
+                          Tick(ss, ss.dg, 0)
+                          If untick Then Tick(ss, ss.dg, 0, "dg_CellChange", False)
+                          Ui.ClickItem(ss.UltraExplorerBar1, "Select")
+                      End Sub)
+            Assert.Equal(If(untick, 0, 1), frm.dgSuppliers.Rows.Count)
+        Next
         Dim lines As DataRowCollection = Rows("SELECT PartID, OrderPartQuantity FROM aOrderParts WHERE OrderID = " & gOrderID & " ORDER BY OrderPartID")
         Assert.Equal({part, quoted}, lines.Cast(Of DataRow).Select(Function(r) CLng(r(0))))
         Assert.Equal({1.0, 12.0}, lines.Cast(Of DataRow).Select(Function(r) CDbl(r(1))))
@@ -158,6 +163,11 @@ Public Class OrderTests
         lines = Rows("SELECT PartID, OrderPartQuantity FROM aOrderParts WHERE OrderID = " & gOrderID)
         Assert.Equal(1, lines.Count)
         Assert.Equal(7.0, CDbl(lines(0)(1)))
+        ' A part quantity is kept as typed, fractions too.
+        frm.dgParts.Rows(0).Cells("OrderPartQuantity").Activate()
+        frm.dgParts.Controls.OfType(Of DataGridView)().First().CurrentCell.Value = 2.5
+        Application.DoEvents()
+        Assert.Equal(2.5, CDbl(Rows("SELECT OrderPartQuantity FROM aOrderParts WHERE OrderID = " & gOrderID)(0)(0)))
         frm.Close()
     End Sub
 
