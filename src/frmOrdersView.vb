@@ -15,7 +15,7 @@ Public Class frmOrdersView
         pk(0) = workTable.Columns("OrderID")
         pk(1) = workTable.Columns("DetailID")
         ' OrderID and DetailID together are the key, so a repeated part ID within one order makes
-        ' Rows.Add throw. The Catch then stops filling and the rows added so far are returned.
+        ' Rows.Add throw. The Catch then passes the error on to the caller.
         workTable.PrimaryKey = pk
 
         ' dg_InitializeLayout addresses band 1 by position: 0 OrderID, 1 DetailID, 2 Part Number,
@@ -47,6 +47,7 @@ Public Class frmOrdersView
                 ds.Clear()
             Next
         Catch ex As Exception
+            Throw
         End Try
 
         Return workTable
@@ -56,9 +57,8 @@ Public Class frmOrdersView
 
         Try
             Dim ds As DataSet
-            ' The query runs before any column exists. If it throws, the table comes back with no
-            ' columns, the relation in Populatedg then fails, and the grid keeps its previous
-            ' data.
+            ' The query runs before any column exists. If it throws, the error passes to Populatedg,
+            ' which reports it, and the grid keeps its previous data.
             ds = clsDatabaseFunctions.OrdersGetDataset(strNumber, strDescription, chkComplete.Checked)
 
             Dim column As DataColumn
@@ -89,13 +89,14 @@ Public Class frmOrdersView
                 workTable.Rows.Add(dr)
             Next
         Catch ex As Exception
+            Throw
         End Try
 
         Return workTable
     End Function
     Private Sub dg_InitializeLayout(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dg.InitializeLayout
         dg.DisplayLayout.BorderStyle = 11
-        dg.Rows(0).ExpandAll()
+        If dg.Rows.Count > 0 Then dg.Rows(0).ExpandAll()
         dg.DisplayLayout.Bands(0).Columns(0).Hidden = True
         dg.DisplayLayout.Bands(0).Columns(1).Header.Caption = "Order Number"
         dg.DisplayLayout.Bands(0).Columns(2).Header.Caption = "Order Description"
@@ -121,6 +122,7 @@ Public Class frmOrdersView
             dg.DataSource = ds
             dg.DataBind()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub frmOrdersView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -142,14 +144,17 @@ Public Class frmOrdersView
             Case "Edit Order"
                 ' Both bands carry OrderID, so a selected part line still yields the ID of its
                 ' order.
+                If dg.ActiveRow Is Nothing Then Exit Sub
                 varResult = dg.ActiveRow.Cells.Item("OrderID").Value
                 gOrderID = CLng(varResult)
                 frm = New frmOrderEdit()
             Case "Receive Order"
+                If dg.ActiveRow Is Nothing Then Exit Sub
                 varResult = dg.ActiveRow.Cells.Item("OrderID").Value
                 gOrderID = CLng(varResult)
                 frm = New frmReceiveOrder()
             Case "Print Order"
+                If dg.ActiveRow Is Nothing Then Exit Sub
                 varResult = dg.ActiveRow.Cells.Item("OrderID").Value
                 gOrderID = CLng(varResult)
                 If gOrderID > 0 Then
@@ -159,7 +164,10 @@ Public Class frmOrdersView
         End Select
 
         ' ShowDialog blocks, so the grid reloads only after the form closes.
-        frm.ShowDialog()
+        If frm IsNot Nothing Then
+            frm.ShowDialog()
+            frm.Dispose()
+        End If
 
         gOrderID = 0
         Populatedg(gOrderID, txtOrderNumber.Text, txtDescription.Text)
