@@ -44,15 +44,15 @@ Public Class frmPrivilegeEdit
             If blnErrorFlag = 0 Then
                 ' Zero inserts a new privilege; any other ID updates that record.
                 If gPrivilegeID = 0 Then
-                    clsDatabaseFunctions.PrivilegeInsert(txtPrivilegeLevel.Text, txtPrivilegeDescription.Text)
+                    If Not clsDatabaseFunctions.PrivilegeInsert(txtPrivilegeLevel.Text, txtPrivilegeDescription.Text) Then Throw New Exception("The database did not save the change.")
                 Else
-                    clsDatabaseFunctions.PrivilegeUpdate(gPrivilegeID, txtPrivilegeLevel.Text, txtPrivilegeDescription.Text)
+                    If Not clsDatabaseFunctions.PrivilegeUpdate(gPrivilegeID, txtPrivilegeLevel.Text, txtPrivilegeDescription.Text) Then Throw New Exception("The database did not save the change.")
                 End If
+                Me.Close()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, , "Error")
         End Try
-
-        Me.Close()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
