@@ -53,6 +53,7 @@ Public Class frmProceduresView
                 Dim frm As New frmProceduresEdit
                 frm.ShowDialog()
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
         End If
         ' Runs after every item click, so the ID is always cleared and the list refreshed even if
