@@ -53,11 +53,12 @@ Public Class frmProcessesView
                     ApplicationVariables.gProcessID = 0
                 Case "Update"
                     Try
-                        ' With no active row the error is ignored and the dialog still opens with
-                        ' gProcessID unchanged, which this form resets to 0 after every dialog.
+                        ' With no active row there is no record to update, so no dialog opens;
+                        ' this form resets gProcessID to 0 after every dialog.
                         Dim value As Object = dg.ActiveRow.Cells(0).Value
                         ApplicationVariables.gProcessID = value
                     Catch ex As Exception
+                        Exit Sub
                     End Try
             End Select
         End With
