@@ -531,7 +531,7 @@ Partial Public Class clsDatabaseFunctions
                                             ByVal dblSubbie As Double, ByVal dblERW As Double, _
                                             ByVal dblLabour As Double, ByVal dblGroup As Double, _
                                             ByVal dblOrder As Double, ByVal lngSectionID As Long, _
-                                            ByVal lngJobSectionID As Long) As Boolean
+                                            ByVal lngJobSectionID As Long, Optional ByVal dblTotal As Double = 0) As Boolean
 
         Dim t As New DeklaritTransaction
         Dim ds As New aQuotesDataSet
@@ -541,6 +541,7 @@ Partial Public Class clsDatabaseFunctions
                                     CDec(dblUnit), CDec(dblExt), CDec(dblExtValue), _
                                     CDec(dblSubbie), CDec(dblERW), CDec(dblLabour), CDec(dblGroup), _
                                     CDec(dblOrder), lngSectionID, lngJobSectionID)
+            ds.aQuotes.Rows(0)("QuoteTotal") = CDec(dblTotal)
             da.Update(ds)
             t.Commit()
             QuotesInsert = True

@@ -76,35 +76,47 @@ Partial Public Class frmQuotes
                 dblSubbie = CType(e.Cell.Row.Cells("QuoteSubbie").Value, Double)
                 dblERW = CType(e.Cell.Row.Cells("QuoteERW").Value, Double)
                 dblLabour = CType(e.Cell.Row.Cells("QuoteLabour").Value, Double)
-                ' Here the ext value is read from the cell as it stands instead of being
-                ' recalculated, and no total is computed or sent.
-                dblExtValue = CType(e.Cell.Row.Cells("QuoteExtValue").Value, Double)
+                ' Here the ext value and the total are recalculated from rate, unit and ext.
+                dblExtValue = dblUnit * dblRate * (dblExt / 100)
                 lngSectionId = CType(e.Cell.Row.Cells("QuoteSectionID").Value, Long)
-                clsDatabaseFunctions.QuotesInsert(strDescription, strSpecifications, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, lngGroup, lngOrder, lngSectionId, ApplicationVariables.gJobSectionID)
+                clsDatabaseFunctions.QuotesInsert(strDescription, strSpecifications, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, lngGroup, lngOrder, lngSectionId, ApplicationVariables.gJobSectionID, dblRate * dblUnit)
                 ' The grid is repopulated after the insert. As long as a row's QuoteID stays
                 ' DBNull, each further edit of it takes this branch and inserts again.
                 PopulateDG(dg.Administrator)
             End If
         Catch ex As System.Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         Finally
 
         End Try
     End Sub
 
     ''' <summary>
-    ''' Only the active row is read, and its ID comes from the first column, so QuoteID has to stay
+    ''' Each row being deleted is read, and its ID comes from the first column, so QuoteID has to stay
     ''' the first column of the bound data.
     ''' </summary>
     Private Sub dgAdministration_BeforeRowsDeleted(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgAdministration.BeforeRowsDeleted
         Dim lngQuoteId As Long
-        'Get materials id from the first column of the grid
-        lngQuoteId = dgAdministration.ActiveRow.Cells(0).Value
-        'This is to prevent deleting rows that you have not inserted into the current table yet.
-        If lngQuoteId > 0 Then
-            ' An ID of 0 or less means the row was never saved, so nothing is sent to the database
-            ' and only the grid row goes.
-            clsDatabaseFunctions.QuotesDelete(lngQuoteId)
+        If e.DisplayPromptMsg Then
+            e.DisplayPromptMsg = False
+            If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
+                e.Cancel = True
+                Exit Sub
+            End If
         End If
+        For Each row As UltraGridRow In e.Rows
+            lngQuoteId = 0
+            'Get materials id from the first column of the grid
+            If Not row.Cells(0).Value Is DBNull.Value Then
+                lngQuoteId = CType(row.Cells(0).Value, Long)
+            End If
+            'This is to prevent deleting rows that you have not inserted into the current table yet.
+            If lngQuoteId > 0 Then
+                ' An ID of 0 or less means the row was never saved, so nothing is sent to the database
+                ' and only the grid row goes.
+                clsDatabaseFunctions.QuotesDelete(lngQuoteId)
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -230,14 +242,15 @@ Partial Public Class frmQuotes
                 dblSubbie = CType(e.Cell.Row.Cells("QuoteSubbie").Value, Double)
                 dblERW = CType(e.Cell.Row.Cells("QuoteERW").Value, Double)
                 dblLabour = CType(e.Cell.Row.Cells("QuoteLabour").Value, Double)
-                dblExtValue = CType(e.Cell.Row.Cells("QuoteExtValue").Value, Double)
+                dblExtValue = dblUnit * dblRate * (dblExt / 100)
                 lngSectionId = CType(e.Cell.Row.Cells("QuoteSectionID").Value, Long)
-                clsDatabaseFunctions.QuotesInsert(strDescription, strSpecifications, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, lngGroup, lngOrder, lngSectionId, ApplicationVariables.gJobSectionID)
+                clsDatabaseFunctions.QuotesInsert(strDescription, strSpecifications, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, lngGroup, lngOrder, lngSectionId, ApplicationVariables.gJobSectionID, dblRate * dblUnit)
                 ' As long as the row's QuoteID stays DBNull after this, each further edit of it
                 ' inserts again.
                 PopulateDG(dg.Welder)
             End If
         Catch ex As System.Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         Finally
 
         End Try
@@ -249,13 +262,23 @@ Partial Public Class frmQuotes
     ''' </summary>
     Private Sub dgWelderQualification_BeforeRowsDeleted(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgWelderQualification.BeforeRowsDeleted
         Dim lngQuoteId As Long
-        'Get materials id from the first column of the grid
-        lngQuoteId = dgWelderQualification.ActiveRow.Cells(0).Value
-        'This is to prevent deleting rows that you have not inserted into the current table yet.
-        If lngQuoteId > 0 Then
-            ' An ID of 0 or less means the row was never saved, so no delete is sent.
-            clsDatabaseFunctions.QuotesDelete(lngQuoteId)
+        e.DisplayPromptMsg = False
+        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
+            e.Cancel = True
+            Return
         End If
+        For Each row As UltraGridRow In e.Rows
+            lngQuoteId = 0
+            'Get materials id from the first column of the grid
+            If Not row.Cells(0).Value Is DBNull.Value Then
+                lngQuoteId = row.Cells(0).Value
+            End If
+            'This is to prevent deleting rows that you have not inserted into the current table yet.
+            If lngQuoteId > 0 Then
+                ' An ID of 0 or less means the row was never saved, so no delete is sent.
+                clsDatabaseFunctions.QuotesDelete(lngQuoteId)
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -351,7 +374,7 @@ Partial Public Class frmQuotes
         'This is a safety catch, incase the values cannot be converted to a number
         Try
             ' Any of these values that cannot be converted ends the handler through the Catch,
-            ' with nothing computed, shown or saved.
+            ' with nothing computed or saved, and the error is shown.
             dblUnit = CType(e.Cell.Row.Cells("QuoteMaterialUnit").Value, Double)
             dblUnitCost = CType(e.Cell.Row.Cells("QuoteMaterialUnitCost").Value, Double)
             dblMarkup = CType(e.Cell.Row.Cells("QuoteMaterialMarkup").Value, Double)
@@ -383,19 +406,30 @@ Partial Public Class frmQuotes
                 clsDatabaseFunctions.QuoteMaterialsInsert(CType(e.Cell.Row.Cells("PartID").Value, Long), dblUnit, dblUnitCost, dblTotalCost, CType(e.Cell.Row.Cells("QuoteMaterialSqm").Value, Double), CType(e.Cell.Row.Cells("QuoteMaterialTotalSqm").Value, Double), "", dblMarkup, ApplicationVariables.gJobSectionID)
             End If
         Catch ex As System.Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
 
         End Try
     End Sub
 
     Private Sub dgMaterials_BeforeRowsDeleted(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgMaterials.BeforeRowsDeleted
         Dim lngMaterialId As Long
-        'Get materials id from the first column of the grid
-        lngMaterialId = dgMaterials.ActiveRow.Cells(0).Value
-        'This is to prevent deleting rows that you have not inserted into the current table yet.
-        If lngMaterialId > 0 Then
-            ' An ID of 0 or less means the row was never saved, so no delete is sent.
-            clsDatabaseFunctions.QuoteMaterialsDelete(lngMaterialId)
+        e.DisplayPromptMsg = False
+        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
+            e.Cancel = True
+            Return
         End If
+        For Each row As UltraGridRow In e.Rows
+            lngMaterialId = 0
+            'Get materials id from the first column of the grid
+            If Not row.Cells(0).Value Is DBNull.Value Then
+                lngMaterialId = row.Cells(0).Value
+            End If
+            'This is to prevent deleting rows that you have not inserted into the current table yet.
+            If lngMaterialId > 0 Then
+                ' An ID of 0 or less means the row was never saved, so no delete is sent.
+                clsDatabaseFunctions.QuoteMaterialsDelete(lngMaterialId)
+            End If
+        Next
     End Sub
 #End Region
 
