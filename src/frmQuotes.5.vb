@@ -114,19 +114,18 @@ Partial Public Class frmQuotes
                 dblSubbie = e.Cell.Row.Cells("QuoteSubbie").Value()
                 dblERW = e.Cell.Row.Cells("QuoteERW").Value()
                 dblLabour = e.Cell.Row.Cells("QuoteLabour").Value()
-                ' On insert, ext value is read from the cell rather than computed, so a new row is
-                ' saved with its default of 0 until a later edit recalculates it. QuotesInsert
-                ' takes no total.
+                ' On insert, ext value and total are computed as on update.
                 e.Cell.Row.Cells("QuoteLabour").Value() = Decimal.Parse(dblLabour)
-                dblExtValue = e.Cell.Row.Cells("QuoteExtValue").Value()
+                dblExtValue = (dblUnit * dblRate) * (dblExt / 100)
                 lngSectionID = e.Cell.Row.Cells("QuoteSectionID").Value()
 
-                clsDatabaseFunctions.QuotesInsert(strDescription, strNotes, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, dblGroup, dblOrder, lngSectionID, gJobSectionID)
+                clsDatabaseFunctions.QuotesInsert(strDescription, strNotes, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, dblGroup, dblOrder, lngSectionID, gJobSectionID, dblRate * dblUnit)
                 ' After the insert the grid is reloaded. Without this, the row's QuoteID would
                 ' stay null and every further edit would insert another line.
                 PopulateDG(dg.DeMobilisation)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Demobilisation", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
 
@@ -138,14 +137,22 @@ Partial Public Class frmQuotes
     Private Sub dgDeMobilsation_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgDeMobilsation.BeforeRowsDeleted
         Dim lngQuoteID As Long
 
-        ' The ID is read from the first cell of the active row. Only a positive ID reaches the
-        ' database delete, and that delete runs before the grid removes the row.
-        lngQuoteID = dgDeMobilsation.ActiveRow.Cells(0).Value
-        ' An ID of zero or less means there is no saved line, so nothing is deleted in the
-        ' database.
-        If lngQuoteID > 0 Then
-            clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+        ' The ID is read from the first cell of each deleted row, once the user confirms. Only a
+        ' positive ID reaches the database delete, and that delete runs before the grid removes the row.
+        e.DisplayPromptMsg = False
+        If MessageBox.Show("Delete the selected rows?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
+            e.Cancel = True
+            Exit Sub
         End If
+        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+            If row.Cells(0).Value Is DBNull.Value Then Continue For
+            lngQuoteID = row.Cells(0).Value
+            ' An ID of zero or less means there is no saved line, so nothing is deleted in the
+            ' database.
+            If lngQuoteID > 0 Then
+                clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+            End If
+        Next
     End Sub
 
     Private Sub dgDeMobilsation_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgDeMobilsation.InitializeLayout
@@ -276,13 +283,14 @@ Partial Public Class frmQuotes
                 dblERW = e.Cell.Row.Cells("QuoteERW").Value()
                 dblLabour = e.Cell.Row.Cells("QuoteLabour").Value()
                 e.Cell.Row.Cells("QuoteLabour").Value() = Decimal.Parse(dblLabour)
-                dblExtValue = e.Cell.Row.Cells("QuoteExtValue").Value()
+                dblExtValue = (dblUnit * dblRate) * (dblExt / 100)
                 lngSectionID = e.Cell.Row.Cells("QuoteSectionID").Value()
 
-                clsDatabaseFunctions.QuotesInsert(strDescription, strNotes, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, dblGroup, dblOrder, lngSectionID, gJobSectionID)
+                clsDatabaseFunctions.QuotesInsert(strDescription, strNotes, dblRate, dblUnit, dblExt, dblExtValue, dblSubbie, dblERW, dblLabour, dblGroup, dblOrder, lngSectionID, gJobSectionID, dblRate * dblUnit)
                 PopulateDG(dg.ShopFabrication)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Shop Fabrication", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Finally
 
@@ -294,12 +302,20 @@ Partial Public Class frmQuotes
     Private Sub dgShopFabrication_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgShopFabrication.BeforeRowsDeleted
         Dim lngQuoteID As Long
 
-        ' Same rule as demobilisation: only a positive ID from the active row is deleted in the
-        ' database, before the grid removes the row.
-        lngQuoteID = dgShopFabrication.ActiveRow.Cells(0).Value
-        If lngQuoteID > 0 Then
-            clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+        ' Same rule as demobilisation: only a positive ID from each deleted row is deleted in the
+        ' database, once the user confirms and before the grid removes the row.
+        e.DisplayPromptMsg = False
+        If MessageBox.Show("Delete the selected rows?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
+            e.Cancel = True
+            Exit Sub
         End If
+        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+            If row.Cells(0).Value Is DBNull.Value Then Continue For
+            lngQuoteID = row.Cells(0).Value
+            If lngQuoteID > 0 Then
+                clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+            End If
+        Next
     End Sub
 
 #End Region
