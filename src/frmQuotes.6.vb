@@ -161,21 +161,20 @@ Partial Public Class frmQuotes
                 curSubbie = CType(e.Cell.Row.Cells("QuoteSubbie").Value, Double)
                 curERW = CType(e.Cell.Row.Cells("QuoteERW").Value, Double)
                 curLabour = CType(e.Cell.Row.Cells("QuoteLabour").Value, Double)
-                ' Ext Value is read from the cell, not recalculated. For a new row it is the
-                ' default 0 until an edit after the reload takes the update path and recalculates
-                ' it.
-                dblExtValue = CType(e.Cell.Row.Cells("QuoteExtValue").Value, Double)
+                ' Ext Value is recalculated as on update.
+                dblExtValue = dblExtMult * dblQty * (dblValue / 100)
                 sectionID = CType(e.Cell.Row.Cells("QuoteSectionID").Value, Long)
 
                 ' Only the insert takes the job section ID. The update call has no parameter for
                 ' it.
                 clsDatabaseFunctions.QuotesInsert(strDescr, strOper, dblQty, dblExtMult, dblValue, dblExtValue, _
-                    curSubbie, curERW, curLabour, group, order, sectionID, ApplicationVariables.gJobSectionID)
+                    curSubbie, curERW, curLabour, group, order, sectionID, ApplicationVariables.gJobSectionID, dblQty * dblExtMult)
 
                 'Repopulate the DataGrid with latest Changes
                 Call PopulateDG(dg.Site)
             End If
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Site Fabrication", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 
         Finally
 
@@ -190,10 +189,19 @@ Partial Public Class frmQuotes
 
         ' Cells(0) is taken as the quote ID, so QuoteID must stay the first column of the data
         ' source.
-        lngQuoteID = CType(Me.dgSiteFabrication.ActiveRow.Cells(0).Value, Long)
-        If lngQuoteID > 0 Then
-            clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+        e.DisplayPromptMsg = False
+        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
+            e.Cancel = True
+            Return
         End If
+        For Each row As UltraGridRow In e.Rows
+            If Not (row.Cells(0).Value Is System.DBNull.Value) Then
+                lngQuoteID = CType(row.Cells(0).Value, Long)
+                If lngQuoteID > 0 Then
+                    clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+                End If
+            End If
+        Next
     End Sub
 
     ''' <summary>
@@ -343,18 +351,18 @@ Partial Public Class frmQuotes
                 curSubbie = CType(e.Cell.Row.Cells("QuoteSubbie").Value, Double)
                 curERW = CType(e.Cell.Row.Cells("QuoteERW").Value, Double)
                 curLabour = CType(e.Cell.Row.Cells("QuoteLabour").Value, Double)
-                ' Taken from the cell, so a new row is inserted with the default 0 until a later
-                ' edit recalculates it.
-                dblExtValue = CType(e.Cell.Row.Cells("QuoteExtValue").Value, Double)
+                ' Recalculated as on update.
+                dblExtValue = dblExtMult * dblQty * (dblValue / 100)
                 sectionID = CType(e.Cell.Row.Cells("QuoteSectionID").Value, Long)
 
                 clsDatabaseFunctions.QuotesInsert(strDescr, strOper, dblQty, dblExtMult, dblValue, dblExtValue, _
-                    curSubbie, curERW, curLabour, group, order, sectionID, ApplicationVariables.gJobSectionID)
+                    curSubbie, curERW, curLabour, group, order, sectionID, ApplicationVariables.gJobSectionID, dblQty * dblExtMult)
 
                 'Repopulate the DataGrid with latest Changes
                 Call PopulateDG(dg.Mobilisation)
             End If
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message, "Mobilisation", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Error)
 
         Finally
 
@@ -366,10 +374,19 @@ Partial Public Class frmQuotes
 
         ' Cells(0) is taken as the quote ID, so QuoteID must stay the first column of the data
         ' source.
-        lngQuoteID = CType(Me.dgMobilisation.ActiveRow.Cells(0).Value, Long)
-        If lngQuoteID > 0 Then
-            clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+        e.DisplayPromptMsg = False
+        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
+            e.Cancel = True
+            Return
         End If
+        For Each row As UltraGridRow In e.Rows
+            If Not (row.Cells(0).Value Is System.DBNull.Value) Then
+                lngQuoteID = CType(row.Cells(0).Value, Long)
+                If lngQuoteID > 0 Then
+                    clsDatabaseFunctions.QuotesDelete(lngQuoteID)
+                End If
+            End If
+        Next
     End Sub
 
 #End Region ' Mobilisation def'n
