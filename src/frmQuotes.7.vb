@@ -126,16 +126,17 @@ Partial Public Class frmQuotes
                 subbie = CDbl(e.Cell.Row.Cells("QuoteSubbie").Value)
                 erw = CDbl(e.Cell.Row.Cells("QuoteERW").Value)
                 labour = CDbl(e.Cell.Row.Cells("QuoteLabour").Value)
-                ' On insert ExtValue is read from the cell as it stands rather than recomputed.
-                total = CDbl(e.Cell.Row.Cells("QuoteExtValue").Value)
+                ' On insert ExtValue and Total are computed as on update.
+                total = ext * rate * (extvalue / 100)
                 id = CLng(e.Cell.Row.Cells("QuoteSectionID").Value)
                 ' gJobSectionID ties the new row to the current job section.
-                clsDatabaseFunctions.QuotesInsert(description, operation, rate, ext, extvalue, total, subbie, erw, labour, group, Order, id, ApplicationVariables.gJobSectionID)
+                clsDatabaseFunctions.QuotesInsert(description, operation, rate, ext, extvalue, total, subbie, erw, labour, group, Order, id, ApplicationVariables.gJobSectionID, rate * ext)
                 ' Reloading gives the new row its QuoteID, so its next edit takes the update
                 ' branch instead of inserting again.
                 PopulateDG(dg.Supply)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Quotes", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
         End Try
     End Sub
@@ -145,11 +146,19 @@ Partial Public Class frmQuotes
     ''' </summary>
     Private Sub dgSupplySite_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgSupplySite.BeforeRowsDeleted
         Dim mid As Long
-        mid = CLng(dgSupplySite.ActiveRow.Cells(0).Value)
-        ' Rows without a positive ID are not sent to the database.
-        If mid > 0 Then
-            clsDatabaseFunctions.QuotesDelete(mid)
+        e.DisplayPromptMsg = False
+        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
+            e.Cancel = True
+            Return
         End If
+        For Each row As UltraGridRow In e.Rows
+            If row.Cells(0).Value Is DBNull.Value Then Continue For
+            mid = CLng(row.Cells(0).Value)
+            ' Rows without a positive ID are not sent to the database.
+            If mid > 0 Then
+                clsDatabaseFunctions.QuotesDelete(mid)
+            End If
+        Next
 
     End Sub
 
