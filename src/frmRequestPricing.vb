@@ -45,10 +45,10 @@ Public Class frmRequestPricing
 
     Private Sub CreateEmail()
         Me.Cursor = Cursors.WaitCursor
-        ' This call sits outside the Try, so a failure here goes up to the Email click handler.
-        Me.oEmail = Me.moApp.CreateItem(Outlook.OlItemType.olMailItem)
         Dim arrAttachments() As String
         Try
+            ' A failure creating the item is handled by the Catch below.
+            Me.oEmail = Me.moApp.CreateItem(Outlook.OlItemType.olMailItem)
             With Me.oEmail
                 .To = ""
                 .BCC = txtBBC.Text
@@ -72,8 +72,8 @@ Public Class frmRequestPricing
             End With
 
         Catch ex As Exception
-            ' Any failure in the block above, not only a missing attachment, shows this message.
-            MessageBox.Show("Can not find the attachment file.", "Attachment Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' Any failure in the block above, including a missing attachment, shows its own message.
+            MessageBox.Show(ex.Message, "Email Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
 
@@ -117,9 +117,8 @@ Public Class frmRequestPricing
             Return strContents
 
         Catch ex As Exception
-            ' If the template cannot be read, the exception message is returned as the contents
-            ' and becomes the mail body.
-            Return ex.Message
+            ' If the template cannot be read, empty contents are returned.
+            Return String.Empty
 
         End Try
     End Function
@@ -165,6 +164,8 @@ Public Class frmRequestPricing
         ' The file name is fixed, so each load overwrites the previous export.
         strFullFileName = Application.CommonAppDataPath & "\Northwind Metals.pdf"
 
+        Dim reportObj As CrystalDecisions.CrystalReports.Engine.ReportDocument
+
         Try
             ' The old file is deleted first so the export always writes a fresh copy.
             If File.Exists(strFullFileName) Then
@@ -173,7 +174,6 @@ Public Class frmRequestPricing
 
             Threading.Thread.Sleep(100)
 
-            Dim reportObj As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim strReportFileName As String
 
             reportObj = New CrystalDecisions.CrystalReports.Engine.ReportDocument
@@ -182,8 +182,8 @@ Public Class frmRequestPricing
             strReportFileName &= "\Reports\rptRequestPricingReport.rpt"
             reportObj.Load(strReportFileName)
 
-            ' The report is built only when the form loads, so quantity edits made in the grid
-            ' afterwards are not in this file.
+            ' The report is built when the form loads and again before each email, so quantity
+            ' edits saved from the grid are in this file.
             ds = clsDatabaseFunctions.OrderPartsGetDataset(ApplicationVariables.gOrderID, 0)
 
             reportObj.SetDataSource(ds.Tables(0))
@@ -196,6 +196,10 @@ Public Class frmRequestPricing
             ' ds is still Nothing if loading the report failed before the query ran.
             If ds IsNot Nothing Then
                 ds.Dispose()
+            End If
+            If reportObj IsNot Nothing Then
+                reportObj.Close()
+                reportObj.Dispose()
             End If
         End Try
 
@@ -222,13 +226,13 @@ Public Class frmRequestPricing
     End Sub
 
     Private Sub dgParts_AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles dgParts.AfterCellUpdate
-        Dim myQty As Integer
+        Dim myQty As Double
 
         With e.Cell.Row
 
             ' The database is updated only when the user edited the quantity cell itself, not when
             ' other cells of the row change.
-            If .Cells("OrderPartQuantity").IsActiveCell Then
+            If .Cells("OrderPartQuantity").IsActiveCell AndAlso Not IsDBNull(.Cells("OrderPartQuantity").Value) Then
 
                 myQty = .Cells("OrderPartQuantity").Value
                 clsDatabaseFunctions.OrderPartsUpdate(.Cells("OrderPartID").Value, myQty, True, 0, 0)
@@ -292,6 +296,7 @@ Public Class frmRequestPricing
     Private Sub btnEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEmail.Click
 
         If CheckOutlook() Then
+            CreateFile()
             CreateEmail()
         End If
 
