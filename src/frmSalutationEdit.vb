@@ -20,14 +20,14 @@ Public Class frmSalutationEdit
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
         'Lets validate the data
-        If String.IsNullOrEmpty(txtSalutation.Text) Then
-            ' Only null or empty text is rejected here; text made only of spaces gets through.
+        If String.IsNullOrEmpty(txtSalutation.Text.Trim) Then
+            ' Empty text, or text made only of spaces, is rejected here.
             MsgBox("Salutation is empty.", , "Data Error")
         Else
             ' A gSalutationID of zero means a new salutation; any other value is the row being
             ' edited.
             If ApplicationVariables.gSalutationID = 0 Then  'New Salutation
-                clsDatabaseFunctions.SalutationInsert(txtSalutation.Text)
+                clsDatabaseFunctions.SalutationInsert(txtSalutation.Text.Trim)
             Else    'Update Salutation
                 clsDatabaseFunctions.SalutationUpdate(ApplicationVariables.gSalutationID, txtSalutation.Text.Trim)
             End If
