@@ -38,6 +38,7 @@ Public Class frmSalutationView
                 frmSalutationEdit.ShowDialog()
             Case "Update"
                 Dim ActionKey As Object
+                If dg.ActiveRow Is Nothing Then Exit Select
                 ActionKey = dg.ActiveRow.Cells(0).Value
                 Try
                     ApplicationVariables.gSalutationID = CType(ActionKey, Integer)
@@ -57,6 +58,7 @@ Public Class frmSalutationView
                         Dim dataAdapter As xSalutationDataAdapter
                         dataset = New xSalutationDataSet
                         dataAdapter = New xSalutationDataAdapter
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         ActionKey = dg.ActiveRow.Cells(0).Value
                         Try
                             ' If no row matches the key, xSalutation(0) throws; any error here is
@@ -66,7 +68,7 @@ Public Class frmSalutationView
                             dataAdapter.Update(dataset)
 
                         Catch ex As Exception
-
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Deleting User")
                         End Try
                 End Select
             Case Else
