@@ -73,6 +73,7 @@ Partial Public Class frmSpoolEdit
         frmMyForm = New frmWeldEdit
         ' Displays the form
         frmMyForm.ShowDialog()
+        frmMyForm.Dispose()
 
         ' ShowDialog blocks until the editor closes, so both grids reload only after the user is
         ' done with it.
