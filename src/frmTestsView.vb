@@ -47,7 +47,7 @@ Public Class frmTestsView
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Tests", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' This runs outside the Try, so the shared test ID goes back to zero even when the row
@@ -107,11 +107,11 @@ Public Class frmTestsView
                 Dim ID As Object
                 Try
                     ID = dg.ActiveRow.Cells(0).Value
-                    ' With no active row this throws, the test ID stays zero and the dialog still
-                    ' opens.
+                    ' With no active row this throws, and the dialog is not opened.
                     ApplicationVariables.gTestID = CLng(ID)
                 Catch ex As Exception
-
+                    MessageBox.Show("Please select a test to update.", "Tests", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Sub
                 End Try
 
         End Select
