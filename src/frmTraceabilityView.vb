@@ -281,7 +281,7 @@ Public Class frmTraceabilityView
 
     ''' <summary>
     ''' Pads welder, procedure, batch and heat cert values that repeat from one weld to the next,
-    ''' writing the padded text back to both rows of the later weld.
+    ''' writing the padded text back to the later weld, whose part 2 row keeps its own batch and heat cert.
     ''' </summary>
     Private Sub EditTraceabilityTable(ByVal lngID As Long)
 
@@ -332,14 +332,14 @@ Public Class frmTraceabilityView
                         strWelderID = ds.Tables(0).Rows(i).Item("TraceabilityWelderID1") & Space(iWelderCount)
 
                         ' Each update writes all four values, so the procedure, batch and heat
-                        ' cert passed here are whatever the variables hold at this point in the
-                        ' iteration. A later branch in the same iteration rewrites both rows with
-                        ' the newer values.
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        ' cert not yet handled in this iteration are passed as each row holds them.
+                        ' A later branch in the same iteration rewrites both rows with the newer
+                        ' values.
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, ds.Tables(0).Rows(i).Item("TraceabilityProcedure"), ds.Tables(0).Rows(i).Item("TraceabilityBatch1"), ds.Tables(0).Rows(i).Item("TraceabilityHeatCert"))
 
                         ' This assumes row i + 1 exists. With an odd row count the last even i has
                         ' no partner, and the exception ends the pass through the empty Catch.
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, ds.Tables(0).Rows(i).Item("TraceabilityProcedure"), ds.Tables(0).Rows(i + 1).Item("TraceabilityBatch1"), ds.Tables(0).Rows(i + 1).Item("TraceabilityHeatCert"))
 
                         iWelderCount = iWelderCount + 1
 
@@ -362,9 +362,9 @@ Public Class frmTraceabilityView
 
                         strWeldProcedure = ds.Tables(0).Rows(i).Item("TraceabilityProcedure") & Space(iProcedureCount)
 
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, strWeldProcedure, ds.Tables(0).Rows(i).Item("TraceabilityBatch1"), ds.Tables(0).Rows(i).Item("TraceabilityHeatCert"))
 
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, ds.Tables(0).Rows(i + 1).Item("TraceabilityBatch1"), ds.Tables(0).Rows(i + 1).Item("TraceabilityHeatCert"))
 
                         iProcedureCount = iProcedureCount + 1
 
@@ -387,9 +387,9 @@ Public Class frmTraceabilityView
 
                         strBatchNumber = ds.Tables(0).Rows(i).Item("TraceabilityBatch1") & Space(iBatchCount)
 
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, ds.Tables(0).Rows(i).Item("TraceabilityHeatCert"))
 
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, ds.Tables(0).Rows(i + 1).Item("TraceabilityBatch1"), ds.Tables(0).Rows(i + 1).Item("TraceabilityHeatCert"))
 
                         iBatchCount = iBatchCount + 1
 
@@ -414,7 +414,7 @@ Public Class frmTraceabilityView
 
                         clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
 
-                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, strBatchNumber, strHeatCertNo)
+                        clsDatabaseFunctions.TraceabilityUpdate(ds.Tables(0).Rows(i + 1).Item("TraceabilityID"), strWelderID, strWeldProcedure, ds.Tables(0).Rows(i + 1).Item("TraceabilityBatch1"), ds.Tables(0).Rows(i + 1).Item("TraceabilityHeatCert"))
 
                         iHeatCount = iHeatCount + 1
 
@@ -497,6 +497,8 @@ Public Class frmTraceabilityView
             lblMsg.Text = "Grid Exported Successfully..."
         Catch ex As Exception
             lblMsg.Text = "Grid Exported was Unsuccessfully... " & ex.Message
+        Finally
+            dlg.Dispose()
         End Try
 
     End Sub

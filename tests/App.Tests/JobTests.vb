@@ -430,6 +430,18 @@ Public Class JobTests
         Dim sheet As String = IO.File.ReadAllText(file)
         Assert.Contains("Weld No.", sheet)
         Assert.Contains("H2", sheet)
+
+        ' A second weld by the same welder whose part 1 batch repeats the first weld's: that batch is padded, and its part 2
+        ' row keeps its own heat certificate and batch.
+        Dim job As Long = Rows("SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "'")(0)(0)
+        Dim spool As Long = Rows("SELECT SpoolID FROM aSpools WHERE JobID = " & job)(0)(0), p1 As Long = Rows("SELECT MIN(JobPartID) FROM aJobParts WHERE JobID = " & job)(0)(0)
+        clsDatabaseFunctions.WeldsInsert("W2", spool, Now, "", 1, False, True, Now, True, Now, True, 0, "", "RPT-2", True, False, "D-1", 0, 1,
+            p1, "Flange 150NB", "H3", "CH3", 0, "BH2", p1 + 1, "Flange 150NB", "H4", "CH4", 0, "BH4", 1, 1)
+        clsDatabaseFunctions.WeldEmployeeLinkInsert(clsDatabaseFunctions.WeldGetWeldID(spool, "W2"), mWelder1, mProcessID, 1)
+        file = Path.Combine(Path.GetTempPath(), "trace-" & Guid.NewGuid().ToString("N") & ".xls")
+        OpenSpool(number)
+        trace = Rows("SELECT TraceabilityHeatCert, TraceabilityBatch1 FROM aTraceability WHERE TraceabilityWeldNumber = 'W2' AND JobID = " & job & " ORDER BY TraceabilityID")
+        Assert.Equal("CH3 BH2 |CH4 BH4", String.Join("|", trace.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
     End Sub
 
     ''' <summary>Jobs 91 and 124-129: "NDT Request" from the job list shows the open request filled from its weld, saves an
