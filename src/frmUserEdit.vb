@@ -130,8 +130,20 @@ Public Class frmUserEdit
                 Exit Sub
             End If
 
+            If String.IsNullOrEmpty(txtUserPassword.Text) Then
+                MessageBox.Show("Please enter a password", "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+
             If Not String.IsNullOrEmpty(txtUserPassword.Text) Then
                 UserID = ValidateData(txtUserName.Text)
+                If UserID = -1 Then
+                    MessageBox.Show("The user name could not be validated", "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
+                If ApplicationVariables.gUserID <> 0 Then
+                    UserID = ApplicationVariables.gUserID
+                End If
                 If UserID = 0 Then
                     UsersInsert(txtUserName.Text, txtUserPassword.Text, chkIsActive.Checked, cmbUserPrivilege.Value)
                     UserID = ValidateData(txtUserName.Text)
@@ -142,16 +154,21 @@ Public Class frmUserEdit
                         Case vbOK
                             UsersUpdate(UserID, txtUserName.Text, txtUserPassword.Text, chkIsActive.Checked, cmbUserPrivilege.Value)
                         Case vbCancel
+                            Exit Sub
                     End Select
                 End If
 
 
-                ContactUserInsert(cmbEmployees.Value, UserID)
+                If ContactUserGetDataset(UserID).Tables(0).Rows.Count = 0 Then
+                    ContactUserInsert(cmbEmployees.Value, UserID)
+                End If
 
             End If
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         Me.Close()

@@ -452,6 +452,7 @@ Public Class JobTests
     Public Sub NDTRequestsListEditsAndOutputs()
         Dim number As String = ArrangeJob("R90005"), dir As String = Path.Combine(Path.GetTempPath(), "ndt-" & Guid.NewGuid().ToString("N"))
         Dim files As New Queue(Of String)({Path.Combine(dir, "requests.xls"), Path.Combine(dir, "request.pdf")}), seen As New List(Of String)
+        ApplicationVariables.gUserID = 0 ' no user linked to a contact: the signature is the Administrator's
         Directory.CreateDirectory(dir)
         DatabaseFixture.SetAppSetting("OutlookOutbox", Path.Combine(dir, "Outbox"))
         Handlers("DialogForm") = Sub(f) SaveAs(f, files.Dequeue())

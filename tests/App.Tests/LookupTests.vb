@@ -117,9 +117,11 @@ Public Class LookupTests
         Assert.Equal(contact, Value("SELECT ContactID FROM aContactUserLnk WHERE UserID = " & user))
 
         Dim asked As String = Nothing
-        Item(view, "Update", Sub(frm) asked = Save(frm, "txtUserPassword", "pw2"))
+        Item(view, "Update", Sub(frm) asked = Save(frm, "txtUserName", "l9.renamed", "txtUserPassword", "pw2"))
         Assert.Equal("User already exist, do you want to update user details?", asked)
-        Assert.Equal("pw2", Value("SELECT UserPassword FROM xUsers WHERE UserID = " & user))
+        ' The user is renamed in place, and keeps its one employee link.
+        Assert.Equal({"l9.renamed", "pw2"}, {Value("SELECT UserName FROM xUsers WHERE UserID = " & user), Value("SELECT UserPassword FROM xUsers WHERE UserID = " & user)})
+        Assert.Equal(1, Value("SELECT COUNT(*) FROM aContactUserLnk WHERE UserID = " & user))
 
         Assert.Equal("Are you sure you want to make user inactive?", Item(view, "Inactive"))
         Assert.False(CBool(Value("SELECT UserIsActive FROM xUsers WHERE UserID = " & user)))
