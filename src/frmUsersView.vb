@@ -82,6 +82,10 @@ Public Class frmUsersView
                 Dim varUserID As Object
                 ' Cell 0 is the user ID column that dg_InitializeLayout hides, so the dataset must
                 ' keep the ID first.
+                If dg.ActiveRow Is Nothing Then
+                    MessageBox.Show("No user is selected.", "User", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Exit Select
+                End If
                 varUserID = dg.ActiveRow.Cells.Item(0).Value
                 Try
                     gUserID = varUserID
@@ -103,6 +107,10 @@ Public Class frmUsersView
                 Select Case varMsgvbYesNo
                     Case MsgBoxResult.Yes
                         Dim varUserID As Object
+                        If dg.ActiveRow Is Nothing Then
+                            MessageBox.Show("No user is selected.", "User Status", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            Exit Select
+                        End If
                         varUserID = dg.ActiveRow.Cells.Item(0).Value
                         Try
                             gUserID = varUserID
