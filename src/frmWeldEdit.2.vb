@@ -87,7 +87,7 @@ Partial Public Class frmWeldEdit
         Dim lngWeldProcedureID As Long = cmbProcedures.Value
         Dim lngWeldPart1ID As Long = 0
         Dim strWeldPart1Description As String = ""
-        If cmbPart1.Value IsNot Nothing Or cmbPart1.Value <> 0 Then
+        If cmbPart1.Value IsNot Nothing AndAlso Not IsDBNull(cmbPart1.Value) AndAlso cmbPart1.Value <> 0 Then
             lngWeldPart1ID = cmbPart1.Value
             strWeldPart1Description = PartsGetDescription(JobPartsGetPartID(cmbPart1.Value))
         End If
@@ -97,7 +97,7 @@ Partial Public Class frmWeldEdit
         Dim strWeldPart1Batchnumber As String = txtPart1Batch.Text
         Dim lngWeldPart2ID As Long = 0
         Dim strWeldPart2Description As String = ""
-        If cmbPart2.Value IsNot Nothing Or cmbPart2.Value <> 0 Then
+        If cmbPart2.Value IsNot Nothing AndAlso Not IsDBNull(cmbPart2.Value) AndAlso cmbPart2.Value <> 0 Then
             lngWeldPart2ID = cmbPart2.Value
             strWeldPart2Description = PartsGetDescription(JobPartsGetPartID(cmbPart2.Value))
         End If
