@@ -35,7 +35,7 @@ Partial Public Class frmWeldEdit
             dgNDT.DataSource = ds
 
         Catch ex As Exception
-
+            MessageBox.Show("Error loading NDT tests: " & ex.Message)
         End Try
 
     End Sub
@@ -44,6 +44,10 @@ Partial Public Class frmWeldEdit
         ' A weld that has not been saved yet has a gWeldID of zero or less. It is saved first so
         ' that the weld test and request rows below are filed against the weld's ID.
         If gWeldID <= 0 Then SaveData(False, False)
+        If gWeldID <= 0 Then
+            lblMsg.Text = "Error all fields in red are required."
+            Exit Sub
+        End If
         ' This only acts when the checkbox is the active cell. dgNDT_InitializeRow also sets this
         ' column for tests already on file, and that update must not insert or delete anything.
         If e.Cell.Row.Cells("CheckBoxColumn").IsActiveCell Then
@@ -83,8 +87,12 @@ Partial Public Class frmWeldEdit
                 End If
 
                 'Delete weld form ndtrequestform
+                Dim blnOtherTest As Boolean
+                For Each rowTest As UltraGridRow In dgNDT.Rows
+                    If rowTest IsNot e.Cell.Row AndAlso True.Equals(rowTest.Cells("CheckBoxColumn").Value) Then blnOtherTest = True
+                Next
                 Dim dsReq As DataSet = NDTRequestGetDataset(gWeldID, False, False, gJobID)
-                If dsReq.Tables(0).Rows.Count > 0 Then
+                If Not blnOtherTest AndAlso dsReq.Tables(0).Rows.Count > 0 Then
                     NDTRequestDelete(CLng(dsReq.Tables(0).Rows(0)(0)))
                 End If
             End If
@@ -180,7 +188,7 @@ Partial Public Class frmWeldEdit
             cmbPasses.ValueMember = "PassID"
             cmbPasses.DataBind()
         Catch ex As Exception
-
+            MessageBox.Show("Error loading passes: " & ex.Message)
         End Try
 
     End Sub
@@ -223,10 +231,15 @@ Partial Public Class frmWeldEdit
             lngPassID = CLng(e.Cell.Row.Cells("WeldEmployeeLinkPassID").Value)
         End If
         If gWeldID <= 0 Then SaveData(False, False)
+        If gWeldID <= 0 Then
+            lblMsg.Text = "Error all fields in red are required."
+            Exit Sub
+        End If
         ' A row without a link ID has not been stored yet, so it is inserted. Otherwise the
         ' existing link is updated.
         If e.Cell.Row.Cells("WeldEmployeeLinkID").Value Is DBNull.Value Then
             WeldEmployeeLinkInsert(gWeldID, lngEmployeeID, lngProcessID, lngPassID)
+            Me.BeginInvoke(New MethodInvoker(AddressOf PopulatedgEmployees))
         Else
             WeldEmployeeLinkUpdate(CLng(e.Cell.Row.Cells("WeldEmployeeLinkID").Value), lngEmployeeID, lngProcessID, lngPassID)
         End If
@@ -324,7 +337,7 @@ Partial Public Class frmWeldEdit
             Case "Delete"
                 ' Only the active employee link is deleted. The grid is then rebound to show the
                 ' stored links.
-                If dgEmployees.ActiveRow IsNot Nothing Then
+                If dgEmployees.ActiveRow IsNot Nothing AndAlso dgEmployees.ActiveRow.Cells(0).Value IsNot DBNull.Value Then
                     Dim lngWeldEmployeeLinkID As Long = CLng(dgEmployees.ActiveRow.Cells(0).Value)
                     WeldEmployeeLinkDelete(lngWeldEmployeeLinkID)
                     PopulatedgEmployees()
