@@ -139,36 +139,36 @@ Module mdlEncryption
 #End Region
 
 #Region "RSA"
+    Private mRSA As New RSACryptoServiceProvider() ' key pair shared by RSAEncrypt and RSADecrypt
+
     Public Function RSAEncrypt(ByVal strData As String) As String
         ' convert string to a byte array to be encrypted
         Try
             Dim ByteConverter As New ASCIIEncoding()
             Dim Data() As Byte = ByteConverter.GetBytes(strData)
             Dim BTarget() As Byte
-            Dim rsa As New RSACryptoServiceProvider()
-            BTarget = rsa.Encrypt(Data, False)
-            RSAEncrypt = ByteConverter.GetString(BTarget)
+            BTarget = mRSA.Encrypt(Data, False)
+            RSAEncrypt = Convert.ToBase64String(BTarget)
         Catch ex As Exception
         End Try
 
-        Return strData
+        Return RSAEncrypt
     End Function
 
     Public Function RSADecrypt(ByVal strData As String) As String
         ' Convert string to a byte array to be decrypted
         Try
             Dim ByteConverter2 As New ASCIIEncoding()
-            Dim Data() As Byte = ByteConverter2.GetBytes(strData)
+            Dim Data() As Byte = Convert.FromBase64String(strData)
             Dim BSource() As Byte
 
-            Dim rsa2 As New RSACryptoServiceProvider()
-            BSource = rsa2.Decrypt(Data, False)
+            BSource = mRSA.Decrypt(Data, False)
             RSADecrypt = ByteConverter2.GetString(BSource)
 
         Catch ex As Exception
         End Try
 
-        Return strData
+        Return RSADecrypt
     End Function
 #End Region
 
