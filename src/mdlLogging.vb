@@ -18,7 +18,7 @@ Module mdlLogging
         Dim da As New xErrorLoggingDataAdapter
 
         Try
-            ds.xErrorLogging.AddxErrorLoggingRow(CInt(strDescription), Now, ApplicationVariables.gUserID)
+            ds.xErrorLogging.AddxErrorLoggingRow(strDescription, Now, ApplicationVariables.gUserID)
             da.Update(ds)
             trn.Commit()
             isExecuted = True
