@@ -45,6 +45,7 @@ Public Class frmDepartmentView
                 f.ShowDialog()
             Case "Update"
 
+                If dg.ActiveRow Is Nothing Then Exit Select
                 Dim Id As Object = dg.ActiveRow.Cells(0).Value
                 Try
                     ' An ID that won't convert to Integer leaves gDepartmentID at 0, the same
@@ -65,12 +66,14 @@ Public Class frmDepartmentView
                 Select Case msg
                     Case MsgBoxResult.Ok
 
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         Dim Id As Object = dg.ActiveRow.Cells(0).Value
                         Try
                             ' Passing False marks the department inactive rather than removing its
                             ' row.
-                            clsDatabaseFunctions.DepartmentUpdateStatus(CInt(Id), False)
+                            If Not clsDatabaseFunctions.DepartmentUpdateStatus(CInt(Id), False) Then Throw New Exception("The database did not accept the change.")
                         Catch ex As Exception
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Deleting Department")
                         End Try
 
 
