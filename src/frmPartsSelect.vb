@@ -10,6 +10,13 @@ Public Class frmPartsSelect
     End Sub
 
     Private Sub dg_CellChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles dg.CellChange
+        If e.Cell.Column.Key <> "CheckBoxColumn" Then Exit Sub
+        If Not CBool(e.Cell.Text) Then
+            Dim lstIDs As New List(Of String)(strIDs.Split(New String() {"::"}, StringSplitOptions.RemoveEmptyEntries))
+            lstIDs.Remove(CStr(e.Cell.Row.Cells("PartID").Value))
+            strIDs = String.Join("::", lstIDs.ToArray())
+            Exit Sub
+        End If
         If String.IsNullOrEmpty(strIDs) Then
             strIDs = e.Cell.Row.Cells("PartID").Value
         ElseIf InStr("::" & strIDs & "::", "::" & e.Cell.Row.Cells("PartID").Value & "::") = 0 Then
