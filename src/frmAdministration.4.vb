@@ -153,8 +153,8 @@ Partial Public Class frmAdministration
         Try
             ' Only Charge (3) and Quoted Hrs (5) can be the active cell, because the computed
             ' cells are disabled. The writes to cells 6 to 8 below raise AfterCellUpdate again,
-            ' but they fail this test, so the handler does not recurse.
-            If e.Cell.Row.Cells(3).IsActiveCell = True Or e.Cell.Row.Cells(5).IsActiveCell = True Then
+            ' but for a cell that is not the active one, so the handler does not recurse.
+            If e.Cell.IsActiveCell AndAlso (e.Cell.Row.Cells(3).IsActiveCell = True Or e.Cell.Row.Cells(5).IsActiveCell = True) Then
 
                 dblQty = e.Cell.Row.Cells(3).Value
                 dblRate = e.Cell.Row.Cells(4).Value
@@ -342,15 +342,18 @@ Partial Public Class frmAdministration
 
     End Sub
 
+    Private mlstVariationDeletes As New System.Collections.Generic.List(Of Object())
+
     Private Sub dgVariations_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgVariations.BeforeRowsDeleted
 
         Try
-            ' AfterRowsDeleted receives no row, so the ID and charge type of the active row are
-            ' kept in member fields for it. Only the active row is recorded, whatever rows are in
-            ' e.Rows.
-            llngID = CLng(dgVariations.ActiveRow.Cells(0).Value)
-            ' Need to retroactively determine which charge type is being deleted (temporary solution).
-            llngTypeID = clsDatabaseFunctions.ChargeTypeCheck(CStr(dgVariations.ActiveRow.Cells("ChargeTypeDescription").Value), "")
+            ' AfterRowsDeleted receives no row, so the ID and charge type of each stored row in
+            ' e.Rows are kept for it.
+            mlstVariationDeletes.Clear()
+            For Each objRow As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                ' Need to retroactively determine which charge type is being deleted (temporary solution).
+                If Not objRow.Cells(0).Value Is DBNull.Value Then mlstVariationDeletes.Add(New Object() {objRow.Cells(0).Value, clsDatabaseFunctions.ChargeTypeCheck(CStr(objRow.Cells("ChargeTypeDescription").Value), "")})
+            Next
         Catch ex As Exception
 
         End Try
@@ -362,9 +365,14 @@ Partial Public Class frmAdministration
 
         Try
             ' Need to pass the ChargeTypeID as well for deletion.
-            If llngID > 0 Then
-                clsDatabaseFunctions.VariationDelete(llngID, gJobID, llngTypeID)
-            End If
+            For Each arrDelete As Object() In mlstVariationDeletes
+                llngID = arrDelete(0)
+                llngTypeID = arrDelete(1)
+                If llngID > 0 Then
+                    clsDatabaseFunctions.VariationDelete(llngID, gJobID, llngTypeID)
+                End If
+            Next
+            mlstVariationDeletes.Clear()
 
         Catch ex As Exception
 
