@@ -4,7 +4,7 @@ Public Class frmCountryEdit
         Me.Close()
     End Sub
     ''' <summary>
-    ''' True when a country with this name already exists; a lookup that throws counts as not found.
+    ''' True when a country with this name already exists; a lookup error is passed on to the caller.
     ''' </summary>
     Private Function ValidateData(ByVal strData As String) As Boolean
         Try
@@ -15,7 +15,7 @@ Public Class frmCountryEdit
                 Return False
             End If
         Catch ex As Exception
-            Return False
+            Throw
         End Try
     End Function
     Private Sub btnSaveExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSaveExit.Click
@@ -26,9 +26,14 @@ Public Class frmCountryEdit
         End If
 
         ' Insert only when the name is new, so a country is not added twice.
-        If ValidateData(Me.txtCountry.Text) = False Then
-            clsDatabaseFunctions.CountryInsert(Me.txtCode.Text, Me.txtCountry.Text)
-        End If
+        Try
+            If ValidateData(Me.txtCountry.Text) = False Then
+                clsDatabaseFunctions.CountryInsert(Me.txtCode.Text, Me.txtCountry.Text)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Data Error")
+            Exit Sub
+        End Try
         Dim ds As Data.DataSet
         ' Reread by code and name so gCountryID gets the ID of a new or existing row.
         ds = clsDatabaseFunctions.CountryGetDataset(Me.txtCode.Text, Me.txtCountry.Text)
