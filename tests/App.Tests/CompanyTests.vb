@@ -2,7 +2,7 @@ Imports System.IO
 Imports Infragistics.Win.UltraWinExplorerBar
 
 ''' <summary>
-''' Companies, contacts and addresses (jobs 39-42, 53-58, 62-85) from the main window.
+''' Companies, contacts and addresses from the main window.
 ''' </summary>
 <Collection("app")>
 Public Class CompanyTests

@@ -2,7 +2,7 @@ Imports System.IO
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Jobs, spools, welds, traceability and NDT requests (jobs 44, 87-129) from frmMain's "Jobs" item.
+''' Jobs, spools, welds, traceability and NDT requests from frmMain's "Jobs" item.
 ''' </summary>
 <Collection("app")>
 Public Class JobTests
@@ -79,7 +79,7 @@ Public Class JobTests
         Return grid.Rows.First(Function(r) Object.Equals(CStr(r.Cells(key).Value), CStr(value)))
     End Function
 
-    ''' <summary>Jobs 87-97 and 44: the job list and its filter, new R and G jobs numbered from the seed, a saved job with
+    ''' <summary>The job list and its filter, new R and G jobs numbered from the seed, a saved job with
     ''' its customer, contact, construction code, NDT percentage, hydro test and section.</summary>
     <Fact>
     Public Sub NewJobsTakeTheSeedAndSave()
@@ -189,7 +189,7 @@ Public Class JobTests
         main.Close()
     End Sub
 
-    ''' <summary>Jobs 90, 91, 99-101 and 103: from the list a job's NDT requests and the job itself; in the job its welders,
+    ''' <summary>From the list a job's NDT requests and the job itself; in the job its welders,
     ''' a section's quote and final quote, and a spool found by the spool search.</summary>
     <Fact>
     Public Sub EditJobOpensItsForms()
@@ -221,7 +221,7 @@ Public Class JobTests
                       "rptQuoteReport", "R90001 S1"}, seen)
     End Sub
 
-    ''' <summary>Jobs 104-106 and 111-114 in a spool opened with "Edit Spool": its note saved, a surface test ticked,
+    ''' <summary>In a spool opened with "Edit Spool": its note saved, a surface test ticked,
     ''' parts searched and added from two picked stock rows (each part with its row's heat, each row less the quantity),
     ''' a part deleted, the spool copied with its weld and the copy revised.</summary>
     <Fact>
@@ -279,7 +279,7 @@ Public Class JobTests
         Edit(w.dgEmployees, row, "WeldEmployeeLinkPassID", 1)
     End Sub
 
-    ''' <summary>Jobs 101, 104, 108-110 and 115-121 from a spool added with "Add Spool": a new weld numbered W1 with its two
+    ''' <summary>From a spool added with "Add Spool": a new weld numbered W1 with its two
     ''' parts' heats, welders with process and pass, an NDT test raising its request and, unticked, removing it, a copy
     ''' numbered W2, a field weld FW1, then the weld edited again to swap its welder and repaired as RW1.</summary>
     <Fact>
@@ -350,7 +350,7 @@ Public Class JobTests
                                  End Sub)
     End Sub
 
-    ''' <summary>Job 111: adding an elbow from stock offers only the elbow's stock rows, and the job part takes its heat.</summary>
+    ''' <summary>Adding an elbow from stock offers only the elbow's stock rows, and the job part takes its heat.</summary>
     <Fact>
     Public Sub SpoolPartFromStockOffersOnlyItsOwnStock()
         Dim number As String = ArrangeJob("R90111"), shown As String = Nothing
@@ -380,7 +380,7 @@ Public Class JobTests
         Assert.Equal("E1", Rows("SELECT JobPartHeatNumber FROM aJobParts WHERE PartID = " & elbow)(0)(0))
     End Sub
 
-    ''' <summary>Job 119: in a weld that has a welder, two more added one after the other in the add-row are both stored.</summary>
+    ''' <summary>In a weld that has a welder, two more added one after the other in the add-row are both stored.</summary>
     <Fact>
     Public Sub WeldEditAddsSeveralWelders()
         Dim number As String = ArrangeJob("R90119")
@@ -405,7 +405,7 @@ Public Class JobTests
         Press(dialog, "Save")
     End Sub
 
-    ''' <summary>Jobs 107, 122 and 123: "Traceability" from a spool builds two rows per weld with its welder, procedure and
+    ''' <summary>"Traceability" from a spool builds two rows per weld with its welder, procedure and
     ''' tests, and "Excel" writes them to the file picked.</summary>
     <Fact>
     Public Sub TraceabilityRowsPerWeldAndExcel()
@@ -444,7 +444,7 @@ Public Class JobTests
         Assert.Equal("CH3 BH2 |CH4 BH4", String.Join("|", trace.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
     End Sub
 
-    ''' <summary>Jobs 91 and 124-129: "NDT Request" from the job list shows the open request filled from its weld, saves an
+    ''' <summary>"NDT Request" from the job list shows the open request filled from its weld, saves an
     ''' OD typed in the grid and the header fields on the next click, exports the grid to Excel, shows the report and mails
     ''' its PDF into the outbox as HTML. The body comes from RWSignature.htm beside the program (Application.StartupPath,
     ''' the test host's folder here), so the shipped template is put through the form's own filling.</summary>
@@ -487,7 +487,7 @@ Public Class JobTests
         Assert.StartsWith("%PDF", File.ReadAllText(Directory.GetFiles(Path.Combine(dir, "Outbox"), "request.pdf", SearchOption.AllDirectories).Single()))
     End Sub
 
-    ''' <summary>Job 87: a job number typed in the list finds that active job.</summary>
+    ''' <summary>A job number typed in the list finds that active job.</summary>
     <Fact>
     Public Sub TypedNumberFindsTheActiveJob()
         Dim number As String = ArrangeJob("R90006"), shown As String = Nothing
@@ -499,7 +499,7 @@ Public Class JobTests
         Assert.Equal(number, shown)
     End Sub
 
-    ''' <summary>Job 92: after "New R Job" is left, saving an older job does not move the seed.</summary>
+    ''' <summary>After "New R Job" is left, saving an older job does not move the seed.</summary>
     <Fact>
     Public Sub SavingAnOlderJobKeepsTheSeed()
         Dim number As String = ArrangeJob("R90007"), n As Integer = Seed(), saved As String = Nothing
@@ -512,7 +512,7 @@ Public Class JobTests
         Assert.Equal(n, Seed())
     End Sub
 
-    ''' <summary>Jobs 90/99: an opened job shows the quote of its first section; the next, with no section, $0.00.</summary>
+    ''' <summary>An opened job shows the quote of its first section; the next, with no section, $0.00.</summary>
     <Fact>
     Public Sub OpenedJobShowsItsOwnQuotePrice()
         Dim quoted As String = ArrangeJob("R90008"), seen As New List(Of String)
@@ -529,7 +529,7 @@ Public Class JobTests
         Assert.Equal({"$1,020.00 $50.00", "$0.00 $0.00"}, seen)
     End Sub
 
-    ''' <summary>Job 106: after "Revision" the next "Save" writes the new revision; the old one stays as it was.</summary>
+    ''' <summary>After "Revision" the next "Save" writes the new revision; the old one stays as it was.</summary>
     <Fact>
     Public Sub SpoolRevisionThenSaveKeepsTheOldRevision()
         Dim number As String = ArrangeJob("R90010")

@@ -65,7 +65,7 @@ Public Class MYOBFixture
 End Class
 
 ''' <summary>
-''' MYOB imports (jobs 59-61 from frmCompanyView's "Data Import" items, 86 from frmMYOBTest, parts from frmMain) against the stand-in.
+''' MYOB imports (from frmCompanyView's "Data Import" items, from frmMYOBTest, parts from frmMain) against the stand-in.
 ''' </summary>
 <Collection("app")>
 Public Class MYOBTests

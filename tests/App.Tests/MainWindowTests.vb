@@ -38,7 +38,7 @@ Public Class MainWindowTests
         Assert.True(first.IsDisposed)
         main.Close()
 
-        ' Job 87: the main window fills the screen's working area, and the Jobs list's View All lies inside it
+        ' The main window fills the screen's working area, and the Jobs list's View All lies inside it
         ' (scrolled into view where the screen is narrower than the list).
         gScreenX = Screen.PrimaryScreen.WorkingArea.Width : gScreenY = Screen.PrimaryScreen.WorkingArea.Height
         main = Ui.Open(Of frmMain)()

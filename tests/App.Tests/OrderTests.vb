@@ -2,7 +2,7 @@ Imports System.IO
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Purchasing (jobs 151-155): orders view and edit, parts/jobs/suppliers picked through the select forms,
+''' Purchasing: orders view and edit, parts/jobs/suppliers picked through the select forms,
 ''' receiving into stock, printing, pricing requests through the Outlook stand-in, the CSV form.
 ''' </summary>
 <Collection("app")>
@@ -72,7 +72,7 @@ Public Class OrderTests
         frm.Close()
     End Sub
 
-    ''' <summary>Job 151: the lines below are those of the order selected above, and none with no order.</summary>
+    ''' <summary>The lines below are those of the order selected above, and none with no order.</summary>
     <Fact>
     Public Sub OrdersViewShowsTheSelectedOrdersLines()
         NewOrder("V1-151") : NewOrder("V2-151")
@@ -218,7 +218,7 @@ Public Class OrderTests
         frm.Close()
     End Sub
 
-    ''' <summary>Job 152: a new order with the number and description of an earlier one is saved again as itself.</summary>
+    ''' <summary>A new order with the number and description of an earlier one is saved again as itself.</summary>
     <Fact>
     Public Sub SavedOrderStaysOnTheNewOrder()
         NewOrder("S-156")
