@@ -92,10 +92,13 @@ Partial Public Class frmQuotes
     End Sub
 
     ''' <summary>
-    ''' Each row being deleted is read, and its ID comes from the first column, so QuoteID has to stay
-    ''' the first column of the bound data.
+    ''' Deletes the quote lines of every grid whose rows are aQuotes rows. Each row being deleted is
+    ''' read, and its ID comes from the first column, so QuoteID has to stay the first column of the
+    ''' bound data.
     ''' </summary>
-    Private Sub dgAdministration_BeforeRowsDeleted(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgAdministration.BeforeRowsDeleted
+    Private Sub QuoteLines_BeforeRowsDeleted(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgAdministration.BeforeRowsDeleted, _
+        dgWelderQualification.BeforeRowsDeleted, dgSupplySite.BeforeRowsDeleted, dgMobilisation.BeforeRowsDeleted, dgSiteFabrication.BeforeRowsDeleted, _
+        dgShopFabrication.BeforeRowsDeleted, dgDeMobilsation.BeforeRowsDeleted
         Dim lngQuoteId As Long
         If e.DisplayPromptMsg Then
             e.DisplayPromptMsg = False
@@ -254,31 +257,6 @@ Partial Public Class frmQuotes
         Finally
 
         End Try
-    End Sub
-
-    ''' <summary>
-    ''' Only the active row is read, and its ID comes from the first column, so QuoteID has to stay
-    ''' first.
-    ''' </summary>
-    Private Sub dgWelderQualification_BeforeRowsDeleted(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgWelderQualification.BeforeRowsDeleted
-        Dim lngQuoteId As Long
-        e.DisplayPromptMsg = False
-        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
-            e.Cancel = True
-            Return
-        End If
-        For Each row As UltraGridRow In e.Rows
-            lngQuoteId = 0
-            'Get materials id from the first column of the grid
-            If Not row.Cells(0).Value Is DBNull.Value Then
-                lngQuoteId = row.Cells(0).Value
-            End If
-            'This is to prevent deleting rows that you have not inserted into the current table yet.
-            If lngQuoteId > 0 Then
-                ' An ID of 0 or less means the row was never saved, so no delete is sent.
-                clsDatabaseFunctions.QuotesDelete(lngQuoteId)
-            End If
-        Next
     End Sub
 
     ''' <summary>

@@ -134,27 +134,6 @@ Partial Public Class frmQuotes
 
     End Sub
 
-    Private Sub dgDeMobilsation_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgDeMobilsation.BeforeRowsDeleted
-        Dim lngQuoteID As Long
-
-        ' The ID is read from the first cell of each deleted row, once the user confirms. Only a
-        ' positive ID reaches the database delete, and that delete runs before the grid removes the row.
-        e.DisplayPromptMsg = False
-        If MessageBox.Show("Delete the selected rows?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-            e.Cancel = True
-            Exit Sub
-        End If
-        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
-            If row.Cells(0).Value Is DBNull.Value Then Continue For
-            lngQuoteID = row.Cells(0).Value
-            ' An ID of zero or less means there is no saved line, so nothing is deleted in the
-            ' database.
-            If lngQuoteID > 0 Then
-                clsDatabaseFunctions.QuotesDelete(lngQuoteID)
-            End If
-        Next
-    End Sub
-
     Private Sub dgDeMobilsation_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgDeMobilsation.InitializeLayout
         dgDeMobilsation.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Rounded1Etched
 
@@ -297,25 +276,6 @@ Partial Public Class frmQuotes
         End Try
 
 
-    End Sub
-
-    Private Sub dgShopFabrication_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgShopFabrication.BeforeRowsDeleted
-        Dim lngQuoteID As Long
-
-        ' Same rule as demobilisation: only a positive ID from each deleted row is deleted in the
-        ' database, once the user confirms and before the grid removes the row.
-        e.DisplayPromptMsg = False
-        If MessageBox.Show("Delete the selected rows?", "Delete", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-            e.Cancel = True
-            Exit Sub
-        End If
-        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
-            If row.Cells(0).Value Is DBNull.Value Then Continue For
-            lngQuoteID = row.Cells(0).Value
-            If lngQuoteID > 0 Then
-                clsDatabaseFunctions.QuotesDelete(lngQuoteID)
-            End If
-        Next
     End Sub
 
 #End Region

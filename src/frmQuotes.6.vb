@@ -182,29 +182,6 @@ Partial Public Class frmQuotes
     End Sub
 
     ''' <summary>
-    ''' Removes the quote from the database before the grid removes the row.
-    ''' </summary>
-    Private Sub dgSiteFabrication_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgSiteFabrication.BeforeRowsDeleted
-        Dim lngQuoteID As Long
-
-        ' Cells(0) is taken as the quote ID, so QuoteID must stay the first column of the data
-        ' source.
-        e.DisplayPromptMsg = False
-        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
-            e.Cancel = True
-            Return
-        End If
-        For Each row As UltraGridRow In e.Rows
-            If Not (row.Cells(0).Value Is System.DBNull.Value) Then
-                lngQuoteID = CType(row.Cells(0).Value, Long)
-                If lngQuoteID > 0 Then
-                    clsDatabaseFunctions.QuotesDelete(lngQuoteID)
-                End If
-            End If
-        Next
-    End Sub
-
-    ''' <summary>
     ''' Same column set-up as the shop grid. AfterCellUpdate depends on these column keys.
     ''' </summary>
     Private Sub dgSiteFabrication_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgSiteFabrication.InitializeLayout
@@ -367,26 +344,6 @@ Partial Public Class frmQuotes
         Finally
 
         End Try
-    End Sub
-
-    Private Sub dgMobilisation_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgMobilisation.BeforeRowsDeleted
-        Dim lngQuoteID As Long
-
-        ' Cells(0) is taken as the quote ID, so QuoteID must stay the first column of the data
-        ' source.
-        e.DisplayPromptMsg = False
-        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
-            e.Cancel = True
-            Return
-        End If
-        For Each row As UltraGridRow In e.Rows
-            If Not (row.Cells(0).Value Is System.DBNull.Value) Then
-                lngQuoteID = CType(row.Cells(0).Value, Long)
-                If lngQuoteID > 0 Then
-                    clsDatabaseFunctions.QuotesDelete(lngQuoteID)
-                End If
-            End If
-        Next
     End Sub
 
 #End Region ' Mobilisation def'n

@@ -142,27 +142,6 @@ Partial Public Class frmQuotes
     End Sub
 
     ''' <summary>
-    ''' Deletes from the database before the grid removes the row.
-    ''' </summary>
-    Private Sub dgSupplySite_BeforeRowsDeleted(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeRowsDeletedEventArgs) Handles dgSupplySite.BeforeRowsDeleted
-        Dim mid As Long
-        e.DisplayPromptMsg = False
-        If System.Windows.Forms.MessageBox.Show("Delete the selected rows?", "Delete", System.Windows.Forms.MessageBoxButtons.YesNo) <> System.Windows.Forms.DialogResult.Yes Then
-            e.Cancel = True
-            Return
-        End If
-        For Each row As UltraGridRow In e.Rows
-            If row.Cells(0).Value Is DBNull.Value Then Continue For
-            mid = CLng(row.Cells(0).Value)
-            ' Rows without a positive ID are not sent to the database.
-            If mid > 0 Then
-                clsDatabaseFunctions.QuotesDelete(mid)
-            End If
-        Next
-
-    End Sub
-
-    ''' <summary>
     ''' Must match the column setup in dgMobilisation_InitializeLayout.
     ''' </summary>
     Private Sub dgSupplySite_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dgSupplySite.InitializeLayout
