@@ -96,13 +96,7 @@ Partial Public Class frmJobEdit
                     If SaveJobData(ApplicationVariables.gJobID, False) Then
                         lblMsg.Text = "Status : Job Saved"
                     Else
-                        ' SaveJobData also returns False when a new job's number already exists,
-                        ' and that case shows its own message.
-                        If ApplicationVariables.gJobID <= 0 AndAlso clsDatabaseFunctions.JobGetDataset(txtNumber.Text, "", 0).Tables(0).Rows.Count > 0 Then
-                            lblMsg.Text = "Status : Job number already exists."
-                        Else
-                            lblMsg.Text = "Status : All fields in red are required."
-                        End If
+                        lblMsg.Text = SaveRefusedMessage()
                     End If
 
                 Case "Save / Exit"
@@ -116,10 +110,8 @@ Partial Public Class frmJobEdit
                     'Save form
                     If SaveJobData(ApplicationVariables.gJobID, False) Then
                         Me.Close()
-                    ElseIf ApplicationVariables.gJobID <= 0 AndAlso clsDatabaseFunctions.JobGetDataset(txtNumber.Text, "", 0).Tables(0).Rows.Count > 0 Then
-                        lblMsg.Text = "Status : Job number already exists."
                     Else
-                        lblMsg.Text = "Status : All fields in red are required."
+                        lblMsg.Text = SaveRefusedMessage()
                     End If
 
                 Case "Exit"
@@ -323,6 +315,15 @@ Partial Public Class frmJobEdit
 #End Region
 
 #Region "Save and Delete"
+
+    ''' <summary>
+    ''' The status shown when SaveJobData returns False: a new job whose number already exists has
+    ''' its own message; any other refusal means required fields are missing.
+    ''' </summary>
+    Private Function SaveRefusedMessage() As String
+        If ApplicationVariables.gJobID <= 0 AndAlso clsDatabaseFunctions.JobGetDataset(txtNumber.Text, "", 0).Tables(0).Rows.Count > 0 Then Return "Status : Job number already exists."
+        Return "Status : All fields in red are required."
+    End Function
 
     Private Function SaveJobData(ByVal lngJobID As Long, ByVal blnIsRevision As Boolean) As Boolean
 
