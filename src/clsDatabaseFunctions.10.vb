@@ -34,7 +34,7 @@ Partial Public Class clsDatabaseFunctions
                 & "aWeldTests.WeldID = aWelds.WeldID INNER JOIN " _
                 & "aTests ON aWeldTests.WeldTestTestID = aTests.TestID LEFT OUTER JOIN " _
                 & "xContacts INNER JOIN aWeldEmployeeLink ON xContacts.ContactID = aWeldEmployeeLink.WeldEmployeeLinkEmployeeID INNER JOIN aPasses ON aWeldEmployeeLink.WeldEmployeeLinkPassID = aPasses.PassID ON aWelds.WeldID = aWeldEmployeeLink.WeldID " _
-                & "WHERE (aNDTRequest.NDTRequestID = " & lngID & ")"
+                & "WHERE (aNDTRequest.NDTRequestID = " & lngID & ") ORDER BY aWeldTests.WeldTestID, aWeldEmployeeLink.WeldEmployeeLinkID"
 
             ' Fill temp dataset
             dtsTemp = clsDatabaseFunctions.SQLExecuteDataset(SQL)
@@ -45,8 +45,8 @@ Partial Public Class clsDatabaseFunctions
             ' Update lables with no ID
             With dtsTemp.Tables(0).Rows(0)
                 ' Only the first row of the query is read. A weld with several tests or welder
-                ' passes gives several rows, and with no ORDER BY which one comes first is not
-                ' fixed. No rows makes Rows(0) throw, so the method returns False before anything
+                ' passes gives several rows; the first is the weld's first test and first welder
+                ' link. No rows makes Rows(0) throw, so the method returns False before anything
                 ' is saved.
                 dtsRequest.aNDTRequest(0).NDTRequestSpoolNo = CStr(.Item("SpoolNumber"))
                 dtsRequest.aNDTRequest(0).NDTRequestMaterial = CStr(.Item("WeldPart1Description"))

@@ -263,6 +263,10 @@ Partial Public Class clsDatabaseFunctions
                 .Item(0).JobContactID = intContactID
                 .Item(0).JobPhone = strPhone
                 .Item(0).JobEmail = strEmail
+                .Item(0).JobIsSurfaceRequired = blnReqSurfaceTest
+                .Item(0).JobSurfaceType = strSurfaceType
+                .Item(0).JobIsHydroRequired = blnReqHydroTest
+                .Item(0).JobHydroType = strHydroType
             End With
             da.Update(ds)
             cmd.Commit()

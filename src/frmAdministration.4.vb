@@ -414,14 +414,14 @@ Partial Public Class frmAdministration
             'Update or insert
             If e.Row.Cells(0).Value Is DBNull.Value Then
                 'This will always be an insert. Updates come from the detail grid.
-                clsDatabaseFunctions.VariationInsert(intVariationNumber, dtmDate, strDescription, dblQuantity, lngChargeType, lngJobID, strEmployeeID)
+                If Not clsDatabaseFunctions.VariationInsert(intVariationNumber, dtmDate, strDescription, dblQuantity, lngChargeType, lngJobID, strEmployeeID) Then Throw New Exception("The database did not save the change.")
             Else
                 'This will never be called, see above.
-                clsDatabaseFunctions.VariationUpdate(e.Row.Cells(0).Value, strDescription, dblQuantity, lngChargeType, strEmployeeID)
+                If Not clsDatabaseFunctions.VariationUpdate(e.Row.Cells(0).Value, strDescription, dblQuantity, lngChargeType, strEmployeeID) Then Throw New Exception("The database did not save the change.")
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

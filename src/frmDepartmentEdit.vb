@@ -32,11 +32,14 @@ Public Class frmDepartmentEdit
         'do a department get to see if there is a department id.
         ds = clsDatabaseFunctions.DepartmentGetDataset(txtDepartmentCode.Text, "", True)
 
-        ' Lookup is by code only, so an existing code is updated, not inserted again.
-        If ds.Tables(0).Rows.Count >= 1 Then
-            gDepartmentID = ds.Tables(0).Rows(0)(0)
-        Else
-            gDepartmentID = 0
+        ' An opened department keeps its id, so a changed code renames it. A new one is looked up
+        ' by code only, so an existing code is updated, not inserted again.
+        If gDepartmentID = 0 Then
+            If ds.Tables(0).Rows.Count >= 1 Then
+                gDepartmentID = ds.Tables(0).Rows(0)(0)
+            Else
+                gDepartmentID = 0
+            End If
         End If
 
         If gDepartmentID = 0 Then

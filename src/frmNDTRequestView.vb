@@ -377,9 +377,9 @@ Public Class frmNDTRequestView
     Private Sub dg_AfterCellUpdate(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.CellEventArgs) Handles dg.AfterCellUpdate
 
         ' Only edits while OD, WT or Comment is the active cell are saved, and those three values
-        ' are written together. CDbl throws on a blank or non-numeric OD or WT.
+        ' are written together. A cleared OD or WT is saved as 0.
         If e.Cell.Row.Cells("NDTRequestOD").IsActiveCell Or e.Cell.Row.Cells("NDTRequestWT").IsActiveCell Or e.Cell.Row.Cells("NDTRequestComment").IsActiveCell Then
-            clsDatabaseFunctions.NDTRequestUpdateFields(e.Cell.Row.Cells("NDTRequestID").Value, CDbl(e.Cell.Row.Cells("NDTRequestOD").Value), CDbl(e.Cell.Row.Cells("NDTRequestWT").Value), CStr(e.Cell.Row.Cells("NDTRequestComment").Value), "", 0, "", "", "")
+            clsDatabaseFunctions.NDTRequestUpdateFields(e.Cell.Row.Cells("NDTRequestID").Value, If(IsDBNull(e.Cell.Row.Cells("NDTRequestOD").Value), 0, CDbl(e.Cell.Row.Cells("NDTRequestOD").Value)), If(IsDBNull(e.Cell.Row.Cells("NDTRequestWT").Value), 0, CDbl(e.Cell.Row.Cells("NDTRequestWT").Value)), e.Cell.Row.Cells("NDTRequestComment").Value.ToString(), "", 0, "", "", "")
         End If
 
     End Sub

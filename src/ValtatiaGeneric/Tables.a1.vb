@@ -51,6 +51,21 @@ Namespace ValtatiaGeneric
                 Me("JobEmail") = value
             End Set
         End Property
+        Public WriteOnly Property JobHydroType As String
+            Set(value As String)
+                Me("JobHydroType") = value
+            End Set
+        End Property
+        Public WriteOnly Property JobIsHydroRequired As Boolean
+            Set(value As Boolean)
+                Me("JobIsHydroRequired") = value
+            End Set
+        End Property
+        Public WriteOnly Property JobIsSurfaceRequired As Boolean
+            Set(value As Boolean)
+                Me("JobIsSurfaceRequired") = value
+            End Set
+        End Property
         Public WriteOnly Property JobNote As String
             Set(value As String)
                 Me("JobNote") = value
@@ -69,6 +84,11 @@ Namespace ValtatiaGeneric
         Public WriteOnly Property JobRevision As String
             Set(value As String)
                 Me("JobRevision") = value
+            End Set
+        End Property
+        Public WriteOnly Property JobSurfaceType As String
+            Set(value As String)
+                Me("JobSurfaceType") = value
             End Set
         End Property
         Public WriteOnly Property MaterialID As Integer

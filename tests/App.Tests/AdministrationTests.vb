@@ -221,6 +221,10 @@ Public Class AdministrationTests
         Dim row = Sql("SELECT VariationNumber, VariationDescription, VariationQuantity, ChargeTypeID FROM aVariations WHERE JobID = " & job)(0)
         Assert.Equal("Extra bracing", row(1))
         Assert.Equal({1.0, 3.0, 1.0}, {CDbl(row(0)), CDbl(row(2)), CDbl(row(3))})
+        ' A row that cannot be saved (no quantity) says so.
+        Dim said As New List(Of String)
+        Ui.Answer(Sub() Type(frm.dgVariations, -1, "VariationDescription", "No hours", "ChargeTypeDescription", "Labour"), Sub(m) said.Add(Press(m, "OK")))
+        Assert.NotEmpty(said)
         frm.Close()
 
         frm = Open(job)

@@ -56,6 +56,16 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub JobUpdateWritesTheTestSettings()
+        Assert.True(clsDatabaseFunctions.JobInsert("DL-1", "0", "", "Tests", Now, 1, 1, 1, "", 1, 0, "", "", 0, False, "", False, ""))
+        Dim id As Integer = CInt(Rows("SELECT JobID FROM aJobs WHERE JobNumber = 'DL-1'")(0)(0))
+        Assert.True(clsDatabaseFunctions.JobUpdate(id, "DL-1", "0", "", "Tests", Now, 1, 1, 1, "", 1, 0, "", "", 0, True, "Blast", True, "Water"))
+        Dim row As DataRow = Rows("SELECT JobIsSurfaceRequired, JobSurfaceType, JobIsHydroRequired, JobHydroType FROM aJobs WHERE JobID = " & id)(0)
+        Assert.Equal({True, True}, {CBool(row(0)), CBool(row(2))})
+        Assert.Equal({"Blast", "Water"}, {CStr(row(1)), CStr(row(3))})
+    End Sub
+
+    <Fact>
     Public Sub QuoteUpdateThroughCommandBuilder()
         Assert.True(clsDatabaseFunctions.QuotesInsert("Builder tester", "Cut", 2, 3, 6, 6, 0, 0, 0, 1, 1, 5, 4242))
         Dim id As Long = CLng(Rows("SELECT QuoteID FROM aQuotes WHERE JobSectionID = 4242").Item(0).Item(0))

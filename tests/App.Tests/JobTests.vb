@@ -462,6 +462,8 @@ Public Class JobTests
                                             Dim r As UltraGridRow = n.dg.Rows(0)
                                             seen.Add(n.lblRT.Text & " " & String.Join(" ", {"NDTRequestWeldNo", "NDTRequestSpoolNo", "NDTRequestWPS", "NDTRequestWelderCode", "NDTRequestWeldPass", "NDTRequestNDTType"}.Select(Function(k) r.Cells(k).Value)))
                                             Edit(n.dg, 0, "NDTRequestOD", 168.3)
+                                            Edit(n.dg, 0, "NDTRequestWT", DBNull.Value) ' cleared
+                                            Edit(n.dg, 0, "NDTRequestComment", "Check")
                                             n.txtLocation.Text = "Bay 3"
                                             n.txtVisual.Text = "50"
                                             Act(Sub() Ui.ClickItem(n.UltraExplorerBar1, "Excel"))
@@ -475,7 +477,7 @@ Public Class JobTests
         Assert.Equal("RT : yes W1 S1 Default WA Root RT", seen(0))
         Assert.Contains("TextRT: RT : yes", seen(1))
         Dim request As DataRow = Rows("SELECT * FROM aNDTRequest WHERE NDTRequestJobID = (SELECT JobID FROM aJobs WHERE JobNumber = '" & number & "')")(0)
-        Assert.Equal({"168.3", "Bay 3", "50"}, {CStr(request("NDTRequestOD")), CStr(request("NDTRequestLocation")), CStr(request("NDTRequestVisual"))})
+        Assert.Equal({"168.3", "0", "Bay 3", "50", "Check"}, {CStr(request("NDTRequestOD")), CStr(request("NDTRequestWT")), CStr(request("NDTRequestLocation")), CStr(request("NDTRequestVisual")), CStr(request("NDTRequestComment"))})
         Assert.Contains("W1", File.ReadAllText(Path.Combine(dir, "requests.xls")))
         Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(dir, "Outbox"), "*.eml").Single())
         Assert.Contains("Subject: Request NDT Test", mail)

@@ -140,8 +140,10 @@ Public Class LookupTests
 
         Item(view, "Update", Sub(frm) Save(frm, "txtDepartmentName", "Drawing office"))
         Assert.Equal("Drawing office", Value("SELECT DepartmentName FROM xDepartment WHERE DepartmentCode = 'L9D'"))
+        Item(view, "Update", Sub(frm) Save(frm, "txtDepartmentCode", "L9E"))
+        Assert.Equal({"L9E"}, Listed(view))
         Item(view, "Delete")
-        Assert.False(CBool(Value("SELECT DepartmentIsActive FROM xDepartment WHERE DepartmentCode = 'L9D'")))
+        Assert.False(CBool(Value("SELECT DepartmentIsActive FROM xDepartment WHERE DepartmentCode = 'L9E'")))
         Assert.Empty(Listed(view))
         view.Close()
     End Sub
