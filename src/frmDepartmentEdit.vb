@@ -34,12 +34,8 @@ Public Class frmDepartmentEdit
 
         ' An opened department keeps its id, so a changed code renames it. A new one is looked up
         ' by code only, so an existing code is updated, not inserted again.
-        If gDepartmentID = 0 Then
-            If ds.Tables(0).Rows.Count >= 1 Then
-                gDepartmentID = ds.Tables(0).Rows(0)(0)
-            Else
-                gDepartmentID = 0
-            End If
+        If gDepartmentID = 0 AndAlso ds.Tables(0).Rows.Count >= 1 Then
+            gDepartmentID = ds.Tables(0).Rows(0)(0)
         End If
 
         If gDepartmentID = 0 Then
